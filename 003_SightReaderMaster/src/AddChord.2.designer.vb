@@ -1,0 +1,60 @@
+Partial Class AddChord
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents E6 As System.Windows.Forms.Label
+    Friend WithEvents F6 As System.Windows.Forms.Label
+    Friend WithEvents Gb6 As System.Windows.Forms.Label
+    Friend WithEvents G6 As System.Windows.Forms.Label
+    Friend WithEvents Ab6 As System.Windows.Forms.Label
+    Friend WithEvents A6 As System.Windows.Forms.Label
+    Friend WithEvents Bb6 As System.Windows.Forms.Label
+    Friend WithEvents B6 As System.Windows.Forms.Label
+    Friend WithEvents C6 As System.Windows.Forms.Label
+    Friend WithEvents Db6 As System.Windows.Forms.Label
+    Friend WithEvents Eb6 As System.Windows.Forms.Label
+    Friend WithEvents D6 As System.Windows.Forms.Label
+    Friend WithEvents Chordslistbox As System.Windows.Forms.ListBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents E61 As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Fretboard As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents F61 As System.Windows.Forms.Label
+    Friend WithEvents Gb61 As System.Windows.Forms.Label
+    Friend WithEvents G61 As System.Windows.Forms.Label
+    Friend WithEvents B5 As System.Windows.Forms.Label
+    Friend WithEvents C5 As System.Windows.Forms.Label
+    Friend WithEvents Db5 As System.Windows.Forms.Label
+    Friend WithEvents D5 As System.Windows.Forms.Label
+    Friend WithEvents Eb5 As System.Windows.Forms.Label
+    Friend WithEvents E5 As System.Windows.Forms.Label
+    Friend WithEvents F5 As System.Windows.Forms.Label
+    Friend WithEvents Gb5 As System.Windows.Forms.Label
+    Friend WithEvents G5 As System.Windows.Forms.Label
+    Friend WithEvents Ab5 As System.Windows.Forms.Label
+    Friend WithEvents A5 As System.Windows.Forms.Label
+    Friend WithEvents Bb5 As System.Windows.Forms.Label
+    Friend WithEvents B51 As System.Windows.Forms.Label
+    Friend WithEvents C51 As System.Windows.Forms.Label
+    Friend WithEvents Db51 As System.Windows.Forms.Label
+    Friend WithEvents D51 As System.Windows.Forms.Label
+    Friend WithEvents G4 As System.Windows.Forms.Label
+    Friend WithEvents Ab4 As System.Windows.Forms.Label
+    Friend WithEvents A4 As System.Windows.Forms.Label
+    Friend WithEvents Bb4 As System.Windows.Forms.Label
+    Friend WithEvents B4 As System.Windows.Forms.Label
+    Friend WithEvents C4 As System.Windows.Forms.Label
+    Friend WithEvents Db4 As System.Windows.Forms.Label
+    Friend WithEvents D4 As System.Windows.Forms.Label
+    Friend WithEvents Eb4 As System.Windows.Forms.Label
+    Friend WithEvents E4 As System.Windows.Forms.Label
+    Friend WithEvents F4 As System.Windows.Forms.Label
+    Friend WithEvents Gb4 As System.Windows.Forms.Label
+    Friend WithEvents G41 As System.Windows.Forms.Label
+    Friend WithEvents Ab41 As System.Windows.Forms.Label
+    Friend WithEvents A41 As System.Windows.Forms.Label
+    Friend WithEvents Bb41 As System.Windows.Forms.Label
+    Friend WithEvents D3 As System.Windows.Forms.Label
+    Friend WithEvents Eb3 As System.Windows.Forms.Label
+    Friend WithEvents E3 As System.Windows.Forms.Label
+
+End Class

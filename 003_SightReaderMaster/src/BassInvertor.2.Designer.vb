@@ -1,0 +1,4 @@
+Partial Class BassInvertor
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,685 @@
+Imports SightReader_Master.Module1
+Imports SightReader_Master.SightReader_Module
+Imports System.Threading
+Imports AxWMPLib
+
+Partial Public Class BassInvertor
+    Inherits System.Windows.Forms.Form
+
+    Private Sub repopulate_vfretboard()
+        Dim variable0 As Integer
+        Dim test2 As Boolean
+        variable0 = 0
+        Do
+            test2 = Not (fretArray(variable0).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                ' Empty labels keep their stored text. State 1 clears the play mark, state 2 sets
+                ' it, and any other state leaves FA2 as it was.
+                Vfretboard111xy(1, variable0, 1) = fretArray(variable0).Text
+                test2 = (Vfretboard111xy(1, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(1, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0, 1) = 1
+                End If
+            End If
+            test2 = Not (fretArray(variable0 + 23).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                Vfretboard111xy(2, variable0, 1) = fretArray(variable0 + 23).Text
+                test2 = (Vfretboard111xy(2, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0 + 23, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(2, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0 + 23, 1) = 1
+                End If
+            End If
+            test2 = Not (fretArray(variable0 + 46).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                Vfretboard111xy(3, variable0, 1) = fretArray(variable0 + 46).Text
+                test2 = (Vfretboard111xy(3, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0 + 46, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(3, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0 + 46, 1) = 1
+                End If
+            End If
+            test2 = Not (fretArray(variable0 + 69).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                Vfretboard111xy(4, variable0, 1) = fretArray(variable0 + 69).Text
+                test2 = (Vfretboard111xy(4, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0 + 69, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(4, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0 + 69, 1) = 1
+                End If
+            End If
+            test2 = Not (fretArray(variable0 + 92).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                Vfretboard111xy(5, variable0, 1) = fretArray(variable0 + 92).Text
+                test2 = (Vfretboard111xy(5, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0 + 92, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(5, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0 + 92, 1) = 1
+                End If
+            End If
+            test2 = Not (fretArray(variable0 + 115).Text = "") ' must test to not set to value of ""
+            If test2 Then
+                Vfretboard111xy(6, variable0, 1) = fretArray(variable0 + 115).Text
+                test2 = (Vfretboard111xy(6, variable0, 2) = 1)
+                If test2 Then
+                    FA2(variable0 + 115, 1) = 0
+                End If
+                test2 = (Vfretboard111xy(6, variable0, 2) = 2)
+                If test2 Then
+                    FA2(variable0 + 115, 1) = 1
+                End If
+            End If
+
+            variable0 += 1
+        Loop While variable0 <= 22
+
+
+        ' The play list must be rebuilt after marks change.
+        getsounds()
+    End Sub
+
+    Private Sub ClearButton_Click(ByVal sender As System.Object, _
+                ByVal e As System.EventArgs)
+
+        Clean_Board()
+
+    End Sub
+
+    Private Sub SavedControl_button_Click(ByVal sender As System.Object, _
+                ByVal e As System.EventArgs)
+        ' The button caption doubles as the open or closed state, so both strings must match
+        ' exactly.
+        If SavedControl_button.Text = "View Saved Patterns" Then
+            Saved_listbox.Visible = True
+            Save_button.Visible = True
+            Delete_button.Visible = True
+            Saved_textbox.Visible = True
+            SavedControl_button.Text = "Close Saved Patterns"
+        Else
+            SavedControl_button.Text = "View Saved Patterns"
+            Saved_listbox.Visible = False
+            Save_button.Visible = False
+            Delete_button.Visible = False
+            Saved_textbox.Visible = False
+        End If
+
+    End Sub
+
+    Private Sub Saved_listbox_SelectedIndexChanged(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs)
+        Dim variable0 As Integer
+        variable0 = 1
+        Dim variable1 As Integer
+        Dim variable2 As Integer
+        Dim variable3 As Integer
+        Dim variable4 As Integer
+        Dim testvariable1 As Boolean
+        Dim testvariable2 As Boolean
+        Dim testvariable3 As Boolean
+        Dim Select_text As String
+
+        variable4 = 2
+        Select_text = Saved_listbox.Text
+        variable0 = 0
+        Do
+            ' All 201 rows are scanned without stopping, so with duplicate names the last match
+            ' wins; if no name matches, row 0 is loaded.
+            testvariable1 = (saved_scale(variable0, 0) = Select_text)
+            If testvariable1 Then
+                variable1 = variable0
+            End If
+
+            variable0 = variable0 + 1
+        Loop While variable0 <= 200
+
+        Keylist.Text = saved_scale(variable1, 1)
+        rootnote_change()
+
+        ' must empty all rows first
+        variable0 = 0
+        ' Cells showing the key note keep their text; every other cell and both FA2 columns are
+        ' reset so no mark survives from the previous pattern.
+        Do
+            testvariable1 = Not (fretArray(variable0).Text = Keylist.Text)
+            If testvariable1 Then
+                fretArray(variable0).Text = ""
+            End If
+            FA2(variable0, 0) = 0
+            FA2(variable0, 1) = 0
+            variable0 += 1
+        Loop While variable0 <= 137
+
+        variable2 = 0
+        variable4 = 2
+        variable0 = 1
+        Do
+            variable3 = 0
+            Do
+                ' Root-note cells keep their own label; other cells take the saved text only when
+                ' marked 1 or 2.
+                testvariable1 = Not (fretArray(variable2).Text = Keylist.Text)
+                If testvariable1 Then
+                    testvariable2 = (saved_scale(variable1, variable4 + 1) = "2") Or (saved_scale(variable1, variable4 + 1) = "1")
+                    If testvariable2 Then
+                        fretArray(variable2).Text = saved_scale(variable1, variable4)
+                    End If
+                End If
+                Vfretboard111xy(variable0, variable3, 1) = fretArray(variable2).Text
+                Vfretboard111xy(variable0, variable3, 2) = saved_scale(variable1, variable4 + 1)
+                ' A blank state is stored as "0" so every cell has a number for the comparisons
+                ' below.
+                testvariable2 = (Vfretboard111xy(variable0, variable3, 2) = "")
+                If testvariable2 Then
+                    Vfretboard111xy(variable0, variable3, 2) = "0"
+                End If
+                ' Text with state 0 can only be a kept root note, which is raised to 1 so it
+                ' counts as shown.
+                testvariable2 = (Vfretboard111xy(variable0, variable3, 2) = "0") And Not (fretArray(variable2).Text = "")
+                If testvariable2 Then
+                    Vfretboard111xy(variable0, variable3, 2) = "1"
+                End If
+                testvariable2 = (saved_scale(variable1, variable4 + 1) = "2")
+                If testvariable2 Then
+
+                    fretArray(variable2).Image = notecircle
+                End If
+                testvariable2 = (fretArray(variable2).Text = Keylist.Text)
+                ' A circled root gets the root image in black when CircleCheckBox1 is ticked;
+                ' otherwise it keeps the plain circle with red text.
+                If testvariable2 Then
+                    testvariable3 = (saved_scale(variable1, variable4 + 1) = "2")
+                    If testvariable3 Then
+                        testvariable3 = (CircleCheckBox1.Checked)
+                        If testvariable3 Then
+                            fretArray(variable2).Image = (circleroot)
+                            fretArray(variable2).ForeColor = (Color.Black)
+                        End If
+                        testvariable3 = (CircleCheckBox1.Checked = False)
+                        If testvariable3 Then
+                            fretArray(variable2).ForeColor = (Color.Red)
+                        End If
+
+                    End If
+                End If
+                variable4 += 2
+                variable2 += 1
+
+                variable3 += 1
+            Loop While variable3 <= 22
+            variable0 += 1
+        Loop While variable0 <= 6
+
+        ' Same rule as repopulate_vfretboard: state 2 marks a cell to play, state 1 clears the
+        ' mark.
+        variable0 = 0
+        Do
+            testvariable3 = Not (fretArray(variable0).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(1, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(1, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0, 1) = 1
+                End If
+            End If
+            testvariable3 = Not (fretArray(variable0 + 23).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(2, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0 + 23, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(2, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0 + 23, 1) = 1
+                End If
+            End If
+            testvariable3 = Not (fretArray(variable0 + 46).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(3, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0 + 46, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(3, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0 + 46, 1) = 1
+                End If
+            End If
+
+            testvariable3 = Not (fretArray(variable0 + 69).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(4, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0 + 69, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(4, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0 + 69, 1) = 1
+                End If
+            End If
+            testvariable3 = Not (fretArray(variable0 + 92).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(5, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0 + 92, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(5, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0 + 92, 1) = 1
+                End If
+            End If
+            testvariable3 = Not (fretArray(variable0 + 115).Text = "")
+            If testvariable3 Then
+                testvariable2 = (Vfretboard111xy(6, variable0, 2) = 1)
+                If testvariable2 Then
+                    FA2(variable0 + 115, 1) = 0
+                End If
+                testvariable3 = (Vfretboard111xy(6, variable0, 2) = 2)
+                If testvariable3 Then
+                    FA2(variable0 + 115, 1) = 1
+                End If
+            End If
+            variable0 += 1
+        Loop While variable0 <= 22
+
+
+        getsounds()
+    End Sub
+
+    Private Sub Save_button_Click(ByVal sender As System.Object, _
+                ByVal e As System.EventArgs)
+
+        If (Saved_textbox.Text = "") Then
+            MsgBox("Please Choose a name for your scale")
+            Exit Sub
+        End If
+
+        makescale() ' call the subroutine to save the values from the Fretboard() array
+    End Sub
+
+    Private Sub makescale()
+        Dim counter As Integer
+        Dim variable0 As Integer
+        Dim variable2 As Integer
+        Dim variable3 As Integer
+        Dim variable1 As Integer
+        Dim testvalue2 As Boolean
+        Dim temp_x_value As String
+        Dim temp_y_value As String
+        variable0 = 0
+continue_search:
+        ' The new pattern takes the first row with an empty name. Names are not checked for
+        ' duplicates, so saving an existing name adds a second row.
+        testvalue2 = Not (saved_scale(variable0, 0) = "")
+        If testvalue2 Then
+            variable0 += 1
+            GoTo continue_search
+        End If
+
+        saved_scale(variable0, 0) = Saved_textbox.Text
+        saved_scale(variable0, 1) = Keylist.Text
+
+        variable1 = 2
+        variable2 = 1
+        Do
+
+            variable3 = 0
+            Do
+                ' Board cell k goes to columns 2+2k and 3+2k, with the fret loop innermost to
+                ' match the load order.
+                temp_x_value = Vfretboard111xy(variable2, variable3, 1)
+                temp_y_value = Vfretboard111xy(variable2, variable3, 2)
+                saved_scale(variable0, variable1) = temp_x_value
+                saved_scale(variable0, variable1 + 1) = temp_y_value
+                variable1 = variable1
+                variable1 += 2
+                variable3 += 1
+            Loop While variable3 <= 22
+            variable2 += 1
+        Loop While variable2 <= 6
+
+        ' instrum must be 4, 5 or 6: each has its own file, and no other value opens file 1.
+        If (instrum = 4) Then
+            ' Output mode truncates the file, so every named row is written out again.
+            FileOpen(1, Fappdata + "\data\saved_4bassinvertor.swc", OpenMode.Output)
+        End If
+        If (instrum = 5) Then
+            FileOpen(1, Fappdata + "\data\saved_5bassinvertor.swc", OpenMode.Output)
+        End If
+        If (instrum = 6) Then
+            FileOpen(1, Fappdata + "\data\saved_6bassinvertor.swc", OpenMode.Output)
+        End If
+        variable1 = 0
+        ' Rows with an empty name are skipped, so gaps in the table are not written.
+        Do
+            testvalue2 = Not (saved_scale(variable1, 0) = "")
+            If testvalue2 Then
+                variable0 = 0
+                Do
+                    Write(1, saved_scale(variable1, variable0))
+                    variable0 += 1
+                Loop While variable0 <= 276
+            End If
+
+            variable1 += 1
+        Loop While variable1 <= 200
+
+        FileClose(1)
+        Saved_textbox.Text = "" ' clear the text box
+        populate_savedlist()
+
+    End Sub
+
+    Private Sub Delete_button_Click(ByVal sender As System.Object, _
+                ByVal e As System.EventArgs)
+        Dim testvalue3 As Boolean
+        Dim title2 As String
+        testvalue3 = (Saved_listbox.SelectedIndex = -1)
+        If testvalue3 Then
+            MsgBox("You have to select a pattern from the list on the left to delete it")
+        Else
+            ' The MsgBoxResult is stored as text and Yes is 6, so No and Cancel both leave without
+            ' deleting.
+            title2 = MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel)
+            testvalue3 = Not (title2 = "6")
+            If testvalue3 Then Exit Sub
+            deletescale(Saved_listbox.SelectedItem)
+        End If ' if box def has no index
+    End Sub
+
+    Private Sub deletescale(ByVal b As String)
+        Dim counter As Integer
+        Dim variable0 As Integer
+        Dim variable2 As Integer
+        Dim variable1 As Integer
+        counter = 1
+        variable2 = 2
+        counter -= 1
+        ' Rewrites the file with every named row except those named b, so all rows sharing that
+        ' name go at once.
+        FileOpen(1, Fappdata + "\data\saved_bassinvertor.swc", OpenMode.Output)
+
+        variable0 = 0
+
+        Do
+
+            If (Not (saved_scale(variable0, 0) = "")) Then
+                If (Not (saved_scale(variable0, 0) = b)) Then
+
+                    variable1 = 0
+                    Do
+                        Write(1, saved_scale(variable0, variable1))
+                        variable1 += 1
+                    Loop While variable1 <= 276
+                End If
+            End If
+
+            variable0 += 1
+        Loop While variable0 <= 200
+
+        FileClose(1)
+
+        populate_savedlist()
+    End Sub
+
+    Private Sub BassInvertor_Resize(ByVal sender As Object, _
+                             ByVal e As EventArgs) Handles Me.Resize
+        ' Keeps the pictures at 4.86% of the form width; a 1000 pixel form gives Int(48.6) = 48.
+        PictureBox4.Width = Int(0.0486 * Me.Width)
+        PictureBox8.Width = PictureBox4.Width
+    End Sub
+
+    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+
+
+    End Sub
+
+    Private Sub printit(ByVal sender As Object,
+        ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ' Fretboard
+
+        Dim buffer As New Bitmap(Fretboard.Width, Fretboard.Height)
+        Fretboard.DrawToBitmap(buffer, New Rectangle(0, 0, Fretboard.Width, Fretboard.Height))
+        ' Drawn 100 pixels narrower than the panel, so the image is squeezed sideways.
+        e.Graphics.DrawImage(buffer, 0, 0, Fretboard.Width - 100, Fretboard.Height)
+    End Sub
+
+    Private Sub Print_Previewer_Click(ByVal sender As System.Object, _
+                ByVal e As System.EventArgs)
+
+        Dim _PrintPreviewDialog As New PrintPreviewDialog
+    End Sub
+
+    Private Sub getsounds()
+        Dim counter As Integer
+        ' Rebuilds the play list from FA2 in index order, string by string and fret by fret, so up
+        ' and down follow that order, not sorted pitch. Number_note ends as the last filled index,
+        ' or -1 when nothing is marked.
+        Number_note = 0
+        counter = 0
+        Do
+            ' Zeroing first lets note_player(0) = 0 stand for an empty list, which Button3_Click
+            ' checks.
+            note_player(counter) = 0
+            counter += 1
+        Loop While counter <= 137
+
+        counter = 0
+        Do
+            If (FA2(counter, 1) = 1) Then
+                note_player(Number_note) = note_sounds(counter)
+                Number_note += 1
+            End If
+            counter += 1
+        Loop While counter <= 137
+        Number_note = Number_note - 1
+    End Sub
+
+    Private Sub Assignsounds()
+        Dim counter As Integer
+        counter = 0
+        Do
+            ' Each string sits five semitones above the one before and each fret adds one, so
+            ' index 23 + 3 (second string, fret 3) gets 45 + 3 = 48.
+            note_sounds(counter) = 40 + counter
+            note_sounds(counter + 23) = 45 + counter
+            note_sounds(counter + 46) = 50 + counter
+            note_sounds(counter + 69) = 55 + counter
+            note_sounds(counter + 92) = 60 + counter
+            note_sounds(counter + 115) = 65 + counter
+            counter += 1
+        Loop While counter <= 22
+    End Sub
+
+    Private Sub TrackBar1_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TempoTrackBar.Scroll
+        tempo = TempoTrackBar.Value
+        Tempo_label.Text = tempo
+    End Sub
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        Dim testvariable1 As Boolean
+
+        ' A real entry is at least 40, so 0 here means no cell is marked.
+        testvariable1 = Not (note_player(0) = 0)
+        If testvariable1 Then
+            player1()
+        End If
+        testvariable1 = instrum = 4
+        If testvariable1 Then
+            transpose = -12
+        End If
+        testvariable1 = instrum = 5
+        If testvariable1 Then
+            transpose = -17
+        End If
+        testvariable1 = instrum = 6
+        If testvariable1 Then
+            transpose = -17
+        End If
+
+
+    End Sub
+    Private Sub player1()
+        Dim variable0 As Integer
+        Dim testvariable10 As Boolean
+        Dim testvariable11 As Boolean
+
+
+        ' update alarm interval
+        Timer1.Interval = (notespeed / tempo) ' this value times 60 makes associated bpm
+        variable0 = 0
+        ' Silences every key on channels 0 and 1 so notes from a previous run do not hang.
+        Do
+            Midi.Note_Off(1, variable0)
+            Midi.Note_Off(0, variable0)
+            variable0 += 1
+        Loop While variable0 <= 127
+
+        ' transpose is -12 for 4 strings and -17 for 5 or 6, and must be set before any Note_On
+        ' below.
+        testvariable10 = instrum = 4
+        If testvariable10 Then
+            transpose = -12
+        End If
+        testvariable10 = instrum = 5
+        If testvariable10 Then
+            transpose = -17
+        End If
+        testvariable10 = instrum = 6
+        If testvariable10 Then
+            transpose = -17
+        End If
+
+        testvariable10 = PL1.Checked
+        If testvariable10 Then
+            ' All marked notes start at once; a Number_note of -1 skips the loop.
+            For variable0 = 0 To Number_note
+                ' The sent pitch is the table value plus transpose less gatpitch; on a 4-string,
+                ' index 0 gives 40 - 12 = 28 before gatpitch.
+                Midi.Note_On(1, note_player(variable0) + transpose - gatpitch, 127)
+            Next
+            ' This overrides the tempo interval set above.
+            Timer1.Interval = 2000 ' play for 2 seconds
+            Timer1.Enabled = True
+        End If
+
+        testvariable10 = PL2.Checked
+        If testvariable10 Then
+
+            playing = 0
+
+            ' Modes 2 and 4 start at the first list entry, modes 3 and 5 at the last; upperscale
+            ' records the direction for modes 4 and 5.
+            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
+
+            Timer1.Enabled = True
+        End If
+
+        testvariable10 = PL3.Checked
+        If testvariable10 Then
+            playing = Number_note
+
+            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
+
+            Timer1.Enabled = True
+        End If
+
+        testvariable10 = PL4.Checked
+        If testvariable10 Then
+            playing = 0
+
+            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
+            upperscale = True
+            Timer1.Enabled = True
+        End If
+
+        testvariable11 = PL5.Checked
+        If testvariable11 Then
+            playing = Number_note
+
+            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
+            upperscale = False
+            Timer1.Enabled = True
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Fades linearly over 250 ms from the starting opacity: from 1.0, 125 ms gives 0.5, and from
+    ''' 0.5 the form reaches 0 at 125 ms and the loop ends early. DoEvents lets the form repaint
+    ''' between steps.
+    ''' </summary>
+    Public Shared Sub FadeOut(ByRef TheForm As Form)
+        Dim sw As New System.Diagnostics.Stopwatch
+        Dim StartOpacity As Double = TheForm.Opacity
+
+        sw.Start()
+        Do Until sw.ElapsedMilliseconds >= 250 OrElse TheForm.Opacity <= 0
+            TheForm.Opacity = StartOpacity - sw.ElapsedMilliseconds / 250
+            Application.DoEvents()
+        Loop
+        sw.Stop()
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+
+        Dim variable0 As Integer
+
+        variable0 = 0
+        Do
+            ' Only channel 1, the channel player1 plays on, is silenced here.
+            Midi.Note_Off(1, variable0)
+            variable0 += 1
+        Loop While variable0 <= 127
+        Timer1.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Each step halves the note length; any other item leaves notespeed unchanged.
+    ''' </summary>
+    Private Sub Notespeed_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Notespeed_list.SelectedIndexChanged
+        Dim testvalue2 As Boolean
+        testvalue2 = Notespeed_list.Text = "1/4 notes"
+        If testvalue2 Then
+            notespeed = 60000 ' milliseconds for basenote 60bpm
+        End If
+        testvalue2 = Notespeed_list.Text = "1/8 notes"
+        If testvalue2 Then
+            notespeed = 30000
+        End If
+        testvalue2 = Notespeed_list.Text = "1/16 notes"
+        If testvalue2 Then
+            notespeed = 15000
+        End If
+        testvalue2 = Notespeed_list.Text = "1/32 notes"
+        If testvalue2 Then
+            notespeed = 7500
+        End If
+    End Sub
+
+    Private Sub Inv_down_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inv_down.Click
+        Shift_Down()
+
+    End Sub
+
+    Private Sub Inv_up_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inv_up.Click
+        Shift_Up()
+    End Sub
+End Class

@@ -1,0 +1,172 @@
+Imports VB = Microsoft.VisualBasic
+Partial Public Class Invertor
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The sound items act as a group. Checking one clears the others and sends a program change.
+    ''' Clicking the item that is already checked only unchecks it and sends nothing.
+    ''' </summary>
+    Private Sub PianoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not PianoToolStripMenuItem.Checked Then
+            PianoToolStripMenuItem.Checked = True
+            KeyboardToolStripMenuItem.Checked = False
+            OverdrivenGuitarToolStripMenuItem.Checked = False
+            CleanGuitarToolStripMenuItem.Checked = False
+            JazzGuitarToolStripMenuItem.Checked = False
+            GuitarToolStripMenuItem.Checked = False
+            AcousticSteelStringToolStripMenuItem.Checked = False
+            Midi.ProgramChange(0, 0)
+        Else
+            PianoToolStripMenuItem.Checked = False
+        End If
+    End Sub
+    Private Sub GuitarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not GuitarToolStripMenuItem.Checked Then
+            GuitarToolStripMenuItem.Checked = True
+            PianoToolStripMenuItem.Checked = False
+            KeyboardToolStripMenuItem.Checked = False
+            OverdrivenGuitarToolStripMenuItem.Checked = False
+            CleanGuitarToolStripMenuItem.Checked = False
+            AcousticSteelStringToolStripMenuItem.Checked = False
+            Midi.ProgramChange(24, 0)
+        Else
+            GuitarToolStripMenuItem.Checked = False
+        End If
+    End Sub
+    Private Sub KeyboardToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not KeyboardToolStripMenuItem.Checked Then
+            KeyboardToolStripMenuItem.Checked = True
+            PianoToolStripMenuItem.Checked = False
+            OverdrivenGuitarToolStripMenuItem.Checked = False
+            CleanGuitarToolStripMenuItem.Checked = False
+            JazzGuitarToolStripMenuItem.Checked = False
+            GuitarToolStripMenuItem.Checked = False
+            AcousticSteelStringToolStripMenuItem.Checked = False
+            Midi.ProgramChange(16, 0)
+        Else
+            KeyboardToolStripMenuItem.Checked = False
+        End If
+    End Sub
+    Private Sub OpenMetronomeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Metronome.Show()
+    End Sub
+    Private Sub PrintItToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim ppPreview As New PrintPreviewDialog
+    End Sub
+    Private Sub Camerabttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The counter is raised before storing, so each capture lands in the next slot. WS and
+        ' WSdim must be sized for every capture made.
+        worksheetnu = worksheetnu + 1
+        WS(worksheetnu) = New Bitmap(Fretboard.Width, Fretboard.Height)
+        Me.Fretboard.DrawToBitmap(WS(worksheetnu), New Rectangle(0, 0, Fretboard.Width, Fretboard.Height))
+        ' WSdim keeps the width in column 0 and the height in column 1.
+        WSdim(worksheetnu, 0) = Fretboard.Width
+        WSdim(worksheetnu, 1) = Fretboard.Height
+
+    End Sub
+
+    ''' <summary>
+    ''' This looks up the sender by Name among the fretboard controls. Blank cells get no tooltip,
+    ''' and the degree is computed relative to the key chosen in Keylist.
+    ''' </summary>
+    Sub ToolTiper(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim mm As String = CType(sender, Control).Name
+        Dim ddif As Control
+        Dim tt As New ToolTip
+        For Each ddif In Fretboard.Controls
+            If ddif.Name = mm Then
+                If Not ddif.Text = "" Then
+                    tt.SetToolTip(ddif, Deduce_degree(Keylist.Text, ddif.Text))
+                End If
+            End If
+        Next
+    End Sub
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PictureBox7.BackgroundImage = My.Resources.offswtch
+        PictureBox6.BackgroundImage = My.Resources.toggledown
+        Timer2.Interval = 1000
+        Timer2.Enabled = True
+    End Sub
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The timer is disabled first so the form hides once, one second after the switch is
+        ' clicked.
+        Timer2.Enabled = False
+        Me.Hide()
+
+        PictureBox7.BackgroundImage = My.Resources.onswitch
+        PictureBox6.BackgroundImage = My.Resources.toggleup
+    End Sub
+    Private Sub OpenHelpForTheInvertorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        System.Diagnostics.Process.Start(Fappdata + "\data\Helpfiles\The Invertor.pdf")
+    End Sub
+    Private Sub captureButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If captureButton.Text = "Capture On" Then
+            captureButton.Text = "Capture Off"
+        Else
+            captureButton.Text = "Capture On"
+        End If
+
+    End Sub
+
+    Private Sub Fretboard_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        '-- End rubberband drawing
+        SizeRubberBand = False
+
+        ' The button caption is the only capture state. Paint and MouseUp compare against this
+        ' exact text, so changing the caption wording disables capture.
+        If captureButton.Text = "Capture On" Then
+
+            ' Drags of 4 pixels or less, and drags that go right and up or left and down, capture
+            ' nothing.
+            If EndPoint.X > StartPoint.X + 4 And EndPoint.Y > StartPoint.Y + 4 Then
+                ' A down-right drag is captured inside its 2-pixel red frame: the bitmap is the
+                ' drag size minus 4, copied from StartPoint plus 2. For example, a drag from
+                ' (10,10) to (110,60) gives a 96x46 image read from (12,12).
+                Dim bit As Bitmap = New Bitmap(EndPoint.X - StartPoint.X - 4, EndPoint.Y - StartPoint.Y - 4)
+                Dim graphic As Graphics = Graphics.FromImage(bit)
+
+                '' The + 2 keeps the red frame out of the capture
+                graphic.CopyFromScreen(Fretboard.PointToScreen(New Point(StartPoint.X + 2, StartPoint.Y + 2)), New Point(0, 0), bit.Size)
+                worksheetnu = worksheetnu + 1
+                WS(worksheetnu) = New Bitmap(bit.Width, bit.Height)
+                WS(worksheetnu) = bit
+                WSdim(worksheetnu, 0) = bit.Width
+                WSdim(worksheetnu, 1) = bit.Height
+
+            End If
+
+            ' An up-left drag is also sized at the drag extent minus 4, but it is copied from
+            ' EndPoint. For example, a drag from (110,60) to (10,10) gives a 96x46 image read from
+            ' (10,10).
+            If EndPoint.X < StartPoint.X - 4 And EndPoint.Y < StartPoint.Y - 4 Then
+                Dim bit As Bitmap = New Bitmap(StartPoint.X - 4 - EndPoint.X, StartPoint.Y - 4 - EndPoint.Y)
+                Dim graphic As Graphics = Graphics.FromImage(bit)
+
+                graphic.CopyFromScreen(Fretboard.PointToScreen(New Point(EndPoint.X, EndPoint.Y)), New Point(0, 0), bit.Size)
+                worksheetnu = worksheetnu + 1
+                WS(worksheetnu) = New Bitmap(bit.Width, bit.Height)
+                WS(worksheetnu) = bit
+                WSdim(worksheetnu, 0) = bit.Width
+                WSdim(worksheetnu, 1) = bit.Height
+            End If
+
+            ' SizeRubberBand is already False here, so this repaint draws no frame and erases the
+            ' rubber band.
+            Fretboard.Refresh()
+        End If
+    End Sub
+
+    Private Sub Fretboard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        If captureButton.Text = "Capture On" And SizeRubberBand = True Then
+            Dim pe As New Pen(Color.Red, 2)
+            pe.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+            ' The fifth point repeats StartPoint so that DrawLines closes the rectangle.
+            Dim strtpnt() As Point = New Point() {StartPoint, New Point(EndPoint.X, StartPoint.Y), EndPoint, New Point(StartPoint.X, EndPoint.Y), StartPoint}
+            e.Graphics.DrawLines(pe, strtpnt)
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,66 @@
+Partial Class SRWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents GuitarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Gatnormal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GatConcert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BassToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bass4String As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bass5String As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Bass6String As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents cleftop As System.Windows.Forms.PictureBox
+    Friend WithEvents Clefbottom As System.Windows.Forms.PictureBox
+    Friend WithEvents topkey As System.Windows.Forms.PictureBox
+    Friend WithEvents Bottomkey As System.Windows.Forms.PictureBox
+    Friend WithEvents timesig1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents timesig2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents SeeNoteNamesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents TempoLabel As System.Windows.Forms.Label
+    Friend WithEvents TempoTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents Tempo As System.Windows.Forms.Timer
+    Friend WithEvents Notetimer As System.Windows.Forms.Timer
+    Friend WithEvents PlayBttn As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripTextBox2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents FBPicturebox As System.Windows.Forms.PictureBox
+    Friend WithEvents Scalelabel As System.Windows.Forms.Label
+    Friend WithEvents ExtraTimer As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents loop1 As System.Windows.Forms.Label
+    Friend WithEvents Loop2 As System.Windows.Forms.Label
+    Friend WithEvents ChordChartBttn As System.Windows.Forms.Button
+    Friend WithEvents On2And4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoClickToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Mute As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ShowNoteNamesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SlashNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents pBpitch As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents GuitarOrBassTransposedPitchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConcertPitchToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Bartime As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+
+    Friend WithEvents Volpanel As System.Windows.Forms.Panel
+End Class
