@@ -904,6 +904,139 @@ namespace VBOLock
         }
     }
     
+    public delegate void IActiveFormXEvents_OnRegisteredEventHandler();
+
+    public delegate void IActiveFormXEvents_OnMaxtimesEventHandler();
+
+    public delegate void IActiveFormXEvents_OnIllegalEventHandler();
+
+    public delegate void IActiveFormXEvents_OnExpiredEventHandler();
+
+    public delegate void IActiveFormXEvents_OnMissingEventHandler();
+
+    public delegate void IActiveFormXEvents_OnRunningEventHandler();
+
+    public delegate void IActiveFormXEvents_OnBackDateEventHandler();
+
+    public delegate void IActiveFormXEvents_OnVerifiedEventHandler();
+
+    public delegate void IActiveFormXEvents_OnCancelEventHandler();
+
+    [ComImport()]
+    [TypeLibType(4240)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [Guid("25C91090-1613-11D3-AA3C-00E0291E4D4F")]
+    public interface IActiveFormXEvents
+    {
+        [DispId(1)]
+        void OnRegistered();
+
+        [DispId(2)]
+        void OnMaxtimes();
+
+        [DispId(3)]
+        void OnIllegal();
+
+        [DispId(4)]
+        void OnExpired();
+
+        [DispId(5)]
+        void OnMissing();
+
+        [DispId(6)]
+        void OnRunning();
+
+        [DispId(7)]
+        void OnBackDate();
+
+        [DispId(8)]
+        void OnVerified();
+
+        [DispId(9)]
+        void OnCancel();
+    }
+
+    [ComEventInterface(typeof(IActiveFormXEvents), typeof(IActiveFormXEvents_EventProvider))]
+    [TypeLibType(16)]
+    [ComVisible(false)]
+    public interface IActiveFormXEvents_Event
+    {
+        event IActiveFormXEvents_OnRegisteredEventHandler OnRegistered;
+
+        event IActiveFormXEvents_OnMaxtimesEventHandler OnMaxtimes;
+
+        event IActiveFormXEvents_OnIllegalEventHandler OnIllegal;
+
+        event IActiveFormXEvents_OnExpiredEventHandler OnExpired;
+
+        event IActiveFormXEvents_OnMissingEventHandler OnMissing;
+
+        event IActiveFormXEvents_OnRunningEventHandler OnRunning;
+
+        event IActiveFormXEvents_OnBackDateEventHandler OnBackDate;
+
+        event IActiveFormXEvents_OnVerifiedEventHandler OnVerified;
+
+        event IActiveFormXEvents_OnCancelEventHandler OnCancel;
+    }
+
+    internal sealed partial class IActiveFormXEvents_EventProvider
+    {
+        event IActiveFormXEvents_OnRegisteredEventHandler IActiveFormXEvents_Event.OnRegistered
+        {
+            add { this.add_OnRegistered(value); }
+            remove { this.remove_OnRegistered(value); }
+        }
+
+        event IActiveFormXEvents_OnMaxtimesEventHandler IActiveFormXEvents_Event.OnMaxtimes
+        {
+            add { this.add_OnMaxtimes(value); }
+            remove { this.remove_OnMaxtimes(value); }
+        }
+
+        event IActiveFormXEvents_OnIllegalEventHandler IActiveFormXEvents_Event.OnIllegal
+        {
+            add { this.add_OnIllegal(value); }
+            remove { this.remove_OnIllegal(value); }
+        }
+
+        event IActiveFormXEvents_OnExpiredEventHandler IActiveFormXEvents_Event.OnExpired
+        {
+            add { this.add_OnExpired(value); }
+            remove { this.remove_OnExpired(value); }
+        }
+
+        event IActiveFormXEvents_OnMissingEventHandler IActiveFormXEvents_Event.OnMissing
+        {
+            add { this.add_OnMissing(value); }
+            remove { this.remove_OnMissing(value); }
+        }
+
+        event IActiveFormXEvents_OnRunningEventHandler IActiveFormXEvents_Event.OnRunning
+        {
+            add { this.add_OnRunning(value); }
+            remove { this.remove_OnRunning(value); }
+        }
+
+        event IActiveFormXEvents_OnBackDateEventHandler IActiveFormXEvents_Event.OnBackDate
+        {
+            add { this.add_OnBackDate(value); }
+            remove { this.remove_OnBackDate(value); }
+        }
+
+        event IActiveFormXEvents_OnVerifiedEventHandler IActiveFormXEvents_Event.OnVerified
+        {
+            add { this.add_OnVerified(value); }
+            remove { this.remove_OnVerified(value); }
+        }
+
+        event IActiveFormXEvents_OnCancelEventHandler IActiveFormXEvents_Event.OnCancel
+        {
+            add { this.add_OnCancel(value); }
+            remove { this.remove_OnCancel(value); }
+        }
+    }
+
     /// <summary>
     /// Calls through a ComImport interface are bound by slot position, so members must keep their
     /// declaration order. The DispId values must match the control's type library.
@@ -913,6 +1046,106 @@ namespace VBOLock
     [Guid("25C9108E-1613-11d3-AA3C-00E0291E4D4F")]
     public interface IActiveFormX
     {
+        [DispId(1)]
+        bool Visible
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [DispId(9)]
+        bool Active
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [DispId(-514)]
+        bool Enabled
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [DispId(2)]
+        string ProductID
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(10)]
+        bool MakeLicense
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [DispId(11)]
+        bool Hidden
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        [DispId(202)]
+        string optkey
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(203)]
+        string SetButton1Text
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(204)]
+        string SetButton2Text
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
+        [DispId(205)]
+        string SetButton3Text
+        {
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [return: MarshalAs(UnmanagedType.BStr)]
+            get;
+            [MethodImpl(MethodImplOptions.InternalCall)]
+            [param: MarshalAs(UnmanagedType.BStr)]
+            set;
+        }
+
         
         /// <summary>
         /// -552 is the standard OLE dispatch ID for showing an About box.
