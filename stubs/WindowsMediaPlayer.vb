@@ -1,10 +1,16 @@
-' Stand-in for the Windows Media Player ActiveX control (AxWMPLib / WMPLib), which has no COM here.
+' Stand-in for the Windows Media Player ActiveX control (AxWMPLib / WMPLib), which has no COM here:
+' a plain control that opens a file, reads its duration (WAV or MP3) and, with no sound device,
+' moves its position at the set rate while playing.
+Imports System.IO
+Imports NAudio.Wave
+
 Namespace WMPLib
     Public Enum WMPPlayState
         wmppsUndefined = 0
         wmppsStopped = 1
         wmppsPaused = 2
         wmppsPlaying = 3
+        wmppsReady = 10
     End Enum
 
     Public Interface IWMPMedia
@@ -37,19 +43,84 @@ Namespace AxWMPLib
         Public Event PositionChange(ByVal sender As Object, ByVal e As _WMPOCXEvents_PositionChangeEvent)
 
         Public Property OcxState As System.Windows.Forms.AxHost.State
-        Public Property URL As String
         Public ReadOnly Property settings As New PlayerSettings
         Public ReadOnly Property Ctlcontrols As PlayerControls
-        Public ReadOnly Property playState As WMPLib.WMPPlayState
-        Public ReadOnly Property currentMedia As WMPLib.IWMPMedia
+        Public Property currentMedia As WMPLib.IWMPMedia
+        Private state As WMPLib.WMPPlayState
+        Private mediaUrl As String
+        Friend position As Double
+        Private lastTick As Double
+        Private ReadOnly watch As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
+        Private WithEvents clock As New System.Windows.Forms.Timer With {.Interval = 50}
 
         Public Sub New()
             Ctlcontrols = New PlayerControls(Me)
+            BackColor = Color.Black
         End Sub
 
+        Public ReadOnly Property playState As WMPLib.WMPPlayState
+            Get
+                Return state
+            End Get
+        End Property
+
+        ' Setting the URL closes the current media and opens the new one (none for an empty URL).
+        Public Property URL As String
+            Get
+                Return mediaUrl
+            End Get
+            Set(ByVal value As String)
+                clock.Stop()
+                mediaUrl = value
+                position = 0
+                If String.IsNullOrEmpty(value) Then
+                    currentMedia = Nothing
+                    state = WMPLib.WMPPlayState.wmppsUndefined
+                Else
+                    currentMedia = newMedia(value)
+                    SetState(WMPLib.WMPPlayState.wmppsReady)
+                    If settings.autoStart Then Ctlcontrols.play()
+                End If
+            End Set
+        End Property
+
         Public Function newMedia(ByVal path As String) As WMPLib.IWMPMedia
-            Return Nothing
+            Return New Media(path)
         End Function
+
+        Friend Sub SetState(ByVal newState As WMPLib.WMPPlayState)
+            If newState = WMPLib.WMPPlayState.wmppsPlaying Then
+                lastTick = watch.Elapsed.TotalSeconds
+                clock.Start()
+            Else
+                clock.Stop()
+            End If
+            If state <> newState Then
+                state = newState
+                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(newState))
+            End If
+        End Sub
+
+        Friend Sub Seek(ByVal newPosition As Double)
+            Dim oldPosition As Double = position
+            position = newPosition
+            RaiseEvent PositionChange(Me, New _WMPOCXEvents_PositionChangeEvent(oldPosition, newPosition))
+        End Sub
+
+        Private Sub clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clock.Tick
+            Dim now As Double = watch.Elapsed.TotalSeconds
+            position += (now - lastTick) * settings.rate
+            lastTick = now
+            If position >= currentMedia.duration Then
+                position = 0
+                SetState(WMPLib.WMPPlayState.wmppsStopped)
+            End If
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then clock.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
@@ -65,15 +136,59 @@ Namespace AxWMPLib
 
     Public Class PlayerControls
         Private ReadOnly owner As AxWindowsMediaPlayer
-        Public Property currentPosition As Double
         Friend Sub New(ByVal owner As AxWindowsMediaPlayer)
             Me.owner = owner
         End Sub
+        Public Property currentPosition As Double
+            Get
+                Return owner.position
+            End Get
+            Set(ByVal value As Double)
+                owner.Seek(value)
+            End Set
+        End Property
         Public Sub play()
+            If owner.currentMedia IsNot Nothing Then owner.SetState(WMPLib.WMPPlayState.wmppsPlaying)
         End Sub
         Public Sub pause()
+            If owner.playState = WMPLib.WMPPlayState.wmppsPlaying Then owner.SetState(WMPLib.WMPPlayState.wmppsPaused)
         End Sub
         Public Sub [stop]()
+            If owner.currentMedia Is Nothing Then Return
+            owner.position = 0
+            owner.SetState(WMPLib.WMPPlayState.wmppsStopped)
         End Sub
+    End Class
+
+    ' A media file; its duration is 0 where the file cannot be read, as the player reports then.
+    Friend Class Media
+        Implements WMPLib.IWMPMedia
+        Private ReadOnly seconds As Double
+
+        Public Sub New(ByVal path As String)
+            Try
+                If path.EndsWith(".wav", StringComparison.OrdinalIgnoreCase) Then
+                    Using reader As New WaveFileReader(path)
+                        seconds = reader.TotalTime.TotalSeconds
+                    End Using
+                Else
+                    Using stream As FileStream = File.OpenRead(path)
+                        Dim frame As Mp3Frame = Mp3Frame.LoadFromStream(stream, False)
+                        While frame IsNot Nothing
+                            seconds += frame.SampleCount / frame.SampleRate
+                            frame = Mp3Frame.LoadFromStream(stream, False)
+                        End While
+                    End Using
+                End If
+            Catch ex As IOException
+            Catch ex As FormatException
+            End Try
+        End Sub
+
+        Public ReadOnly Property duration As Double Implements WMPLib.IWMPMedia.duration
+            Get
+                Return seconds
+            End Get
+        End Property
     End Class
 End Namespace

@@ -36,6 +36,26 @@ namespace AxVBOLock {
             // Route the designer's About box request to AboutBox below. That method throws when
             // the control is not yet created.
             SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
+            // Mono's AxHost has no COM, so there the stand-in of the licence control in the Stubs
+            // assembly beside the exe answers the calls.
+            if ((System.Type.GetType("Mono.Runtime") != null)) {
+                this.ocx = ((VBOLock.IActiveFormX)(System.Activator.CreateInstance(System.Type.GetType("LicenceControl, Stubs", true))));
+            }
+        }
+
+        /// <summary>
+        /// Under Mono, showing the control or creating its handle needs COM, so both do nothing there.
+        /// </summary>
+        protected override void SetVisibleCore(bool value) {
+            if ((System.Type.GetType("Mono.Runtime") == null)) {
+                base.SetVisibleCore(value);
+            }
+        }
+
+        protected override void CreateHandle() {
+            if ((System.Type.GetType("Mono.Runtime") == null)) {
+                base.CreateHandle();
+            }
         }
 
         /// <summary>

@@ -52,15 +52,15 @@ Public Class AbilityTrainer
     Private Sub AbilityTrainer_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Dim sped As Integer = Player.settings.rate * 100
         ' The 50 and 250 bounds keep a 5% step inside speedBar's range.
-        If (e.KeyValue = Keys.Divide Or e.KeyValue = Keys.OemComma) And sped > 50 Then
+        If (e.KeyValue = Windows.Forms.Keys.Divide Or e.KeyValue = Windows.Forms.Keys.OemComma) And sped > 50 Then
             MoveRate(-5)
         End If
 
-        If (e.KeyValue = Keys.Multiply Or e.KeyValue = Keys.OemPeriod) And sped < 250 Then
+        If (e.KeyValue = Windows.Forms.Keys.Multiply Or e.KeyValue = Windows.Forms.Keys.OemPeriod) And sped < 250 Then
             MoveRate(5)
         End If
 
-        If e.KeyValue = Keys.P Then
+        If e.KeyValue = Windows.Forms.Keys.P Then
             If Player.playState <> WMPPlayState.wmppsPlaying Then
                 Player.Ctlcontrols.play()
                 ' The finish marker range is reset to the loaded media's length in sixteenths of a
@@ -73,7 +73,7 @@ Public Class AbilityTrainer
 
         ' When paused, Space restarts from the start marker. When playing, it pauses. When
         ' stopped, it does nothing.
-        If e.KeyValue = Keys.Space Then
+        If e.KeyValue = Windows.Forms.Keys.Space Then
             If Player.playState = WMPPlayState.wmppsPaused Then
                 Player.Ctlcontrols.stop()
                 ' The String is converted to Double before the division, so 80 gives 5 seconds.
@@ -87,7 +87,7 @@ Public Class AbilityTrainer
             End If
         End If
 
-        If e.KeyValue = Keys.L Then
+        If e.KeyValue = Windows.Forms.Keys.L Then
             If LoopBtn.Text = "Turn on Loop" Then
                 LoopBtn.Text = "Turn off Loop"
             Else

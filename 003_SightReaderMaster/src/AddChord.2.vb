@@ -494,6 +494,7 @@ Partial Public Class AddChord
         End If
         If NameText.Text = "" Then
             MsgBox("Please Choose a name for your scale")
+            Exit Sub
         End If
 
 

@@ -238,4 +238,20 @@ Partial Public Class AddChord
         System.Diagnostics.Process.Start(Fappdata & "\data\Helpfiles\Adding Chords and Scales.pdf")
 
     End Sub
+
+    ''' <summary>
+    ''' The instrument items act as one radio group, as on SRWindow: only the clicked item stays
+    ''' checked and the dropdown shows the guitar or the bass.
+    ''' </summary>
+    Private Sub Instrument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gatnormal.Click, Bass4String.Click, Bass5String.Click, Bass6String.Click
+        Gatnormal.Checked = sender Is Gatnormal
+        Bass4String.Checked = sender Is Bass4String
+        Bass5String.Checked = sender Is Bass5String
+        Bass6String.Checked = sender Is Bass6String
+        If sender Is Gatnormal Then
+            ToolStripDropDownButton1.Image = My.Resources.guitarsmall
+        Else
+            ToolStripDropDownButton1.Image = My.Resources.basssmall
+        End If
+    End Sub
 End Class

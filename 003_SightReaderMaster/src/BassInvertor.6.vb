@@ -176,6 +176,7 @@ Partial Public Class BassInvertor
 
         If Saved_textbox.Text = "" Then
             MsgBox("Please Choose a name for your scale")
+            Exit Sub
         End If
 
         makescale()

@@ -256,4 +256,46 @@ Partial Public Class BassInvertor
     Private Sub Tempo_label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tempo_label.Click
 
     End Sub
+
+    ''' <summary>
+    ''' Sets up the board as Invertor_Load does and opens on the 4 string bass that the designer
+    ''' shows (Button1_Click); setting Keylist then draws the key of C.
+    ''' </summary>
+    Private Sub BassInvertor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Icon = My.Resources.GFW
+        HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
+        notecircle = My.Resources.note_circle
+        circleroot = My.Resources.circleroot
+        circleselect = My.Resources.circle
+        SetControlArray()
+        Assignsounds()
+        For x = 0 To 137
+            FA2(x, 0) = fretArray(x).Name
+            AddHandler fretArray(x).MouseHover, AddressOf ToolTiper
+        Next
+        tempo = TempoTrackBar.Value
+        Notespeed_list.Text = "1/4 notes"
+        populate_scalelist()
+        For x = 1 To 20
+            Keylist.Items.Add(keynames(x))
+        Next
+        Button1_Click(Button1, EventArgs.Empty)
+        Keylist.Text = "C"
+    End Sub
+
+    ''' <summary>
+    ''' Pressing starts the capture frame that Fretboard_Paint draws and Fretboard_MouseUp saves.
+    ''' </summary>
+    Private Sub Fretboard_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fretboard.MouseDown
+        SizeRubberBand = True
+        StartPoint = e.Location
+        EndPoint = e.Location
+    End Sub
+
+    Private Sub Fretboard_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fretboard.MouseMove
+        If SizeRubberBand = True Then
+            EndPoint = e.Location
+            Fretboard.Refresh()
+        End If
+    End Sub
 End Class

@@ -1,4 +1,6 @@
 Public Class Browser
+    ' A page request set before the browser opens; only "chords" is read (Browser_Load).
+    Public navwindow As String = ""
 
     Private Sub ConnectToWwwlornefencomcheckForSRMUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConnectToWwwlornefencomcheckForSRMUpdatesToolStripMenuItem.Click
 

@@ -11,6 +11,7 @@ Public Class ChordChart
     Dim pictwidth As Integer = Me.Width
     Dim ch As String
     Dim chh As String
+    Dim chchshow As Boolean
 
     ''' <summary>
     ''' Copies the ticked pairs into compchordslist and hides the form rather than closing it, so

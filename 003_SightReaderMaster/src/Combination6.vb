@@ -11,7 +11,7 @@ Partial Public Class Combination6
     ''' This is the default property, so obj(i) reads the tie flag of note i. Only slots 1 to 4 are
     ''' used.
     ''' </summary>
-    Default Public Property Ties(ByVal index) As String
+    Default Public Overloads Property Ties(ByVal index) As String
         Get
             Ties = ti(index)
         End Get

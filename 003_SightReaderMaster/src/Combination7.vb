@@ -153,12 +153,12 @@ Public Class Combination7
                     chorang.up = Up
                     chorang.chordxpos1 = xposer(i)
                     chorang.notetype = "O"
-                    chorang.vab(1) = Me.cb(i, 1)
-                    chorang.vab(2) = Me.cb(i, 2)
-                    chorang.vab(3) = Me.cb(i, 3)
-                    chorang.vab(4) = Me.cb(i, 4)
-                    chorang.vab(5) = Me.cb(i, 5)
-                    chorang.vab(6) = Me.cb(i, 6)
+                    chorang.vab(1) = Me.VAB(i, 1)
+                    chorang.vab(2) = Me.VAB(i, 2)
+                    chorang.vab(3) = Me.VAB(i, 3)
+                    chorang.vab(4) = Me.VAB(i, 4)
+                    chorang.vab(5) = Me.VAB(i, 5)
+                    chorang.vab(6) = Me.VAB(i, 6)
                     chorang.vclnumber = chordvcl(i)
                     If i = 1 And bartotied = True Then chorang.CHbartotied = True
                     If (i = 4 And bartied = True) Then

@@ -20,7 +20,7 @@ Public Class Combination8
     ''' "T" at an index ties that note to the next note. At index 5 the tie runs into the next
     ''' group.
     ''' </summary>
-    Default Property Ties(ByVal index) As String
+    Default Overloads Property Ties(ByVal index) As String
         Get
             Return ti(index)
         End Get

@@ -187,4 +187,35 @@ Partial Public Class ETMovement
         InitializeComponent()
     End Sub
 
+    Private Sub ETMovement_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Me.Icon = My.Resources.GFW
+        HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
+    End Sub
+
+    ''' <summary>
+    ''' The side frames keep 4.86% of the form width, as on the other trainers.
+    ''' </summary>
+    Private Sub ETMovement_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        PictureBox4.Width = Int(0.0486 * Me.Width)
+        PictureBox8.Width = PictureBox4.Width
+    End Sub
+
+    ''' <summary>
+    ''' Leaving or closing the trainer stops its timers and the example player, so nothing keeps
+    ''' playing behind it.
+    ''' </summary>
+    Private Sub ETMovement_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing, Me.Leave
+        Timer1.Enabled = False
+        Timer2.Enabled = False
+        Timer3.Enabled = False
+        wmp.Ctlcontrols.stop()
+    End Sub
+
+    Private Sub ETMovement_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Silences every MIDI note on channels 0 and 1 in case a question was still sounding.
+        For x = 0 To 127
+            Midi.Note_Off(0, x)
+            Midi.Note_Off(1, x)
+        Next
+    End Sub
 End Class

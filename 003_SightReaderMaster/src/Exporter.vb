@@ -48,7 +48,7 @@ Public Class Exporter
             ' DeleteFile throws if the file is absent, so each of these three must be in data.
             My.Computer.FileSystem.DeleteFile(d & "Guitar Virtuosity for the Everyday Man.pdf")
             My.Computer.FileSystem.DeleteFile(d & "Vistahelp.pdf")
-            My.Computer.FileSystem.DeleteFile(d & "popup.SWC")
+            My.Computer.FileSystem.DeleteFile(d & "popup.swc")
 
 
             ' DeleteDirectory throws if the folder is missing, so necks, midiclips, Wave folders

@@ -429,25 +429,25 @@ Partial Public Class Invertor
     Private Sub Invertor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim cc As Windows.Forms.Keys
         cc = e.KeyCode
-        If cc = Keys.Oemcomma Then
+        If cc = Windows.Forms.Keys.Oemcomma Then
             Shift_Down()
             Exit Sub
         End If
-        If cc = Keys.OemPeriod Then
+        If cc = Windows.Forms.Keys.OemPeriod Then
             Shift_Up()
             Exit Sub
         End If
-        If cc = Keys.Add Then
+        If cc = Windows.Forms.Keys.Add Then
             Shift_Up()
             Exit Sub
         End If
-        If cc = Keys.Subtract Then
+        If cc = Windows.Forms.Keys.Subtract Then
             Shift_Down()
             Exit Sub
         End If
     End Sub
 
-    Private Sub ScaleListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ScaleListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleListBox.SelectedIndexChanged
         Dim d As Integer = 1
         Dim p As Integer = 2
         ' Clears the marker state and images on all 138 controls before the new scale is drawn.
@@ -524,7 +524,7 @@ Partial Public Class Invertor
     ''' <summary>
     ''' Only the key tones are redrawn here; the selected scale is not reapplied.
     ''' </summary>
-    Private Sub Keylist_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Keylist_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keylist.SelectedIndexChanged
         Clean_Board()
         rootnote_change()
 
@@ -765,77 +765,77 @@ Partial Public Class Invertor
     ''' Each handler passes its own control name. That name must match the FA(i, 0) entry for the
     ''' control, or add_marker changes nothing.
     ''' </summary>
-    Private Sub Ab6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Ab6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Ab6.Click
         clicko = "Ab6"
         add_marker()
     End Sub
 
-    Private Sub E6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub E6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles E6.Click
         clicko = "E6"
         add_marker()
     End Sub
 
-    Private Sub Gb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Gb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gb6.Click
         clicko = "Gb6"
         add_marker()
     End Sub
 
-    Private Sub F6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub F6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F6.Click
         clicko = "F6"
         add_marker()
     End Sub
 
-    Private Sub G6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub G6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles G6.Click
         clicko = "G6"
         add_marker()
     End Sub
 
-    Private Sub A6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub A6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles A6.Click
         clicko = "A6"
         add_marker()
     End Sub
 
-    Private Sub Bb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Bb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bb6.Click
         clicko = "Bb6"
         add_marker()
     End Sub
 
-    Private Sub B6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B6.Click
         clicko = "B6"
         add_marker()
     End Sub
 
-    Private Sub C6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub C6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles C6.Click
         clicko = "C6"
         add_marker()
     End Sub
 
-    Private Sub Db6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Db6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Db6.Click
         clicko = "Db6"
         add_marker()
     End Sub
 
-    Private Sub D6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub D6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D6.Click
         clicko = "D6"
         add_marker()
     End Sub
 
-    Private Sub Eb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Eb6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Eb6.Click
         clicko = "Eb6"
         add_marker()
     End Sub
 
-    Private Sub E61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub E61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles E61.Click
         clicko = "E61"
         add_marker()
     End Sub
 
-    Private Sub F61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub F61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles F61.Click
         clicko = "F61"
         add_marker()
     End Sub
 
-    Private Sub Gb61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Gb61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Gb61.Click
         clicko = "Gb61"
         add_marker()
     End Sub

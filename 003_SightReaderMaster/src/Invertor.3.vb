@@ -18,7 +18,7 @@ Partial Public Class Invertor
     ''' Each fret handler stores the name of its own control in clicko and then calls add_marker.
     ''' add_marker takes no argument, so clicko must be set first and must match the control's name.
     ''' </summary>
-    Private Sub G61_Click(sender As Object, e As EventArgs)
+    Private Sub G61_Click(sender As Object, e As EventArgs) Handles G61.Click
         clicko = "G61"
         add_marker()
     End Sub
@@ -53,83 +53,83 @@ Partial Public Class Invertor
         add_marker()
     End Sub
 
-    Private Sub B5_Click(sender As Object, e As EventArgs)
+    Private Sub B5_Click(sender As Object, e As EventArgs) Handles B5.Click
         clicko = "B5"
         add_marker()
     End Sub
 
-    Private Sub C5_Click(sender As Object, e As EventArgs)
+    Private Sub C5_Click(sender As Object, e As EventArgs) Handles C5.Click
         clicko = "C5"
         add_marker()
     End Sub
 
-    Private Sub Db5_Click(sender As Object, e As EventArgs)
+    Private Sub Db5_Click(sender As Object, e As EventArgs) Handles Db5.Click
         clicko = "Db5"
         add_marker()
     End Sub
 
-    Private Sub D5_Click(sender As Object, e As EventArgs)
+    Private Sub D5_Click(sender As Object, e As EventArgs) Handles D5.Click
         clicko = "D5"
         add_marker()
     End Sub
 
-    Private Sub Eb5_Click(sender As Object, e As EventArgs)
+    Private Sub Eb5_Click(sender As Object, e As EventArgs) Handles Eb5.Click
         clicko = "Eb5"
         add_marker()
     End Sub
 
-    Private Sub E5_Click(sender As Object, e As EventArgs)
+    Private Sub E5_Click(sender As Object, e As EventArgs) Handles E5.Click
         clicko = "E5"
         add_marker()
     End Sub
 
-    Private Sub F5_Click(sender As Object, e As EventArgs)
+    Private Sub F5_Click(sender As Object, e As EventArgs) Handles F5.Click
         clicko = "F5"
         add_marker()
     End Sub
 
-    Private Sub Gb5_Click(sender As Object, e As EventArgs)
+    Private Sub Gb5_Click(sender As Object, e As EventArgs) Handles Gb5.Click
         clicko = "Gb5"
         add_marker()
     End Sub
 
-    Private Sub G5_Click(sender As Object, e As EventArgs)
+    Private Sub G5_Click(sender As Object, e As EventArgs) Handles G5.Click
         clicko = "G5"
         add_marker()
     End Sub
 
-    Private Sub Ab5_Click(sender As Object, e As EventArgs)
+    Private Sub Ab5_Click(sender As Object, e As EventArgs) Handles Ab5.Click
         clicko = "Ab5"
         add_marker()
     End Sub
 
-    Private Sub A5_Click(sender As Object, e As EventArgs)
+    Private Sub A5_Click(sender As Object, e As EventArgs) Handles A5.Click
         clicko = "A5"
         add_marker()
     End Sub
 
-    Private Sub Bb5_Click(sender As Object, e As EventArgs)
+    Private Sub Bb5_Click(sender As Object, e As EventArgs) Handles Bb5.Click
         clicko = "Bb5"
         add_marker()
     End Sub
 
 
-    Private Sub B51_Click(sender As Object, e As EventArgs)
+    Private Sub B51_Click(sender As Object, e As EventArgs) Handles B51.Click
         clicko = "B51"
         add_marker()
     End Sub
 
-    Private Sub C51_Click(sender As Object, e As EventArgs)
+    Private Sub C51_Click(sender As Object, e As EventArgs) Handles C51.Click
         clicko = "C51"
         add_marker()
     End Sub
 
-    Private Sub Db51_Click(sender As Object, e As EventArgs)
+    Private Sub Db51_Click(sender As Object, e As EventArgs) Handles Db51.Click
         clicko = "Db51"
         add_marker()
     End Sub
 
-    Private Sub D51_Click(sender As Object, e As EventArgs)
+    Private Sub D51_Click(sender As Object, e As EventArgs) Handles D51.Click
         clicko = "D51"
         add_marker()
     End Sub
@@ -154,17 +154,17 @@ Partial Public Class Invertor
         add_marker()
     End Sub
 
-    Private Sub G51_Click(sender As Object, e As EventArgs)
+    Private Sub G51_Click(sender As Object, e As EventArgs) Handles G51.Click
         clicko = "G51"
         add_marker()
     End Sub
 
-    Private Sub Ab51_Click(sender As Object, e As EventArgs)
+    Private Sub Ab51_Click(sender As Object, e As EventArgs) Handles Ab51.Click
         clicko = "Ab51"
         add_marker()
     End Sub
 
-    Private Sub A51_Click(sender As Object, e As EventArgs)
+    Private Sub A51_Click(sender As Object, e As EventArgs) Handles A51.Click
         clicko = "A51"
         add_marker()
     End Sub
@@ -172,139 +172,139 @@ Partial Public Class Invertor
 
     ' OCTAVE 4
 
-    Private Sub G4_Click(sender As Object, e As EventArgs)
+    Private Sub G4_Click(sender As Object, e As EventArgs) Handles G4.Click
         clicko = "G4"
         add_marker()
     End Sub
 
-    Private Sub Ab4_Click(sender As Object, e As EventArgs)
+    Private Sub Ab4_Click(sender As Object, e As EventArgs) Handles Ab4.Click
         clicko = "Ab4"
         add_marker()
     End Sub
 
-    Private Sub A4_Click(sender As Object, e As EventArgs)
+    Private Sub A4_Click(sender As Object, e As EventArgs) Handles A4.Click
         clicko = "A4"
         add_marker()
     End Sub
 
-    Private Sub Bb4_Click(sender As Object, e As EventArgs)
+    Private Sub Bb4_Click(sender As Object, e As EventArgs) Handles Bb4.Click
         clicko = "Bb4"
         add_marker()
     End Sub
 
-    Private Sub B4_Click(sender As Object, e As EventArgs)
+    Private Sub B4_Click(sender As Object, e As EventArgs) Handles B4.Click
         clicko = "B4"
         add_marker()
     End Sub
 
-    Private Sub C4_Click(sender As Object, e As EventArgs)
+    Private Sub C4_Click(sender As Object, e As EventArgs) Handles C4.Click
         clicko = "C4"
         add_marker()
     End Sub
 
-    Private Sub Db4_Click(sender As Object, e As EventArgs)
+    Private Sub Db4_Click(sender As Object, e As EventArgs) Handles Db4.Click
         clicko = "Db4"
         add_marker()
     End Sub
 
-    Private Sub D4_Click(sender As Object, e As EventArgs)
+    Private Sub D4_Click(sender As Object, e As EventArgs) Handles D4.Click
         clicko = "D4"
         add_marker()
     End Sub
 
-    Private Sub Eb4_Click(sender As Object, e As EventArgs)
+    Private Sub Eb4_Click(sender As Object, e As EventArgs) Handles Eb4.Click
         clicko = "Eb4"
         add_marker()
     End Sub
 
-    Private Sub E4_Click(sender As Object, e As EventArgs)
+    Private Sub E4_Click(sender As Object, e As EventArgs) Handles E4.Click
         clicko = "E4"
         add_marker()
     End Sub
 
-    Private Sub F4_Click(sender As Object, e As EventArgs)
+    Private Sub F4_Click(sender As Object, e As EventArgs) Handles F4.Click
         clicko = "F4"
         add_marker()
     End Sub
 
-    Private Sub Gb4_Click(sender As Object, e As EventArgs)
+    Private Sub Gb4_Click(sender As Object, e As EventArgs) Handles Gb4.Click
         clicko = "Gb4"
         add_marker()
     End Sub
 
 
-    Private Sub G41_Click(sender As Object, e As EventArgs)
+    Private Sub G41_Click(sender As Object, e As EventArgs) Handles G41.Click
         clicko = "G41"
         add_marker()
     End Sub
 
-    Private Sub Ab41_Click(sender As Object, e As EventArgs)
+    Private Sub Ab41_Click(sender As Object, e As EventArgs) Handles Ab41.Click
         clicko = "Ab41"
         add_marker()
     End Sub
 
-    Private Sub A41_Click(sender As Object, e As EventArgs)
+    Private Sub A41_Click(sender As Object, e As EventArgs) Handles A41.Click
         clicko = "A41"
         add_marker()
     End Sub
 
-    Private Sub Bb41_Click(sender As Object, e As EventArgs)
+    Private Sub Bb41_Click(sender As Object, e As EventArgs) Handles Bb41.Click
         clicko = "Bb41"
         add_marker()
     End Sub
 
-    Private Sub B41_Click(sender As Object, e As EventArgs)
+    Private Sub B41_Click(sender As Object, e As EventArgs) Handles B41.Click
         clicko = "B41"
         add_marker()
     End Sub
 
-    Private Sub C41_Click(sender As Object, e As EventArgs)
+    Private Sub C41_Click(sender As Object, e As EventArgs) Handles C41.Click
         clicko = "C41"
         add_marker()
     End Sub
 
-    Private Sub Db41_Click(sender As Object, e As EventArgs)
+    Private Sub Db41_Click(sender As Object, e As EventArgs) Handles Db41.Click
         clicko = "Db41"
         add_marker()
     End Sub
 
-    Private Sub D41_Click(sender As Object, e As EventArgs)
+    Private Sub D41_Click(sender As Object, e As EventArgs) Handles D41.Click
         clicko = "D41"
         add_marker()
     End Sub
 
-    Private Sub Eb41_Click(sender As Object, e As EventArgs)
+    Private Sub Eb41_Click(sender As Object, e As EventArgs) Handles Eb41.Click
         clicko = "Eb41"
         add_marker()
     End Sub
 
-    Private Sub E41_Click(sender As Object, e As EventArgs)
+    Private Sub E41_Click(sender As Object, e As EventArgs) Handles E41.Click
         clicko = "E41"
         add_marker()
     End Sub
 
-    Private Sub F41_Click(sender As Object, e As EventArgs)
+    Private Sub F41_Click(sender As Object, e As EventArgs) Handles F41.Click
         clicko = "F41"
         add_marker()
     End Sub
 
-    Private Sub D3_Click(sender As Object, e As EventArgs)
+    Private Sub D3_Click(sender As Object, e As EventArgs) Handles D3.Click
         clicko = "D3"
         add_marker()
     End Sub
 
 
-    Private Sub Eb3_Click(sender As Object, e As EventArgs)
+    Private Sub Eb3_Click(sender As Object, e As EventArgs) Handles Eb3.Click
         clicko = "Eb3"
         add_marker()
     End Sub
 
-    Private Sub E3_Click(sender As Object, e As EventArgs)
+    Private Sub E3_Click(sender As Object, e As EventArgs) Handles E3.Click
         clicko = "E3"
         add_marker()
     End Sub
 
-    Private Sub F3_Click(sender As Object, e As EventArgs)
+    Private Sub F3_Click(sender As Object, e As EventArgs) Handles F3.Click
         clicko = "F3"
         add_marker()
     End Sub
@@ -369,32 +369,32 @@ Partial Public Class Invertor
         add_marker()
     End Sub
 
-    Private Sub Gb31_Click(sender As Object, e As EventArgs)
+    Private Sub Gb31_Click(sender As Object, e As EventArgs) Handles Gb31.Click
         clicko = "Gb31"
         add_marker()
     End Sub
 
-    Private Sub G31_Click(sender As Object, e As EventArgs)
+    Private Sub G31_Click(sender As Object, e As EventArgs) Handles G31.Click
         clicko = "G31"
         add_marker()
     End Sub
 
-    Private Sub Ab31_Click(sender As Object, e As EventArgs)
+    Private Sub Ab31_Click(sender As Object, e As EventArgs) Handles Ab31.Click
         clicko = "Ab31"
         add_marker()
     End Sub
 
-    Private Sub A31_Click(sender As Object, e As EventArgs)
+    Private Sub A31_Click(sender As Object, e As EventArgs) Handles A31.Click
         clicko = "A31"
         add_marker()
     End Sub
 
-    Private Sub Bb31_Click(sender As Object, e As EventArgs)
+    Private Sub Bb31_Click(sender As Object, e As EventArgs) Handles Bb31.Click
         clicko = "Bb31"
         add_marker()
     End Sub
 
-    Private Sub B31_Click(sender As Object, e As EventArgs)
+    Private Sub B31_Click(sender As Object, e As EventArgs) Handles B31.Click
         clicko = "B31"
         add_marker()
     End Sub
@@ -475,47 +475,47 @@ Partial Public Class Invertor
         add_marker()
     End Sub
 
-    Private Sub B21_Click(sender As Object, e As EventArgs)
+    Private Sub B21_Click(sender As Object, e As EventArgs) Handles B21.Click
         clicko = "B21"
         add_marker()
     End Sub
 
-    Private Sub C21_Click(sender As Object, e As EventArgs)
+    Private Sub C21_Click(sender As Object, e As EventArgs) Handles C21.Click
         clicko = "C21"
         add_marker()
     End Sub
 
-    Private Sub Db21_Click(sender As Object, e As EventArgs)
+    Private Sub Db21_Click(sender As Object, e As EventArgs) Handles Db21.Click
         clicko = "Db21"
         add_marker()
     End Sub
 
-    Private Sub D21_Click(sender As Object, e As EventArgs)
+    Private Sub D21_Click(sender As Object, e As EventArgs) Handles D21.Click
         clicko = "D21"
         add_marker()
     End Sub
 
-    Private Sub Eb21_Click(sender As Object, e As EventArgs)
+    Private Sub Eb21_Click(sender As Object, e As EventArgs) Handles Eb21.Click
         clicko = "Eb21"
         add_marker()
     End Sub
 
-    Private Sub E21_Click(sender As Object, e As EventArgs)
+    Private Sub E21_Click(sender As Object, e As EventArgs) Handles E21.Click
         clicko = "E21"
         add_marker()
     End Sub
 
-    Private Sub F21_Click(sender As Object, e As EventArgs)
+    Private Sub F21_Click(sender As Object, e As EventArgs) Handles F21.Click
         clicko = "F21"
         add_marker()
     End Sub
 
-    Private Sub Gb21_Click(sender As Object, e As EventArgs)
+    Private Sub Gb21_Click(sender As Object, e As EventArgs) Handles Gb21.Click
         clicko = "Gb21"
         add_marker()
     End Sub
 
-    Private Sub G21_Click(sender As Object, e As EventArgs)
+    Private Sub G21_Click(sender As Object, e As EventArgs) Handles G21.Click
         clicko = "G21"
         add_marker()
     End Sub
@@ -603,37 +603,37 @@ Partial Public Class Invertor
         add_marker()
     End Sub
 
-    Private Sub Ab11_Click(sender As Object, e As EventArgs)
+    Private Sub Ab11_Click(sender As Object, e As EventArgs) Handles Ab11.Click
         clicko = "Ab11"
         add_marker()
     End Sub
 
-    Private Sub A11_Click(sender As Object, e As EventArgs)
+    Private Sub A11_Click(sender As Object, e As EventArgs) Handles A11.Click
         clicko = "A11"
         add_marker()
     End Sub
 
-    Private Sub Bb11_Click(sender As Object, e As EventArgs)
+    Private Sub Bb11_Click(sender As Object, e As EventArgs) Handles Bb11.Click
         clicko = "Bb11"
         add_marker()
     End Sub
 
-    Private Sub B11_Click(sender As Object, e As EventArgs)
+    Private Sub B11_Click(sender As Object, e As EventArgs) Handles B11.Click
         clicko = "B11"
         add_marker()
     End Sub
 
-    Private Sub C11_Click(sender As Object, e As EventArgs)
+    Private Sub C11_Click(sender As Object, e As EventArgs) Handles C11.Click
         clicko = "C11"
         add_marker()
     End Sub
 
-    Private Sub Db11_Click(sender As Object, e As EventArgs)
+    Private Sub Db11_Click(sender As Object, e As EventArgs) Handles Db11.Click
         clicko = "Db11"
         add_marker()
     End Sub
 
-    Private Sub D11_Click(sender As Object, e As EventArgs)
+    Private Sub D11_Click(sender As Object, e As EventArgs) Handles D11.Click
         clicko = "D11"
         add_marker()
     End Sub
@@ -647,7 +647,7 @@ Partial Public Class Invertor
 #End Region
 
 #Region "INVERSIONS"
-    Private Sub Inv_down_Click(sender As Object, e As EventArgs)
+    Private Sub Inv_down_Click(sender As Object, e As EventArgs) Handles Inv_down.Click
         Shift_Down()
 
     End Sub
@@ -656,7 +656,7 @@ Partial Public Class Invertor
     ''' Moves every marked note to the next available fret up the neck, or does nothing if any
     ''' string's top candidate is already marked.
     ''' </summary>
-    Private Sub Inv_up_Click(sender As Object, e As EventArgs)
+    Private Sub Inv_up_Click(sender As Object, e As EventArgs) Handles Inv_up.Click
         Shift_Up()
     End Sub
 
@@ -963,7 +963,7 @@ Partial Public Class Invertor
         ' Once every string has moved, copy each control's note text back into index 1. Then
         ' mirror index 2 into FA(x, 1) using the same flat index: state 1 gives 0 and state 2
         ' gives 1. Only frets 0 to 22 are synced.
-        For A = 0 To 22 Step 1
+        For A As Integer = 0 To 22 Step 1
 
             ' Controls with empty text are skipped, so their name and FA entry keep their old
             ' values. A state other than 1 or 2 also leaves FA unchanged.

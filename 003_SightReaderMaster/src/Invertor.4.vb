@@ -248,14 +248,14 @@ Partial Public Class Invertor
 
     End Sub
 
-    Private Sub CircleCheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CircleCheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CircleCheckBox1.CheckedChanged
     End Sub
 
     ''' <summary>
     ''' Clears the board, the Vfretboard1 flags and every image, then sets the root and loads the
     ''' selected chord. loadchord cleans the board a second time.
     ''' </summary>
-    Private Sub Chordslistbox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chordslistbox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chordslistbox.SelectedIndexChanged
         Dim count As Integer
         Dim keycount As Integer
 

@@ -6,7 +6,7 @@ Partial Public Class Invertor
     ''' The sound items act as a group. Checking one clears the others and sends a program change.
     ''' Clicking the item that is already checked only unchecks it and sends nothing.
     ''' </summary>
-    Private Sub PianoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PianoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PianoToolStripMenuItem.Click
         If Not PianoToolStripMenuItem.Checked Then
             PianoToolStripMenuItem.Checked = True
             KeyboardToolStripMenuItem.Checked = False
@@ -20,7 +20,7 @@ Partial Public Class Invertor
             PianoToolStripMenuItem.Checked = False
         End If
     End Sub
-    Private Sub GuitarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GuitarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GuitarToolStripMenuItem.Click
         If Not GuitarToolStripMenuItem.Checked Then
             GuitarToolStripMenuItem.Checked = True
             PianoToolStripMenuItem.Checked = False
@@ -33,7 +33,7 @@ Partial Public Class Invertor
             GuitarToolStripMenuItem.Checked = False
         End If
     End Sub
-    Private Sub KeyboardToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub KeyboardToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KeyboardToolStripMenuItem.Click
         If Not KeyboardToolStripMenuItem.Checked Then
             KeyboardToolStripMenuItem.Checked = True
             PianoToolStripMenuItem.Checked = False
@@ -47,13 +47,13 @@ Partial Public Class Invertor
             KeyboardToolStripMenuItem.Checked = False
         End If
     End Sub
-    Private Sub OpenMetronomeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenMetronomeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenMetronomeToolStripMenuItem.Click
         Metronome.Show()
     End Sub
     Private Sub PrintItToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim ppPreview As New PrintPreviewDialog
     End Sub
-    Private Sub Camerabttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Camerabttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Camerabttn.Click
         ' The counter is raised before storing, so each capture lands in the next slot. WS and
         ' WSdim must be sized for every capture made.
         worksheetnu = worksheetnu + 1
@@ -81,16 +81,16 @@ Partial Public Class Invertor
             End If
         Next
     End Sub
-    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
 
     End Sub
-    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox6.Click
         PictureBox7.BackgroundImage = My.Resources.offswtch
         PictureBox6.BackgroundImage = My.Resources.toggledown
         Timer2.Interval = 1000
         Timer2.Enabled = True
     End Sub
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         ' The timer is disabled first so the form hides once, one second after the switch is
         ' clicked.
         Timer2.Enabled = False
@@ -99,10 +99,10 @@ Partial Public Class Invertor
         PictureBox7.BackgroundImage = My.Resources.onswitch
         PictureBox6.BackgroundImage = My.Resources.toggleup
     End Sub
-    Private Sub OpenHelpForTheInvertorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenHelpForTheInvertorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenHelpForTheInvertorToolStripMenuItem.Click
         System.Diagnostics.Process.Start(Fappdata + "\data\Helpfiles\The Invertor.pdf")
     End Sub
-    Private Sub captureButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub captureButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles captureButton.Click
         If captureButton.Text = "Capture On" Then
             captureButton.Text = "Capture Off"
         Else
@@ -111,7 +111,7 @@ Partial Public Class Invertor
 
     End Sub
 
-    Private Sub Fretboard_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Fretboard_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fretboard.MouseUp
         '-- End rubberband drawing
         SizeRubberBand = False
 
@@ -159,7 +159,7 @@ Partial Public Class Invertor
         End If
     End Sub
 
-    Private Sub Fretboard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Fretboard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Fretboard.Paint
         If captureButton.Text = "Capture On" And SizeRubberBand = True Then
             Dim pe As New Pen(Color.Red, 2)
             pe.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
@@ -168,5 +168,51 @@ Partial Public Class Invertor
             e.Graphics.DrawLines(pe, strtpnt)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Sets up the board: the control arrays, the fret names from the designer labels (the notes
+    ''' rootnote_change spells by key), the marker names add_marker matches, and the key and scale
+    ''' lists. Setting Keylist draws the key of C.
+    ''' </summary>
+    Private Sub Invertor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Icon = My.Resources.GFW
+        HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
+        notecircle = My.Resources.note_circle
+        circleroot = My.Resources.circleroot
+        circleselect = My.Resources.circle
+        SetControlArray()
+        For x = 0 To 137
+            addscalefretboardnotes(x) = fretArray(x).Text
+            FA(x, 0) = fretArray(x).Name
+            FA(x, 1) = "0"
+            AddHandler fretArray(x).MouseHover, AddressOf ToolTiper
+        Next
+        populate_scalelist()
+        For x = 1 To 20
+            Keylist.Items.Add(keynames(x))
+        Next
+        Keylist.Text = "C"
+    End Sub
+
+    Private Sub Invertor_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+        PictureBox4.Width = Int(0.0486 * Me.Width)
+        PictureBox8.Width = PictureBox4.Width
+    End Sub
+
+    ''' <summary>
+    ''' Pressing starts the capture frame that Fretboard_Paint draws and Fretboard_MouseUp saves.
+    ''' </summary>
+    Private Sub Fretboard_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fretboard.MouseDown
+        SizeRubberBand = True
+        StartPoint = e.Location
+        EndPoint = e.Location
+    End Sub
+
+    Private Sub Fretboard_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Fretboard.MouseMove
+        If SizeRubberBand = True Then
+            EndPoint = e.Location
+            Fretboard.Refresh()
+        End If
     End Sub
 End Class

@@ -11,6 +11,16 @@ Partial Public Class Mainpage
         AddHandler Me.Load, AddressOf Mainpage_Load
     End Sub
 
+    Private Sub Mainpage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        populate_scalelist() 'loads the key, scale and chord tables that the tools list
+        InitOutPortsList()
+        'Disable the screen saver while the program runs, Mainpage_FormClosed re-activates it
+        Dim RegEditKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
+        RegEditKey.SetValue("ScreenSaveActive", "0")
+        RegEditKey.Close()
+        Timer1.Enabled = True
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Speedo.Show()
     End Sub

@@ -39,13 +39,29 @@ Public Class Note
     ''' <summary>
     ''' Default property, so an instance can be indexed directly with two indices.
     ''' </summary>
-    Default Public Property VABC(ByVal index, ByVal index1) As String
+    Default Public Property VAB(ByVal index, ByVal index1) As String
         Get
             Return vab1(index, index1)
         End Get
         Set(ByVal Value As String)
             vab1(index, index1) = Value
         End Set
+    End Property
+
+    ''' <summary>
+    ''' The two-index forms of Ties and accidental, which the group classes overload with their
+    ''' one-index forms, read the same chord note values.
+    ''' </summary>
+    Public Overloads ReadOnly Property Ties(ByVal index, ByVal index1) As String
+        Get
+            Return vab1(index, index1)
+        End Get
+    End Property
+
+    Public Overloads ReadOnly Property accidental(ByVal index, ByVal index1) As String
+        Get
+            Return vab1(index, index1)
+        End Get
     End Property
 
     Public Property chordactive(ByVal index) As Boolean
@@ -316,7 +332,7 @@ Public Class singlewholenote
 
                 ' A whole note passes Up unchanged, whereas the minim passes its opposite.
                 chordy.up = Up
-                chordy.vab(1) = VABC(1, 1) : chordy.vab(2) = VABC(1, 2) : chordy.vab(3) = VABC(1, 3) : chordy.vab(4) = VABC(1, 4) : chordy.vab(5) = VABC(1, 5) : chordy.vab(6) = VABC(1, 6)
+                chordy.vab(1) = VAB(1, 1) : chordy.vab(2) = VAB(1, 2) : chordy.vab(3) = VAB(1, 3) : chordy.vab(4) = VAB(1, 4) : chordy.vab(5) = VAB(1, 5) : chordy.vab(6) = VAB(1, 6)
                 chordy.chordxpos1 = xposition
                 chordy.notetype = "W"
                 chordy.vclnumber = chordvcl(1)
@@ -510,7 +526,7 @@ Public Class singleminim
                     End If
                     chordy.dotyes1 = dotyes
                     chordy.chordxpos1 = xposition
-                    chordy.vab(1) = VABC(1, 1) : chordy.vab(2) = VABC(1, 2) : chordy.vab(3) = VABC(1, 3) : chordy.vab(4) = VABC(1, 4) : chordy.vab(5) = VABC(1, 5) : chordy.vab(6) = VABC(1, 6)
+                    chordy.vab(1) = VAB(1, 1) : chordy.vab(2) = VAB(1, 2) : chordy.vab(3) = VAB(1, 3) : chordy.vab(4) = VAB(1, 4) : chordy.vab(5) = VAB(1, 5) : chordy.vab(6) = VAB(1, 6)
                     chordy.notetype = "V"
                     chordy.vclnumber = chordvcl(1)
                     chordy.CHbartotied = bartotied

@@ -462,23 +462,23 @@ Partial Public Class QuickChords
         If (SameNote(a, "B") = "Y") Then c = 8
 
         ' Each diagram loads the neckboard image named by neckplan(c, n) from data\necks under
-        ' Fappdata. Image.FromFile keeps the file open while the image is in use.
-        PictureBox1.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 1)) & ".jpg")
-        PictureBox2.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 2)) & ".jpg")
-        PictureBox3.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 3)) & ".jpg")
-        PictureBox4.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 4)) & ".jpg")
-        PictureBox5.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 5)) & ".jpg")
-        PictureBox6.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 6)) & ".jpg")
-        PictureBox7.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 7)) & ".jpg")
-        PictureBox8.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 8)) & ".jpg")
-        PictureBox9.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 9)) & ".jpg")
+        ' Fappdata. Image.FromStream keeps the file open while the image is in use.
+        PictureBox1.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 1)) & ".jpg"))
+        PictureBox2.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 2)) & ".jpg"))
+        PictureBox3.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 3)) & ".jpg"))
+        PictureBox4.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 4)) & ".jpg"))
+        PictureBox5.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 5)) & ".jpg"))
+        PictureBox6.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 6)) & ".jpg"))
+        PictureBox7.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 7)) & ".jpg"))
+        PictureBox8.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 8)) & ".jpg"))
+        PictureBox9.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 9)) & ".jpg"))
 
-        PictureBox10.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 10)) & ".jpg")
-        PictureBox11.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 11)) & ".jpg")
-        PictureBox12.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 12)) & ".jpg")
-        PictureBox13.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 13)) & ".jpg")
-        PictureBox14.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 14)) & ".jpg")
-        PictureBox15.Image = System.Drawing.Image.FromFile(Fappdata & "\data\necks\" & neckboard(neckplan(c, 15)) & ".jpg")
+        PictureBox10.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 10)) & ".jpg"))
+        PictureBox11.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 11)) & ".jpg"))
+        PictureBox12.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 12)) & ".jpg"))
+        PictureBox13.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 13)) & ".jpg"))
+        PictureBox14.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 14)) & ".jpg"))
+        PictureBox15.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(Fappdata & "\data\necks\" & neckboard(neckplan(c, 15)) & ".jpg"))
 
         ' The fret numbers for the key are shown in the label that pairs with each diagram.
         For b = 1 To 15

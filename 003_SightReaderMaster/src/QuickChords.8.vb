@@ -156,6 +156,28 @@ Partial Public Class QuickChords
         neckwindow.Show()
     End Sub
     ''' <summary>
+    ''' The window ChPlBox_Click fills with the chords that share the selected chord's notes.
+    ''' </summary>
+    Class CHpluralsForm
+        Inherits Form
+        Friend ListBox1 As New ListBox With {.Dock = DockStyle.Fill}
+        Sub New()
+            Text = "Chords with the same notes"
+            Controls.Add(ListBox1)
+        End Sub
+    End Class
+    Dim chpl As CHpluralsForm
+    ''' <summary>
+    ''' Closing the window disposes it, so the next use makes a new one.
+    ''' </summary>
+    ReadOnly Property CHplurals() As CHpluralsForm
+        Get
+            If chpl Is Nothing OrElse chpl.IsDisposed Then chpl = New CHpluralsForm
+            Return chpl
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Lists in CHplurals every key and chord that shares the selected chord's notes, plus slash
     ''' names for chords one note short.
     ''' </summary>

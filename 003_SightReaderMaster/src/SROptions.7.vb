@@ -574,5 +574,150 @@ Partial Public Class SROptions
         TabControl1.SelectedIndex = 1
     End Sub
 
+    ''' <summary>
+    ''' Takes the fret names from the fret labels, joins the labels to noteclicker and ToolTiper, fills
+    ''' the scale, grouping and preset lists and shows the key that SRWindow is in with its Major scale.
+    ''' </summary>
+    Private Sub SROptions_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+        SetControlArray()
+        For n As Integer = 0 To 95
+            addscalefretboardnotes(n) = fretarray(n).Text
+            AddHandler fretarray(n).Click, AddressOf noteclicker
+            AddHandler fretarray(n).MouseHover, AddressOf ToolTiper
+        Next
+        populate_scalelist()
+        For n As Integer = 1 To 200
+            If scales(n, 0) <> "" Then ScaleListBox.Items.Add(scales(n, 0))
+        Next
+        populate_savedgroup()
+        load_settings()
+        Keyshow.Text = SRWindow.keybox.Text
+        ScaleListBox.Text = "Major"
+    End Sub
+
+    ''' <summary>
+    ''' The instrument items: Normal Register is the guitar, the Bass items name the bass that
+    ''' fretboardposition reads, e.g. "4 String" gives "4 String Bass".
+    ''' </summary>
+    Private Sub ToolStripMenuItem2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem2.Click, ToolStripMenuItem5.Click, ToolStripMenuItem6.Click, ToolStripMenuItem7.Click
+        ToolStripMenuItem2.Checked = sender Is ToolStripMenuItem2
+        ToolStripMenuItem5.Checked = sender Is ToolStripMenuItem5
+        ToolStripMenuItem6.Checked = sender Is ToolStripMenuItem6
+        ToolStripMenuItem7.Checked = sender Is ToolStripMenuItem7
+        Bassguitar.Checked = Not ToolStripMenuItem2.Checked
+        instrumentname = "Guitar"
+        If Bassguitar.Checked Then instrumentname = sender.Text & " Bass"
+        fretboardclick = False
+        loadscale()
+        fretboardposition()
+    End Sub
+
+    ''' <summary>
+    ''' Recalls the preset named in CBSettings, reading the fields in the order btnSaveSetup wrote them.
+    ''' A text that is not in the list, such as the "Preset Settings" that load_settings sets while it
+    ''' still holds the file, changes nothing.
+    ''' </summary>
+    Private Sub CBSettings_TextChanged(sender As Object, e As System.EventArgs) Handles CBSettings.TextChanged
+        Dim c As String = ""
+        Dim fn As Integer = FreeFile()
+        Dim f(3335) As String
+        If Not CBSettings.Items.Contains(CBSettings.Text) Then Exit Sub
+        settingsrecall = False
+        FileOpen(fn, Fappdata & "\data\settings.swc", OpenMode.Input)
+        While Not EOF(fn) And Not settingsrecall
+            Input(fn, c)
+            For x = 1 To 3335
+                Input(fn, f(x))
+            Next
+            settingsrecall = (c = CBSettings.Text)
+        End While
+        FileClose(fn)
+        If Not settingsrecall Then Exit Sub
+        instrumentname = f(1)
+        Bassguitar.Checked = (f(1) <> "Guitar")
+        ToolStripMenuItem2.Checked = Not Bassguitar.Checked
+        ToolStripMenuItem5.Checked = (f(1) = "4 String Bass")
+        ToolStripMenuItem6.Checked = (f(1) = "5 String Bass")
+        ToolStripMenuItem7.Checked = (f(1) = "6 String Bass")
+        EstringCB.Checked = (f(2) = "T")
+        AstringCB.Checked = (f(3) = "T")
+        DstringCB.Checked = (f(4) = "T")
+        GstringCB.Checked = (f(5) = "T")
+        BstringCB.Checked = (f(6) = "T")
+        HEstringCB.Checked = (f(7) = "T")
+        extender = f(11)
+        InterRadio1.Checked = (f(12) = "T")
+        InterRadio2.Checked = Not InterRadio1.Checked
+        IntervalCombo.Text = f(13)
+        AccidentalCB.Checked = (f(14) = "T")
+        SimpleAccRB.Checked = (f(15) = "T")
+        RadioButton2.Checked = Not SimpleAccRB.Checked
+        Acctrackbar.Value = Val(f(16))
+        TiedCB.Checked = (f(17) = "T")
+        TiedTBar.Value = Val(f(18))
+        SlashCB.Checked = (f(19) = "T")
+        Swingbttn.Text = f(20)
+        ChordLibLabel.Text = f(21)
+        ChordenharmonicCB.Checked = (f(22) = "T")
+        ChordTBar.Value = Val(f(23))
+        ChordCB.Checked = (f(24) = "T")
+        For x = 0 To 200
+            For y = 0 To 14
+                PVCL(x, y) = f(25 + x * 15 + y)
+            Next
+        Next
+        peevclist = Val(f(3040))
+        ChordChartCB.Checked = (f(3041) = "T")
+        ChordChartCombo.Text = f(3042)
+        ChordChartTbar.Value = Val(f(3043))
+        ChordChartBttn.Text = f(3044)
+        SRWindow.ChordChartBttn.Text = f(3044)
+        For x = 0 To 100
+            compchordslist(x, 0) = f(3045 + 2 * x)
+            compchordslist(x, 1) = f(3046 + 2 * x)
+        Next
+        cclist = Val(f(3247))
+        For x = 1 To 29
+            SGroup(x).Checked = (f(3247 + x) = "true")
+            RestsComB(x).Text = f(3276 + x)
+            ChanceComB(x).Text = f(3305 + x)
+        Next
+        SRWindow.TempoLabel.Text = f(3335)
+        ' The key, position and scale go last: each rebuilds the fretboard with the strings above.
+        Keyshow.Text = f(8)
+        Fretposition.Text = f(10)
+        ScaleListBox.Text = f(9)
+        fretboardclick = False
+        loadscale()
+        fretboardposition()
+        settingsrecall = False
+    End Sub
+
+    ''' <summary>
+    ''' Rewrites settings.swc without the preset named in CBSettings and reloads the preset list.
+    ''' </summary>
+    Private Sub BTNdeletesetting_Click(sender As System.Object, e As System.EventArgs) Handles BTNdeletesetting.Click
+        Dim c As String = ""
+        Dim keep As New List(Of String)
+        Dim fn As Integer = FreeFile()
+        Dim skip As Boolean
+        FileOpen(fn, Fappdata & "\data\settings.swc", OpenMode.Input)
+        While Not EOF(fn)
+            Input(fn, c)
+            skip = (c = CBSettings.Text)
+            If Not skip Then keep.Add(c)
+            For x = 1 To 3335
+                Input(fn, c)
+                If Not skip Then keep.Add(c)
+            Next
+        End While
+        FileClose(fn)
+        FileOpen(fn, Fappdata & "\data\settings.swc", OpenMode.Output)
+        For Each c In keep
+            Write(fn, c)
+        Next
+        FileClose(fn)
+        load_settings()
+    End Sub
 
 End Class

@@ -36,7 +36,7 @@ Partial Public Class TheoryTesting
 
         ' Input reads one value per control, in the order of GroupBox1.Controls. The file must
         ' list its values in that order and hold at least as many values as there are buttons.
-        FileOpen(1, fappdata & "\DATA\choicenotes.txt", OpenMode.Input)
+        FileOpen(1, fappdata & "\data\choicenotes.txt", OpenMode.Input)
         For Each dude As Control In Me.GroupBox1.Controls
             Input(1, dude.Text)
             ' Handlers are attached only here. The menu handlers reload the texts without
@@ -151,7 +151,7 @@ Partial Public Class TheoryTesting
         DegreesToolStripMenuItem.Checked = False
         ' File number 1 is shared by every loader, so each one must close it before another can
         ' open it.
-        FileOpen(1, fappdata & "\DATA\choicenotes.txt", OpenMode.Input)
+        FileOpen(1, fappdata & "\data\choicenotes.txt", OpenMode.Input)
         For Each dude As Control In Me.GroupBox1.Controls
             Input(1, dude.Text)
         Next
@@ -160,7 +160,7 @@ Partial Public Class TheoryTesting
 
     Private Sub DegreesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DegreesToolStripMenuItem.Click
         NotesToolStripMenuItem.Checked = False
-        FileOpen(1, fappdata & "\DATA\choicedegree.txt", OpenMode.Input)
+        FileOpen(1, fappdata & "\data\choicedegree.txt", OpenMode.Input)
         For Each dude As Control In Me.GroupBox1.Controls
             Input(1, dude.Text)
         Next

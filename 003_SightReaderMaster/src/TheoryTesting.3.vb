@@ -96,7 +96,7 @@ Partial Public Class TheoryTesting
         ' must hold at least that many values, since reading past its end raises an error. File
         ' number 1 is used throughout this form, so each FileOpen(1) needs the previous
         ' FileClose(1) first.
-        FileOpen(1, Fappdata & "\DATA\choicenotes.txt", OpenMode.Input)
+        FileOpen(1, Fappdata & "\data\choicenotes.txt", OpenMode.Input)
         For Each item As Control In Me.GroupBox1.Controls
             Input(1, item.Text)
         Next
@@ -271,7 +271,7 @@ Partial Public Class TheoryTesting
         DegreesToolStripMenuItem.Checked = False
         NotesToolStripMenuItem.Checked = True
 
-        FileOpen(1, Fappdata & "\DATA\choicenotes.txt", OpenMode.Input)
+        FileOpen(1, Fappdata & "\data\choicenotes.txt", OpenMode.Input)
         For Each item As Control In Me.GroupBox1.Controls
             Input(1, item.Text)
         Next

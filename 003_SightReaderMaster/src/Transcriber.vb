@@ -33,23 +33,91 @@ Public Class Transcriber
         AddHandler Me.Load, AddressOf Transcriber_Load
     End Sub
 
+    ''' <summary>
+    ''' Reads the recent-files list that RecentfilesAdd writes (title, path per row) and lists it.
+    ''' </summary>
+    Private Sub Transcriber_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        If IO.File.Exists(Fappdata + "\data\RecentTranscription.swc") Then
+            FileOpen(1, Fappdata + "\data\RecentTranscription.swc", OpenMode.Input)
+            Dim y As Integer = 0
+            Do Until EOF(1) Or y > 10
+                Input(1, recentFiles(y, 0))
+                Input(1, recentFiles(y, 1))
+                y = y + 1
+            Loop
+            FileClose(1)
+        End If
+        PopulateRecentFiles()
+    End Sub
+
+    ''' <summary>
+    ''' One item under Recent Files per titled row of recentFiles; its Tag holds the row for recentfile.
+    ''' </summary>
+    Private Sub PopulateRecentFiles()
+        RecentFilesToolStripMenuItem.DropDownItems.Clear()
+        For y As Integer = 0 To 10
+            If recentFiles(y, 0) <> "" Then
+                mitem(y) = New ToolStripMenuItem(recentFiles(y, 0))
+                mitem(y).Tag = y
+                AddHandler mitem(y).Click, AddressOf recentfile
+                RecentFilesToolStripMenuItem.DropDownItems.Add(mitem(y))
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the song's bookmark file (name, start, finish per row, as Timer1_Tick writes it) into
+    ''' transcriptionmarker from row 0, so each ListBox1 index is its row.
+    ''' </summary>
+    Private Sub loadmarkers()
+        ReDim transcriptionmarker(100, 2)
+        ListBox1.Items.Clear()
+        If IO.File.Exists(Fappdata + "\data\Transcriptionmarkers\" + songtitle + ".swc") Then
+            FileOpen(2, Fappdata + "\data\Transcriptionmarkers\" + songtitle + ".swc", OpenMode.Input)
+            Dim y As Integer = 0
+            Do Until EOF(2) Or y > 100
+                Input(2, transcriptionmarker(y, 0))
+                Input(2, transcriptionmarker(y, 1))
+                Input(2, transcriptionmarker(y, 2))
+                ListBox1.Items.Add(transcriptionmarker(y, 0) & "  " & transcriptionmarker(y, 1) & " to " & transcriptionmarker(y, 2))
+                y = y + 1
+            Loop
+            FileClose(2)
+        End If
+        ListBox1.Visible = ListBox1.Items.Count > 0
+    End Sub
+
+    Dim splash As Form
+    ''' <summary>
+    ''' The small window shown while a song loads; Close disposes it, so the next Show makes a new one.
+    ''' </summary>
+    ReadOnly Property smallsplash() As Form
+        Get
+            If splash Is Nothing OrElse splash.IsDisposed Then
+                splash = New Form With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.CenterScreen, .Size = New Size(240, 60), .ShowInTaskbar = False, .TopMost = True}
+                splash.Controls.Add(New Label With {.Text = "Loading " & songtitle & " ...", .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter})
+            End If
+            Return splash
+        End Get
+    End Property
+
     Private Sub Transcriber_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim rate As Integer
 
         rate = Player.settings.rate * 100
         ' The 50 and 250 limits match speedBar's Minimum and Maximum, and MoveRate writes
         ' speedBar.Value, which must stay in that range.
-        If (e.KeyValue = Keys.Divide Or e.KeyValue = Keys.Oemcomma) And rate > 50 Then
+        If (e.KeyValue = Windows.Forms.Keys.Divide Or e.KeyValue = Windows.Forms.Keys.Oemcomma) And rate > 50 Then
             MoveRate(-5)
 
         End If
-        If (e.KeyValue = Keys.Multiply Or e.KeyValue = Keys.OemPeriod) And rate < 250 Then
+        If (e.KeyValue = Windows.Forms.Keys.Multiply Or e.KeyValue = Windows.Forms.Keys.OemPeriod) And rate < 250 Then
 
             MoveRate(5)
 
         End If
         ' P and Space are ignored while TextBox1 has focus so a bookmark name can be typed.
-        If e.KeyValue = Keys.P And TextBox1.Focused = False Then
+        If e.KeyValue = Windows.Forms.Keys.P And TextBox1.Focused = False Then
             If Player.playState <> WMPLib.WMPPlayState.wmppsPlaying Then
                 Player.Ctlcontrols.play()
             Else
@@ -58,7 +126,7 @@ Public Class Transcriber
 
     End If
 
-    If e.KeyValue = Keys.Space Then
+    If e.KeyValue = Windows.Forms.Keys.Space Then
         If TextBox1.Focused = False Then
 
             ' When stopped, play from the start marker. When playing, stop and rewind to it. When
@@ -82,7 +150,7 @@ Public Class Transcriber
 
         End If
         End If
-        If e.KeyValue = Keys.L Then
+        If e.KeyValue = Windows.Forms.Keys.L Then
             ' Loop state lives only in the button text: "Turn on Loop" means looping is off.
             ' LoopBtn_Click and checkuptimer_Tick test the same strings.
             If LoopBtn.Text = "Turn on Loop" Then

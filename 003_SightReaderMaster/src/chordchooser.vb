@@ -6,6 +6,15 @@ Public Class chordchooser
         AddHandler Load, AddressOf chordchooser_Load
     End Sub
 
+    Private Sub chordchooser_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Lists the chord names, row 1 on, as QuickChords' chord list holds them.
+        Dim x As Integer = 1
+        Do Until chords(x, 0) = ""
+            chordtype.Items.Add(chords(x, 0))
+            x = x + 1
+        Loop
+    End Sub
+
     Private Sub Rootchoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rootchoice.SelectedIndexChanged
         ' The root reaches QuickChords only while chordchoicewindow is "BigQC"; otherwise the
         ' selection does nothing.

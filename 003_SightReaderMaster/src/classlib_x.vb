@@ -380,8 +380,8 @@ Friend Class groupings
 End Class
 
 ''' <summary>
-''' Holds the settings for one chord and only stores them. VAB entries 1 to 6 are copied in one
-''' index at a time.
+''' Holds the settings for one chord and draws it. VAB entries 1 to 6 are copied in one index at a
+''' time.
 ''' </summary>
 Friend Class chorddraw
     Private i1(6) As Boolean
@@ -469,4 +469,30 @@ Friend Class chorddraw
             rf = value
         End Set
     End Property
+    ''' <summary>
+    ''' Draws the chord of VCL row VCLnumber (notes in columns 43 to 48, heights in 20 to 25, on-line
+    ''' flags in 28 to 33) as notetype heads at chordxpos1, with accidentals VAB(1 to 6), ledgers,
+    ''' dots and ties.
+    ''' </summary>
+    Public Sub drawChords(ByVal nowbox As PictureBox)
+        Dim g As Graphics = nowbox.CreateGraphics
+        Dim p As New Pen(System.Drawing.Color.Black, 2)
+        Dim h, a As Integer
+        For k = 1 To 6
+            If VCL(VCLnumber, 42 + k) <> "" Then
+                h = Val(VCL(VCLnumber, 19 + k))
+                g.DrawString(notetype, New System.Drawing.Font("gfn2", 38), Brushes.Black, chordxpos1, h)
+                If noteledger(VCL(VCLnumber, 42 + k)) <> 0 Then g.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, chordxpos1 - 3, noteledger(VCL(VCLnumber, 42 + k)))
+                a = 0
+                If VAB(k) <> "" Then a = InStr("n#b^x", VAB(k))
+                If a > 0 Then g.DrawString(Mid("&$%^x", a, 1), New System.Drawing.Font(CStr(Choose(a, "gfn2", "gfn2", "gfn2", "freak", "gfn2")), CSng(Choose(a, 32, 32, 32, 20, 25))), Brushes.Black, chordxpos1 - IIf(a = 4, 13, 10), h + IIf(a = 5, 24, 25))
+                If dotyes1 = True Then g.DrawString(".", New System.Drawing.Font("gfn2", 64), Brushes.Black, chordxpos1 + 8, h + IIf(VCL(VCLnumber, 27 + k) = "True", -2, 3))
+                If chordtie = True And up = True Then g.DrawArc(p, chordxpos1 + 20, h + 28, CHtiedist - 15, 20, 180, 180)
+                If chordtie = True And up = False Then g.DrawArc(p, chordxpos1 + 20, h + 45, CHtiedist - 15, 20, 0, 180)
+                If CHbartotied = True Then g.DrawArc(p, -50, h + IIf(up, 28, 45), chordxpos1 + 60, 20, IIf(up, 180, 0), 180)
+            End If
+        Next
+        p.Dispose()
+        g.Dispose()
+    End Sub
 End Class

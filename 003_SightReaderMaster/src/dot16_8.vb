@@ -70,7 +70,7 @@ Public Class dot16_8
             noteNameValues(index) = value
         End Set
     End Property
-    Property accidental(ByVal index) As String
+    Overloads Property accidental(ByVal index) As String
         Get
             accidental = accidentalValues(index)
         End Get

@@ -11,7 +11,7 @@ Public Class fives
     Dim tl As Integer
     Dim l(5) As Integer
     Dim topper(5) As Integer
-    Default Property Ties(ByVal index) As String
+    Default Overloads Property Ties(ByVal index) As String
         Get
             Return ti(index)
         End Get
@@ -82,7 +82,7 @@ Public Class fives
 
     Sub drawfives(ByVal nowbox As System.Windows.Forms.PictureBox)
         Dim g As System.Drawing.Graphics
-        Dim k As Integer = Note.shunt
+        Dim k As Integer = MyBase.shunt
         Dim p2 As System.Drawing.Pen
         Dim p1 As System.Drawing.Pen
         Dim sstear() As Integer
@@ -169,7 +169,7 @@ Public Class fives
         If Me.Tails = 1 Then width = 150
         If Me.Tails = 2 Then width = 30
 
-        twidth = Note.length + 13
+        twidth = MyBase.length + 13
 
 
         ' bartieup was set by the previous group. The incoming arc starts off the left edge and
@@ -245,7 +245,7 @@ Public Class fives
                     End If
                     If Me.Ties(5) = "T" And chordactive(5) = False Then
                         ' The last note's tie reaches across the gap to the next group.
-                        g.DrawArc(p2, noteposition(5) + 16, Me.Top(5) + 45, Note.shunt - Note.length - 4, 20, 0, 180)
+                        g.DrawArc(p2, noteposition(5) + 16, Me.Top(5) + 45, MyBase.shunt - MyBase.length - 4, 20, 0, 180)
                     End If
 
                     If bartied = True And chordactive(5) = False Then
@@ -273,7 +273,7 @@ Public Class fives
                         g.DrawArc(p2, noteposition(4) + 17, Me.Top(4) + 27, i, 20, 180, 180)
                     End If
                     If Me.Ties(5) = "T" And chordactive(5) = False Then
-                        g.DrawArc(p2, noteposition(5) + 17, Me.Top(5) + 27, Note.shunt - Note.length - 4, 20, 180, 180)
+                        g.DrawArc(p2, noteposition(5) + 17, Me.Top(5) + 27, MyBase.shunt - MyBase.length - 4, 20, 180, 180)
                     End If
 
                     If bartied = True And chordactive(5) = False Then

@@ -162,14 +162,12 @@ Public Class fours
                         ch.up = Up
                         ch.chordxpos1 = xpos(i)
                         ch.notetype = "O"
-                        ' Me. is needed because the local ln declared above shadows the inherited
-                        ' ln.
-                        ch.vab(1) = Me.ln(i, 1)                     ' first note always goes there even if in another key
-                        ch.vab(2) = Me.ln(i, 2)
-                        ch.vab(3) = Me.ln(i, 3)
-                        ch.vab(4) = Me.ln(i, 4)
-                        ch.vab(5) = Me.ln(i, 5)
-                        ch.vab(6) = Me.ln(i, 6)
+                        ch.vab(1) = Me.VAB(i, 1)                     ' first note always goes there even if in another key
+                        ch.vab(2) = Me.VAB(i, 2)
+                        ch.vab(3) = Me.VAB(i, 3)
+                        ch.vab(4) = Me.VAB(i, 4)
+                        ch.vab(5) = Me.VAB(i, 5)
+                        ch.vab(6) = Me.VAB(i, 6)
                         ch.vclnumber = chordvcl(i)
                         If i = 1 And bartotied = True Then ch.CHbartotied = True
 

@@ -265,7 +265,7 @@ Public Class note16_16_8
     ''' This is the default property, so indexing the object directly reads the tie flags. Indexes 1
     ''' to 3 are used and 0 is left free.
     ''' </summary>
-    Default Property Ties(ByVal index) As String
+    Default Overloads Property Ties(ByVal index) As String
         Get
             Return ti(index)
         End Get

@@ -12,7 +12,7 @@ Partial Public Class note8_16_16
     Private ledgerpos(3) As Integer
     Private topper(3) As Integer
     Private tieit(3) As String
-    Default Public Property Ties(ByVal index) As String
+    Default Public Overloads Property Ties(ByVal index) As String
         Get
             Return tieit(index)
         End Get

@@ -10,7 +10,7 @@ Partial Public Class three16_8_16
     Private topper(3) As Integer         'array that holds the top of duraton
     Private ti(3) As String     'array that holds whether a duration has a tie to the next duration
 
-    Default Public Property Ties(ByVal index) As String
+    Default Public Overloads Property Ties(ByVal index) As String
         Get
             Return ti(index)
         End Get

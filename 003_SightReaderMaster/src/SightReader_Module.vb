@@ -1,0 +1,136 @@
+''' <summary>
+''' State shared by SightReader Master, its options page, the theory tools and the note classes, and
+''' the note-name routines. The chord and scale routines are in SightReader_Module.2.vb.
+''' Note names are a letter, an accidental ("", "#", "b", "x" or "^") and an octave digit. Octaves
+''' are counted from the instrument's lowest E, so "E0" is the guitar's open low E and "Eb1" lies
+''' just below "E1".
+''' </summary>
+Partial Module SightReader_Module
+    Public fretboardclick As Boolean
+    Public bartieup As Boolean
+    Public slasher As Boolean
+    Public shownames As Boolean
+    'Chord voicings: 0 name, 1-6 notes, 7-12 tones, 20-25 heights, 26/27 ledgers, 28-33 on line, 34/35 top/bottom, 36-41 accidentals, 43-48 notes with octave, 49/50 lowest/highest, 51 symbol
+    Public VCL(500, 51) As String
+    Public vclist As Integer
+    Public PVCL(200, 16) As String
+    Public peevclist As Integer = -1
+    Public vcf(5, 15) As String
+    Public allstencil(5, 17) As String
+    Public stencilgraft(5, 11) As String
+    Public cclist As Integer
+    Public compchordslist(100, 1) As String
+    'Rows of note groups to draw from: 0 group number, 1 rest chance, 2 group number
+    Public availgroups(203, 2) As Integer
+    Public avg As Integer
+    Public availsel(95) As String
+    Public avsel As Integer
+    Public avglen(29) As Integer
+    Public instrumentname As String = "Guitar"
+    Public highnote As Integer
+    Public newrange As Boolean
+    Public optionstrue As Boolean
+    Public stringout(5) As Boolean
+    Public srfret, srfret1 As Integer
+    Public vboard(5, 15) As String
+    Public vfrets(95, 1) As String
+    Public SRFretboardBMP As Bitmap
+    'Note names of the loaded clef (0 name, 1 tone) and how many there are
+    Public notevalues(200, 1) As String
+    Public testrange As Integer
+    Private clefstep As Integer = 11    'step of the middle stave line: B1 in treble, D0 in bass
+    Private clefE0 As Integer = 40      'MIDI tone of E0
+    Private keyaccs(6) As String        'accidental the key gives C, D, E, F, G, A and B
+
+    Private Function notestep(ByVal note As String) As Integer
+        Return Val(Right(note, 1)) * 7 + InStr("EFGABCD", Left(note, 1)) - 1
+    End Function
+
+    ''' <summary>MIDI tone of a note name, 0 for none.</summary>
+    Public Function notetone(ByVal note As String) As Integer
+        If note = "" Then Return 0
+        notetone = clefE0 + Val(Right(note, 1)) * 12 + Choose(InStr("EFGABCD", Left(note, 1)), 0, 1, 3, 5, 7, 8, 10)
+        Select Case Mid(note, 2, Len(note) - 2)
+            Case "#" : notetone += 1
+            Case "x" : notetone += 2
+            Case "b" : notetone -= 1
+            Case "^" : notetone -= 2
+        End Select
+    End Function
+
+    ''' <summary>y of the note glyph on the stave: 77 is the middle line, 6 pixels a step.</summary>
+    Public Function noteheight(ByVal note As String) As Integer
+        If note = "" Then Return 0
+        Return 77 - (notestep(note) - clefstep) * 6
+    End Function
+
+    ''' <summary>y of the ledger glyph nearest the note outside the stave, 0 inside it.</summary>
+    Public Function noteledger(ByVal note As String) As Integer
+        Dim s As Integer = notestep(note) - clefstep
+        If note = "" Or Math.Abs(s) < 6 Then Return 0
+        Return 77 - (s - s Mod 2) * 6
+    End Function
+
+    Public Function noteonline(ByVal note As String) As Boolean
+        Return (notestep(note) - clefstep) Mod 2 = 0
+    End Function
+
+    ''' <summary>Loads the treble note names that the guitar fretboard shows.</summary>
+    Public Sub get_notenames()
+        loadnotenames("Notenames.swc", 11, 40)
+    End Sub
+
+    ''' <summary>Loads the bass-clef note names of the 4 string bass fretboard.</summary>
+    Public Sub get_bassnotenames()
+        loadnotenames("Bass4Notenames.swc", 6, 28)
+    End Sub
+
+    Private Sub loadnotenames(ByVal file As String, ByVal middlestep As Integer, ByVal e0tone As Integer)
+        Dim n As String = ""
+        Dim f As Integer = FreeFile()
+        clefstep = middlestep
+        clefE0 = e0tone
+        testrange = 0
+        For i = 0 To 200
+            notevalues(i, 0) = ""
+            notevalues(i, 1) = ""
+        Next
+        FileOpen(f, Fappdata & "\data\" & file, OpenMode.Input)
+        Do Until EOF(f)
+            Input(f, n)
+            For i = 0 To testrange - 1
+                If notevalues(i, 0) = n Then n = ""
+            Next
+            If n <> "" And n <> "-" Then
+                notevalues(testrange, 0) = n
+                notevalues(testrange, 1) = notetone(n)
+                testrange += 1
+            End If
+        Loop
+        FileClose(f)
+    End Sub
+
+    ''' <summary>Sets the key signature that accidentalplug compares notes with, e.g. "Bb".</summary>
+    Public Sub accidentalsetup(ByVal key As String)
+        Dim n As Integer = InStr("FCGDAEB", Left(key, 1)) - 2
+        Dim s As Integer
+        If Mid(key, 2, 1) = "#" Then n += 7
+        If Mid(key, 2, 1) = "b" Then n -= 7
+        For i = 0 To 6
+            s = (n - i + 6) \ 7
+            If n < 0 Then s = -((i - n) \ 7)
+            keyaccs(InStr("CDEFGAB", Mid("FCGDAEB", i + 1, 1)) - 1) = Choose(s + 3, "^", "b", "", "#", "x")
+        Next
+    End Sub
+
+    ''' <summary>Accidental to draw before a note such as "F#" in the key set up: "" when the key
+    ''' gives it, "n" for a natural against the key, else the note's own.</summary>
+    Public Function accidentalplug(ByVal note As String) As String
+        If note = "" Then Return ""
+        Dim a As String = Mid(note, 2).Trim("0123456789".ToCharArray)
+        If a = keyaccs(InStr("CDEFGAB", Left(note, 1)) - 1) Then Return ""
+        If a = "" Then Return "n"
+        Return a
+    End Function
+
+End Module

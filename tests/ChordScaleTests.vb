@@ -1,0 +1,98 @@
+Imports System.Reflection
+
+Public Class ChordScaleTests
+    Private Shared Function Run(ByVal o As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
+    End Function
+
+    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
+    End Function
+
+    <Fact>
+    Public Sub AddChordSavesAChordUnderTheChosenOneAndDeletesIt()
+        Dim file = Fappdata & "\data\chord.txt"
+        Dim before = IO.File.ReadAllText(file.Replace("\", "/"))
+        SightReader_Module.populate_scalelist()
+        Using f As New AddChord()
+            f.Show()
+            f.Chordslistbox.SelectedIndex = 0
+            f.NameText.Text = "testchord"
+            f.Flat7.Checked = True
+            f.nine.Checked = True
+            Run(f, "makescale")
+            Assert.Equal("testchord", f.Chordslistbox.Items(1))
+            Assert.Equal({"3", "1", "b7", "9"}, {chords(2, 1), chords(2, 2), chords(2, 3), chords(2, 4)})
+            f.Chordslistbox.SelectedIndex = 1
+            Run(f, "deletescale")
+            Assert.DoesNotContain("testchord", f.Chordslistbox.Items.Cast(Of String)())
+        End Using
+        Assert.Equal(before, IO.File.ReadAllText(file.Replace("\", "/")))
+    End Sub
+
+    <Fact>
+    Public Sub QuickChordsListsKeysScalesAndChords()
+        SightReader_Module.populate_scalelist()
+        Using f As New QuickChords()
+            f.Show()
+            Assert.Equal(20, f.Keylist.Items.Count)
+            Assert.Equal(scales(1, 0), f.chordplaybttn.Items(0))
+            Assert.Equal(chords(3, 0), f.Chordslistbox.Text)
+            Assert.Equal("1", CType(Field(f, "chordblock"), String(,,))(15, 2, 3))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BassInvertorSavesAPatternAndDeletesIt()
+        Using f As New BassInvertor()
+            f.GetType().GetField("instrum", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, 4)
+            Run(f, "populate_savedlist")
+            f.Saved_textbox.Text = "testpattern"
+            Run(f, "makescale")
+            Assert.Contains("testpattern", f.Saved_listbox.Items.Cast(Of String)())
+            Run(f, "deletescale", "testpattern")
+            Assert.DoesNotContain("testpattern", f.Saved_listbox.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InvertorPlayListHoldsTheMarkedFrets()
+        Using f As New Invertor()
+            FA(23, 1) = "1"
+            FA(118, 1) = "1"
+            Run(f, "getsounds")
+            FA(23, 1) = "0"
+            FA(118, 1) = "0"
+            Assert.Equal(1, Field(f, "Number_note"))
+            Assert.Equal({45, 67}, CType(Field(f, "note_player"), Integer()).Take(2))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedEarTrainingTestsAreListedAgain()
+        Using f As New ETScalesandChords()
+            f.Namer.Text = "testset"
+            f.Choicelistbox.Items.Add("Dorian")
+            Run(f, "save_savebox")
+            Run(f, "populate_savedbox")
+            Assert.Contains("testset", f.SavedBox.Items.Cast(Of String)())
+            Run(f, "delete_savebox", "testset")
+            Assert.DoesNotContain("testset", f.SavedBox.Items.Cast(Of String)())
+        End Using
+        Using f As New TheoryTesting()
+            f.Namer.Text = "testset"
+            f.Choicelistbox.Items.Add("Dorian")
+            Run(f, "save_savebox")
+            Assert.Contains("testset", f.SavedBox.Items.Cast(Of String)())
+            Run(f, "delete_savebox", "testset")
+            Assert.DoesNotContain("testset", f.SavedBox.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SimplifyNoteGivesTheUsualName()
+        Assert.Equal("G", SightReader_Module.simplifynote("Fx"))
+        Assert.Equal("Bb", SightReader_Module.simplifynote("C^"))
+        Assert.Equal("C#", SightReader_Module.simplifynote("C#"))
+    End Sub
+End Class

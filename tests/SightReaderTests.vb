@@ -1,0 +1,53 @@
+Public Class SightReaderTests
+
+    <Fact>
+    Public Sub GetNotenamesLoadsTheFretboardNamesForTheTrebleStave()
+        SightReader_Module.get_notenames()
+        Assert.Equal("E0", SightReader_Module.notevalues(0, 0))
+        Assert.Equal("40", SightReader_Module.notevalues(0, 1))
+        Assert.Equal("", SightReader_Module.notevalues(SightReader_Module.testrange, 0))
+        Assert.Equal(77, SightReader_Module.noteheight("B1"))
+        Assert.Equal(SightReader_Module.noteheight("C0"), SightReader_Module.noteledger("C0"))
+    End Sub
+
+    <Fact>
+    Public Sub AccidentalplugMarksOnlyNotesAgainstTheKey()
+        SightReader_Module.accidentalsetup("D")
+        Assert.Equal("", SightReader_Module.accidentalplug("F#"))
+        Assert.Equal("n", SightReader_Module.accidentalplug("C"))
+        Assert.Equal("b", SightReader_Module.accidentalplug("Bb"))
+        SightReader_Module.accidentalsetup("C")
+    End Sub
+
+    <Fact>
+    Public Sub ANoteGroupDrawsItsNotesAndChordOnTheStave()
+        SightReader_Module.get_notenames()
+        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
+        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
+        f.Controls.Add(pb)
+        f.Show()
+        Application.DoEvents()
+        SightReader_Module.VCL(0, 43) = "C1" : SightReader_Module.VCL(0, 20) = SightReader_Module.noteheight("C1")
+        SightReader_Module.VCL(0, 44) = "E1" : SightReader_Module.VCL(0, 21) = SightReader_Module.noteheight("E1")
+        Dim g As New fours With {.xposition = 40, .length = 155, .shunt = 215, .Tails = 1}
+        For i As Integer = 1 To 4
+            g.Top(i) = SightReader_Module.noteheight("E0")
+        Next
+        g.chordactive(4) = True
+        g.chordvcl(4) = 0
+        g.drawfours(pb)
+        Dim shot As New Bitmap(pb.Width, pb.Height)
+        Using gr As Graphics = Graphics.FromImage(shot)
+            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        End Using
+        f.Close()
+        ' The notes sit low, so only the chord of the fourth note inks the stave at C1 there.
+        Dim inked As Boolean = False
+        For x As Integer = 40 + 155 To 40 + 155 + 20
+            For y As Integer = SightReader_Module.noteheight("C1") + 30 To SightReader_Module.noteheight("C1") + 50
+                If shot.GetPixel(x, y).R < 128 Then inked = True
+            Next
+        Next
+        Assert.True(inked)
+    End Sub
+End Class

@@ -1,0 +1,26 @@
+Imports System.Reflection
+
+Public Class StubsJobsTests
+    ' Raises a protected On<Event> of a control, as the control itself would.
+    Private Shared Sub Raise(ByVal c As Control, ByVal name As String)
+        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub RecordUDeviceLeavesAWavAndAnMp3OfTheTimeItRan()
+        Dim folder = Module1.Fappdata & "\data\Wave folders\"
+        Dim rec As New RecordUDevice
+        Dim host As New Form
+        host.Controls.Add(rec)
+        host.Show() ' RecorderBttn loads and its Load handler starts recording; its second Load stops it
+        Dim watch = Diagnostics.Stopwatch.StartNew()
+        While watch.ElapsedMilliseconds < 1500 : Application.DoEvents() : End While
+        Raise(rec.RecorderBttn, "Load")
+        Using wav As New NAudio.Wave.WaveFileReader(folder & "GFWRecordedFile.wav")
+            Assert.InRange(wav.TotalTime.TotalSeconds, 1.45, watch.Elapsed.TotalSeconds)
+            Assert.InRange(rec.WMplayer.currentMedia.duration, wav.TotalTime.TotalSeconds - 0.1, wav.TotalTime.TotalSeconds + 0.3)
+        End Using
+        Assert.True(File.Exists(folder & "GFWRecordedFile.mp3"))
+        host.Close()
+    End Sub
+End Class
