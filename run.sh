@@ -7,4 +7,4 @@ dotnet build 003_SightReaderMaster/src/SightReaderMaster.vbproj -nologo -v:q
 data=$(mktemp -d)
 cp -r 003_SightReaderMaster/appdata/. "$data"/
 cd 003_SightReaderMaster/src/bin/Debug/net48
-MONO_IOMAP=all XDG_CONFIG_HOME="$data" exec xvfb-run -a -s "-screen 0 1280x1024x24" mono SightReaderMaster.exe "$@"
+MONO_IOMAP=all XDG_CONFIG_HOME="$data" exec xvfb-run -a -s "-screen 0 1920x1200x24" mono SightReaderMaster.exe "$@"

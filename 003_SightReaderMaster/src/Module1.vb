@@ -624,7 +624,7 @@ Module Module1
         'uses System.Net.NetworkInformation to check if internet connection available.
         IsConnected = True
         Try
-            IsConnected = My.Computer.Network.Ping("67.215.162.53")
+            IsConnected = My.Computer.Network.Ping(My.Settings.PingAddress)
         Catch ex As Exception
             ' Any failure to send the ping, such as having no network adapter, is reported as not
             ' connected rather than raised.

@@ -72,6 +72,15 @@ Namespace My
                 Return CType(Me("HelpfullConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("67.215.162.53")>  _
+        Public ReadOnly Property PingAddress() As String
+            Get
+                Return CType(Me("PingAddress"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
