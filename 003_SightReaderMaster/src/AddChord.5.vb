@@ -7,11 +7,7 @@ Partial Public Class AddChord
     ''' </summary>
     Private Sub populate_scalelist()
         SightReader_Module.populate_scalelist()
-        Chordslistbox.Items.Clear()
-        For r = 1 To 200
-            If chords(r, 0) = "" Then Exit For
-            Chordslistbox.Items.Add(chords(r, 0))
-        Next
+        listnames(Chordslistbox.Items, chords)
     End Sub
 
     ''' <summary>

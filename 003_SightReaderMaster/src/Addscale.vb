@@ -21,11 +21,7 @@ Public Class Addscale
     ''' </summary>
     Private Sub populate_scalelist()
         SightReader_Module.populate_scalelist()
-        Scaleslistbox.Items.Clear()
-        For r = 1 To 200
-            If scales(r, 0) = "" Then Exit For
-            Scaleslistbox.Items.Add(scales(r, 0))
-        Next
+        listnames(Scaleslistbox.Items, scales)
     End Sub
 
     ''' <summary>Shows the notes of the chosen scale in the chosen key, then its description.</summary>

@@ -11,11 +11,7 @@ Public Class ProgCreator
         For r = 1 To 20
             Keylist.Items.Add(keynames(r))
         Next
-        Chordlist.Items.Clear()
-        For r = 1 To 200
-            If chords(r, 0) = "" Then Exit For
-            Chordlist.Items.Add(chords(r, 0))
-        Next
+        listnames(Chordlist.Items, chords)
         Keylist.SelectedIndex = 0
         Chordlist.SelectedIndex = 0
     End Sub

@@ -29,6 +29,16 @@ Partial Module SightReader_Module
         Return note
     End Function
 
+    ''' <summary>Lists the names in column 0 of a table (scales or chords) from row 1 until an empty name,
+    ''' so list position n is row n + 1.</summary>
+    Public Sub listnames(ByVal list As IList, ByVal table(,) As String)
+        list.Clear()
+        For r = 1 To 200
+            If table(r, 0) = "" Then Exit For
+            list.Add(table(r, 0))
+        Next
+    End Sub
+
     ''' <summary>Rebuilds the big lists that the tools search: keys and keynames (rows 1 to 20), scales
     ''' and chords (rows from 1, an empty name after the last) from the data files, and
     ''' ChromaticLine; a scale and a chord list box given get the names they do not list yet.</summary>

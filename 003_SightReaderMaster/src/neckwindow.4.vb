@@ -3,19 +3,11 @@ Partial Public Class neckwindow
 
     ''' <summary>Lists the chords, so list position n is chords row n + 1.</summary>
     Private Sub populate_chordlist()
-        Chordslistbox.Items.Clear()
-        For r = 1 To 200
-            If chords(r, 0) = "" Then Exit For
-            Chordslistbox.Items.Add(chords(r, 0))
-        Next
+        listnames(Chordslistbox.Items, chords)
     End Sub
 
     ''' <summary>Lists the scales, so list position n is scales row n + 1.</summary>
     Private Sub populate_scalelist()
-        scalelist.Items.Clear()
-        For r = 1 To 200
-            If scales(r, 0) = "" Then Exit For
-            scalelist.Items.Add(scales(r, 0))
-        Next
+        listnames(scalelist.Items, scales)
     End Sub
 End Class
