@@ -7,4 +7,13 @@ dotnet build tests/Tests.vbproj -nologo -v:q
 data=$(mktemp -d)
 cp -r 003_SightReaderMaster/appdata/. "$data"/
 export XDG_CONFIG_HOME="$data" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/tests/bin/Debug/net48"
-xvfb-run -a -s "-screen 0 1920x1200x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none
+results="$data/results.xml"
+# Mono may crash in GDI+ finalizers after the last test has run, so the results file, not the exit code, decides.
+timeout 1200 xvfb-run -a -s "-screen 0 1920x1200x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -noappdomain -xml "$results" || true
+python3 - "$results" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find("assembly")
+total, failed, errors = (int(a.get(k)) for k in ("total", "failed", "errors"))
+print(f"{total - failed - errors} passed, {failed + errors} failed")
+sys.exit(0 if total and not failed and not errors else 1)
+PY
