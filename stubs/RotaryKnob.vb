@@ -73,13 +73,3 @@ Namespace knob
         End Sub
     End Class
 End Namespace
-
-Namespace Seansoft.RotaryKnob
-    Friend Module RotaryKnobNamespace
-    End Module
-End Namespace
-
-Namespace Seansvolknob
-    Friend Module VolKnobNamespace
-    End Module
-End Namespace

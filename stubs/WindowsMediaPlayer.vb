@@ -20,19 +20,9 @@ End Namespace
 
 Namespace AxWMPLib
     Public Class _WMPOCXEvents_PlayStateChangeEvent
-        Public newState As Integer
-        Public Sub New(ByVal newState As Integer)
-            Me.newState = newState
-        End Sub
     End Class
 
     Public Class _WMPOCXEvents_PositionChangeEvent
-        Public oldPosition As Double
-        Public newPosition As Double
-        Public Sub New(ByVal oldPosition As Double, ByVal newPosition As Double)
-            Me.oldPosition = oldPosition
-            Me.newPosition = newPosition
-        End Sub
     End Class
 
     Public Class AxWindowsMediaPlayer
@@ -97,14 +87,13 @@ Namespace AxWMPLib
             End If
             If state <> newState Then
                 state = newState
-                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(newState))
+                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent)
             End If
         End Sub
 
         Friend Sub Seek(ByVal newPosition As Double)
-            Dim oldPosition As Double = position
             position = newPosition
-            RaiseEvent PositionChange(Me, New _WMPOCXEvents_PositionChangeEvent(oldPosition, newPosition))
+            RaiseEvent PositionChange(Me, New _WMPOCXEvents_PositionChangeEvent)
         End Sub
 
         Private Sub clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles clock.Tick

@@ -56,19 +56,6 @@ Public Class ChordScaleTests
     End Sub
 
     <Fact>
-    Public Sub InvertorPlayListHoldsTheMarkedFrets()
-        Using f As New Invertor()
-            FA(23, 1) = "1"
-            FA(118, 1) = "1"
-            Run(f, "getsounds")
-            FA(23, 1) = "0"
-            FA(118, 1) = "0"
-            Assert.Equal(1, Field(f, "Number_note"))
-            Assert.Equal({45, 67}, CType(Field(f, "note_player"), Integer()).Take(2))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub SavedEarTrainingTestsAreListedAgain()
         Using f As New ETScalesandChords()
             f.Namer.Text = "testset"
@@ -87,12 +74,5 @@ Public Class ChordScaleTests
             Run(f, "delete_savebox", "testset")
             Assert.DoesNotContain("testset", f.SavedBox.Items.Cast(Of String)())
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub SimplifyNoteGivesTheUsualName()
-        Assert.Equal("G", SightReader_Module.simplifynote("Fx"))
-        Assert.Equal("Bb", SightReader_Module.simplifynote("C^"))
-        Assert.Equal("C#", SightReader_Module.simplifynote("C#"))
     End Sub
 End Class

@@ -18,6 +18,14 @@ Public Class FormHandlerTests
     End Sub
 
     <Fact>
+    Public Sub InvertorFretClickMarksTheFret()
+        F.Invertor.Show()
+        Assert.Equal("B", F.Invertor.B5.Text)
+        Raise(F.Invertor.B5, "Click", EventArgs.Empty)
+        Assert.NotNull(F.Invertor.B5.Image)
+    End Sub
+
+    <Fact>
     Public Sub BassInvertorLoadLetsAFretBeMarked()
         F.BassInvertor.Show()
         Assert.Equal("E", F.BassInvertor.E1.Text)

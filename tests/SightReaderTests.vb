@@ -50,4 +50,38 @@ Public Class SightReaderTests
         Next
         Assert.True(inked)
     End Sub
+
+    ' With only grouping 17 chosen in its options, SRWindow writes a bar and draws it on its
+    ' third stave, as the Play timer does.
+    <Fact>
+    Public Sub SRWindowDrawsTheBarItWrote()
+        Dim F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        Midi.MidiOpen(0)
+        F.SRWindow.Show()
+        F.SROptions.Show()
+        F.SROptions.CheckBox1.Checked = False
+        F.SROptions.CheckBox5.Checked = False
+        F.SROptions.CheckBox17.Checked = True
+        F.SROptions.ToolStripLabel1.PerformClick()
+        Dim pb As PictureBox = F.SRWindow.PictureBox3
+        pb.Refresh()
+        Application.DoEvents()
+        Dim before As New Bitmap(pb.Width, pb.Height), after As New Bitmap(pb.Width, pb.Height)
+        Graphics.FromImage(before).CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        GetType(SRWindow).GetMethod("write_bararray", flags).Invoke(F.SRWindow, Nothing)
+        GetType(SRWindow).GetField("currentbox", flags).SetValue(F.SRWindow, pb)
+        GetType(SRWindow).GetMethod("Graphix_Engine", flags).Invoke(F.SRWindow, Nothing)
+        Graphics.FromImage(after).CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        F.SROptions.CheckBox17.Checked = False
+        F.SROptions.CheckBox5.Checked = True
+        F.SRWindow.Close()
+        Dim changed As Integer = 0
+        For x As Integer = 0 To pb.Width - 1 Step 2
+            For y As Integer = 0 To pb.Height - 1 Step 2
+                If before.GetPixel(x, y) <> after.GetPixel(x, y) Then changed += 1
+            Next
+        Next
+        Assert.True(changed > 50)
+    End Sub
 End Class

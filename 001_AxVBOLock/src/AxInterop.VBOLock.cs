@@ -12,8 +12,8 @@ namespace AxVBOLock {
     public class AxLockIt : System.Windows.Forms.AxHost {
         
         /// <summary>
-        /// Typed view of the hosted control, set in AttachInterfaces. It stays null until then, or
-        /// for good if the cast there fails.
+        /// Typed view of the hosted control, set in AttachInterfaces (under Mono, in the constructor, to the
+        /// stand-in). It stays null until then, or for good if the cast there fails.
         /// </summary>
         private VBOLock.IActiveFormX ocx;
         

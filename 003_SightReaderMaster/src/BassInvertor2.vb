@@ -414,7 +414,7 @@ continue_search:
         counter -= 1
         ' Rewrites the file with every named row except those named b, so all rows sharing that
         ' name go at once.
-        FileOpen(1, Fappdata & "\data\saved_" & instrum & "bassinvertor.swc", OpenMode.Output)
+        FileOpen(1, Fappdata + "\data\saved_" & instrum & "bassinvertor.swc", OpenMode.Output)
 
         variable0 = 0
 

@@ -25,7 +25,6 @@ Partial Class ChordLib1
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
         Me.LoadBttn = New System.Windows.Forms.Button()
-        Me.DeleteBttn = New System.Windows.Forms.Button()
         Me.ListBox2 = New System.Windows.Forms.ListBox()
         Me.SuspendLayout()
         '
@@ -55,22 +54,13 @@ Partial Class ChordLib1
         Me.LoadBttn.Text = "Load into SightReader"
         Me.LoadBttn.UseVisualStyleBackColor = True
         '
-        'DeleteBttn
-        '
-        Me.DeleteBttn.Location = New System.Drawing.Point(12, 252)
-        Me.DeleteBttn.Name = "DeleteBttn"
-        Me.DeleteBttn.Size = New System.Drawing.Size(180, 24)
-        Me.DeleteBttn.TabIndex = 3
-        Me.DeleteBttn.Text = "Delete Group"
-        Me.DeleteBttn.UseVisualStyleBackColor = True
-        '
         'ListBox2
         '
         Me.ListBox2.FormattingEnabled = True
         Me.ListBox2.Location = New System.Drawing.Point(204, 28)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(150, 251)
-        Me.ListBox2.TabIndex = 4
+        Me.ListBox2.TabIndex = 3
         '
         'ChordLib1
         '
@@ -78,7 +68,6 @@ Partial Class ChordLib1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(366, 288)
         Me.Controls.Add(Me.ListBox2)
-        Me.Controls.Add(Me.DeleteBttn)
         Me.Controls.Add(Me.LoadBttn)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.Label1)
@@ -91,6 +80,5 @@ Partial Class ChordLib1
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents LoadBttn As System.Windows.Forms.Button
-    Friend WithEvents DeleteBttn As System.Windows.Forms.Button
     Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
 End Class

@@ -35,9 +35,4 @@ Public Class ChordLib1
         FileClose(1)
         SROptions.ChordLibLabel.Text = ListBox1.Text
     End Sub
-
-    Private Sub DeleteBttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteBttn.Click
-        My.Computer.FileSystem.DeleteFile(Fappdata & "\data\ChordGroups\" & ListBox1.Text & ".swc")
-        populate_grouplist()
-    End Sub
 End Class

@@ -56,7 +56,7 @@ Partial Public Class SRWindow
             Else
                 g = Activator.CreateInstance(Type.GetType("SightReader_Master." & kind))
                 g.xposition = x
-                g.Tails = IIf(code < 15, 1, 2)
+                If code < 16 Or code > 19 Then g.Tails = IIf(code < 15, 1, 2)
                 If code = 15 Or code = 16 Then g.dotline = bar(j, 10, code - 15) = "True"
                 For k = 0 To n - 1
                     g.Top(k + 1) = Val(bar(j, 13, k))

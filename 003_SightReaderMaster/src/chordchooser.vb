@@ -8,11 +8,7 @@ Public Class chordchooser
 
     Private Sub chordchooser_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Lists the chord names, row 1 on, as QuickChords' chord list holds them.
-        Dim x As Integer = 1
-        Do Until chords(x, 0) = ""
-            chordtype.Items.Add(chords(x, 0))
-            x = x + 1
-        Loop
+        listnames(chordtype.Items, chords)
     End Sub
 
     Private Sub Rootchoice_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Rootchoice.SelectedIndexChanged

@@ -57,4 +57,3 @@ int64_t timeBeginPeriod(int64_t period) { return 0; }
 int64_t timeEndPeriod(int64_t period) { return 0; }
 
 int PlaySound(const char *sound, void *hmod, int flags) { return 1; }
-int sndPlaySound(const char *sound, int flags) { return 1; }
