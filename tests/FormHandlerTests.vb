@@ -73,4 +73,39 @@ Public Class FormHandlerTests
         Assert.StartsWith("Solo", F.Transcriber.ListBox1.Items(0).ToString())
         F.Transcriber.Close()
     End Sub
+
+    <Fact>
+    Public Sub ChordChooserListsTheChordNames()
+        SightReader_Module.populate_scalelist()
+        F.chordchooser.Show()
+        Assert.Equal({"Major", "Minor"}, F.chordchooser.chordtype.Items.Cast(Of String)().Take(2))
+        Assert.Equal(chords(F.chordchooser.chordtype.Items.Count, 0), F.chordchooser.chordtype.Items.Cast(Of String)().Last())
+        F.chordchooser.Button1.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub NeckWindowListsKeysScalesAndChordsOnLoad()
+        SightReader_Module.populate_scalelist()
+        F.neckwindow.Show()
+        Assert.Equal(20, F.neckwindow.Keylist.Items.Count)
+        Assert.Equal("Major", F.neckwindow.scalelist.Items(0))
+        Assert.Equal("Minor", F.neckwindow.Chordslistbox.Items(1))
+        F.neckwindow.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuickChordsListsTheScalesThatHoldTheChord()
+        SightReader_Module.populate_scalelist()
+        Using q As New QuickChords()
+            q.Show()
+            q.Keylist.Text = "C"
+            q.Chordslistbox.Text = "Minor"
+            q.ScalestoChordButton.PerformClick()
+        End Using
+        Dim found = F.ScaletoChord.ListBox1.Items.Cast(Of String)()
+        Assert.Equal("CMinor", F.ScaletoChord.Label2.Text)
+        Assert.Contains("Dorian", found)
+        Assert.DoesNotContain("Major", found)
+        F.ScaletoChord.Close()
+    End Sub
 End Class

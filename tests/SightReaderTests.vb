@@ -58,7 +58,7 @@ Public Class SightReaderTests
         Dim F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
         Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Midi.MidiOpen(0)
-        F.SRWindow.Show()
+        F.SRWindow.Show() : F.SRWindow.BringToFront()
         F.SROptions.Show()
         F.SROptions.CheckBox1.Checked = False
         F.SROptions.CheckBox5.Checked = False
