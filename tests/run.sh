@@ -8,8 +8,19 @@ data=$(mktemp -d)
 cp -r 003_SightReaderMaster/appdata/. "$data"/
 export XDG_CONFIG_HOME="$data" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/tests/bin/Debug/net48"
 results="$data/results.xml"
+# Xvfb picks a free display itself and is used only once a client has been answered on it: a test
+# run whose first window could not reach the display would fail whole.
+Xvfb -displayfd 3 -screen 0 1920x1200x24 -nolisten tcp -noreset 3>"$data/display" 2>"$data/xvfb.log" &
+xvfb=$!
+trap 'kill $xvfb 2>/dev/null || true' EXIT
+for _ in $(seq 300); do
+  [ -s "$data/display" ] && DISPLAY=":$(head -n1 "$data/display")" xdpyinfo >/dev/null 2>&1 && break
+  sleep 0.1
+done
+export DISPLAY=":$(head -n1 "$data/display")"
+xdpyinfo >/dev/null || { cat "$data/xvfb.log"; exit 1; }
 # Mono may crash in GDI+ finalizers after the last test has run, so the results file, not the exit code, decides.
-timeout 1200 xvfb-run -a -s "-screen 0 1920x1200x24" mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -noappdomain -xml "$results" || true
+timeout 1200 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -noappdomain -xml "$results" || true
 python3 - "$results" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")
