@@ -37,15 +37,7 @@ Partial Public Class AddChord
     Private Sub savechords(ByVal skip As Integer, ByVal after As Integer, ByVal newrow() As Object)
         Dim f As Integer = FreeFile()
         FileOpen(f, Fappdata & "\data\chord.txt", OpenMode.Output)
-        For r = 1 To 200
-            If chords(r, 0) = "" Then Exit For
-            Dim row(Val(chords(r, 1)) + 2) As Object
-            For c = 0 To row.Length - 1
-                row(c) = chords(r, c)
-            Next
-            If r <> skip Then WriteLine(f, row)
-            If r = after Then WriteLine(f, newrow)
-        Next
+        writetable(f, chords, 1, skip, after, newrow)
         FileClose(f)
         populate_scalelist()
     End Sub

@@ -65,14 +65,7 @@ Public Class Addscale
         For r = 1 To 20
             WriteLine(f, keys(r, 1), keys(r, 2), keys(r, 3), keys(r, 4), keys(r, 5), keys(r, 6), keys(r, 7))
         Next
-        For r = 1 To 200
-            If scales(r, 0) = "" Then Exit For
-            Dim row(Val(scales(r, 1)) + 3) As Object
-            For c = 0 To row.Length - 1
-                row(c) = scales(r, c)
-            Next
-            If r <> skip Then WriteLine(f, row)
-        Next
+        writetable(f, scales, 2, skip, 0, Nothing)
         If newrow IsNot Nothing Then WriteLine(f, newrow)
         FileClose(f)
         populate_scalelist()

@@ -586,9 +586,7 @@ Partial Public Class SROptions
             AddHandler fretarray(n).MouseHover, AddressOf ToolTiper
         Next
         populate_scalelist()
-        For n As Integer = 1 To 200
-            If scales(n, 0) <> "" Then ScaleListBox.Items.Add(scales(n, 0))
-        Next
+        listnames(ScaleListBox.Items, scales)
         populate_savedgroup()
         load_settings()
         Keyshow.Text = SRWindow.keybox.Text

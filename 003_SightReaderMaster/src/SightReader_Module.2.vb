@@ -29,6 +29,21 @@ Partial Module SightReader_Module
         Return note
     End Function
 
+    ''' <summary>Writes rows 1 to the last named one of a scales or chords table to file f, each as its
+    ''' name, note count, degrees and then extra more fields, leaving out row skip and writing newrow
+    ''' after row after.</summary>
+    Public Sub writetable(ByVal f As Integer, ByVal table(,) As String, ByVal extra As Integer, ByVal skip As Integer, ByVal after As Integer, ByVal newrow() As Object)
+        For r = 1 To 200
+            If table(r, 0) = "" Then Exit For
+            Dim row(Val(table(r, 1)) + 1 + extra) As Object
+            For c = 0 To row.Length - 1
+                row(c) = table(r, c)
+            Next
+            If r <> skip Then WriteLine(f, row)
+            If r = after Then WriteLine(f, newrow)
+        Next
+    End Sub
+
     ''' <summary>Lists the names in column 0 of a table (scales or chords) from row 1 until an empty name,
     ''' so list position n is row n + 1.</summary>
     Public Sub listnames(ByVal list As IList, ByVal table(,) As String)
