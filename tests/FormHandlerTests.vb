@@ -1,12 +1,5 @@
-Imports System.Reflection
-
 Public Class FormHandlerTests
     Private ReadOnly F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
-
-    ' Raises a protected On<Event> of a control, as a real mouse or click would.
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
-    End Sub
 
     <Fact>
     Public Sub InvertorLoadFillsItsListsAndDrawsTheKey()

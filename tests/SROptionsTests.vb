@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class SROptionsTests
     Private ReadOnly F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
 
@@ -13,7 +11,7 @@ Public Class SROptionsTests
         Assert.True(o.Visible)
         Assert.Equal("Major", o.ScaleListBox.Text)
         For Each cb As CheckBox In {o.AstringCB, o.DstringCB, o.GstringCB, o.BstringCB, o.HEstringCB}
-            cb.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(cb, {EventArgs.Empty})
+            Raise(cb, "Click")
         Next
         o.ScaleListBox.Text = "Minor Pentatonic"
         o.CheckBox5.Checked = False
@@ -22,8 +20,8 @@ Public Class SROptionsTests
         Assert.False(o.Visible)
         Assert.Equal("C Minor Pentatonic", F.SRWindow.Scalelabel.Text)
         Assert.Equal("F0 G0 Bb0", String.Join(" ", SightReader_Module.availsel.Take(SightReader_Module.avsel + 1)))
-        GetType(SRWindow).GetMethod("write_bararray", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(F.SRWindow, Nothing)
-        Dim bar(,,) As String = GetType(SRWindow).GetField("bar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(F.SRWindow)
+        Run(F.SRWindow, "write_bararray")
+        Dim bar(,,) As String = Field(F.SRWindow, "bar")
         Assert.Equal("1", bar(0, 0, 0))
         Assert.Contains(bar(0, 3, 0), {"G0", "Bb0"})
         Assert.Equal("", bar(1, 0, 0))

@@ -56,7 +56,6 @@ Public Class SightReaderTests
     <Fact>
     Public Sub SRWindowDrawsTheBarItWrote()
         Dim F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
-        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
         Midi.MidiOpen(0)
         F.SRWindow.Show() : F.SRWindow.BringToFront()
         F.SROptions.Show()
@@ -69,9 +68,9 @@ Public Class SightReaderTests
         Application.DoEvents()
         Dim before As New Bitmap(pb.Width, pb.Height), after As New Bitmap(pb.Width, pb.Height)
         Graphics.FromImage(before).CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
-        GetType(SRWindow).GetMethod("write_bararray", flags).Invoke(F.SRWindow, Nothing)
-        GetType(SRWindow).GetField("currentbox", flags).SetValue(F.SRWindow, pb)
-        GetType(SRWindow).GetMethod("Graphix_Engine", flags).Invoke(F.SRWindow, Nothing)
+        Run(F.SRWindow, "write_bararray")
+        GetType(SRWindow).GetField("currentbox", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(F.SRWindow, pb)
+        Run(F.SRWindow, "Graphix_Engine")
         Graphics.FromImage(after).CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
         F.SROptions.CheckBox17.Checked = False
         F.SROptions.CheckBox5.Checked = True

@@ -1,11 +1,4 @@
-Imports System.Reflection
-
 Public Class StubsJobsTests
-    ' Raises a protected On<Event> of a control, as the control itself would.
-    Private Shared Sub Raise(ByVal c As Control, ByVal name As String)
-        c.GetType().GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub RecordUDeviceLeavesAWavAndAnMp3OfTheTimeItRan()
         Dim folder = Module1.Fappdata & "\data\Wave folders\"

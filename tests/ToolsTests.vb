@@ -1,14 +1,4 @@
-Imports System.Reflection
-
 Public Class ToolsTests
-    Private Shared Function Run(ByVal o As Object, ByVal name As String, ParamArray args() As Object) As Object
-        Return o.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(o, args)
-    End Function
-
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(o)
-    End Function
-
     <Fact>
     Public Sub AddscaleSavesAScaleThatTheScaleListsShowAndDeletesIt()
         Using f As New Addscale()
