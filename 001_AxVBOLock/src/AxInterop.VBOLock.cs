@@ -28,6 +28,11 @@ namespace AxVBOLock {
         private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
         
         /// <summary>
+        /// Mono's AxHost has no COM: there a stand-in answers and the control is never shown.
+        /// </summary>
+        private static readonly bool onMono = (System.Type.GetType("Mono.Runtime") != null);
+        
+        /// <summary>
         /// Passes the control's CLSID to AxHost. It must match the ClsidAttribute on the class, or
         /// a different control is created.
         /// </summary>
@@ -36,9 +41,9 @@ namespace AxVBOLock {
             // Route the designer's About box request to AboutBox below. That method throws when
             // the control is not yet created.
             SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(this.AboutBox));
-            // Mono's AxHost has no COM, so there the stand-in of the licence control in the Stubs
-            // assembly beside the exe answers the calls.
-            if ((System.Type.GetType("Mono.Runtime") != null)) {
+            // Under Mono the stand-in of the licence control in the Stubs assembly beside the exe
+            // answers the calls.
+            if (onMono) {
                 this.ocx = ((VBOLock.IActiveFormX)(System.Activator.CreateInstance(System.Type.GetType("LicenceControl, Stubs", true))));
             }
         }
@@ -47,13 +52,13 @@ namespace AxVBOLock {
         /// Under Mono, showing the control or creating its handle needs COM, so both do nothing there.
         /// </summary>
         protected override void SetVisibleCore(bool value) {
-            if ((System.Type.GetType("Mono.Runtime") == null)) {
+            if (!onMono) {
                 base.SetVisibleCore(value);
             }
         }
 
         protected override void CreateHandle() {
-            if ((System.Type.GetType("Mono.Runtime") == null)) {
+            if (!onMono) {
                 base.CreateHandle();
             }
         }
