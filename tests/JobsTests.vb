@@ -1,0 +1,117 @@
+Public Class JobsTests
+    Private ReadOnly F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
+    Private Declare Function dup Lib "libc" (ByVal fd As Integer) As Integer
+    Private Declare Function dup2 Lib "libc" (ByVal fd As Integer, ByVal fd2 As Integer) As Integer
+    Private Declare Function close Lib "libc" (ByVal fd As Integer) As Integer
+
+    ' The MIDI stand-in prints each message it is sent on standard error: this gathers what an action sends.
+    Private Function MidiSent(ByVal action As Action) As String()
+        Dim file = Path.GetTempFileName()
+        Dim saved = dup(2)
+        Using out = IO.File.OpenWrite(file)
+            dup2(out.SafeFileHandle.DangerousGetHandle().ToInt32(), 2)
+            action()
+            dup2(saved, 2)
+            close(saved)
+        End Using
+        Dim lines = IO.File.ReadAllLines(file)
+        IO.File.Delete(file)
+        Return lines
+    End Function
+
+    ' Answers a file dialog as a user would, typing the name into its box and pressing Open or Save, then closes
+    ' the message boxes that follow; disposing the timer ends it.
+    Private Function Answer(ByVal dialog As FileDialog, ByVal name As String) As Timer
+        Dim inner = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dialog)
+        Dim t As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               If CType(inner("fileNameComboBox"), ComboBox).Visible Then
+                                   CType(inner("fileNameComboBox"), ComboBox).Text = name
+                                   CType(inner("openSaveButton"), Button).PerformClick()
+                               End If
+                               For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
+                                   m.Close()
+                               Next
+                           End Sub
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub AbilityTrainerPlaysBackItsRecording()
+        Using f As New AbilityTrainer()
+            f.Show()
+            Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            Dim until = DateTime.Now.AddSeconds(2)
+            While DateTime.Now < until : Application.DoEvents() : End While
+            Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            until = DateTime.Now.AddSeconds(10)
+            While Not f.RecBttn.Enabled AndAlso DateTime.Now < until : Application.DoEvents() : End While
+            Raise(f, "KeyDown", New KeyEventArgs(Keys.P))
+            While f.Player.Ctlcontrols.currentPosition < 1 AndAlso DateTime.Now < until : Application.DoEvents() : End While
+            Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, f.Player.playState)
+            Assert.InRange(f.Player.currentMedia.duration, 2.4, 3.2) ' two seconds and the half second the stop waits
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetListsAnInvertorCaptureAndPutsItOnThePage()
+        F.Invertor.Show()
+        F.Invertor.Camerabttn.PerformClick()
+        Dim n = Module1.worksheetnu
+        F.WorkSheet.Show()
+        Dim thumbnail As PictureBox = F.WorkSheet.Panel1.Controls("thumbnail " & n)
+        Assert.Same(Module1.WS(n), thumbnail.BackgroundImage)
+        Raise(thumbnail, "Click")
+        Dim shape = F.WorkSheet.PictureBox1.Controls.OfType(Of PictureBox)().Last()
+        Assert.Same(Module1.WS(n), shape.Image)
+        Assert.Equal(F.Invertor.Fretboard.Size, shape.Size)
+    End Sub
+
+    <Fact>
+    Public Sub ResourcesLoadsThePictureChosen()
+        Dim picture = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".jpg")
+        Using b As New Bitmap(37, 21)
+            b.Save(picture, Imaging.ImageFormat.Jpeg)
+        End Using
+        F.Resourcesform.Show()
+        Using Answer(F.Resourcesform.OpenFileDialog1, picture)
+            F.Resourcesform.CopyImageFromClipboardToCurrentLibraryToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal(New Size(37, 21), F.Resourcesform.PictureBox1.Image.Size)
+        File.Delete(picture)
+    End Sub
+
+    <Fact>
+    Public Sub ExportSettingsLeavesTheSettingsInTheChosenFolder()
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Dim data = Path.Combine(Module1.Fappdata, "data")
+        F.Exporter.Show()
+        Using Answer(F.Exporter.SaveFileDialog1, folder)
+            F.Exporter.Settargetbtn.PerformClick()
+        End Using
+        Assert.True(F.Exporter.Label1.Visible)
+        Assert.Equal(File.ReadAllText(Path.Combine(data, "settings.swc")), File.ReadAllText(Path.Combine(folder, "settings.swc")))
+        Assert.True(File.Exists(Path.Combine(folder, "ChordGroups", "Drop 2 Sevenths.swc")))
+        Assert.False(Directory.Exists(Path.Combine(folder, "Helpfiles")))
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
+    Public Sub MainPagePanicButtonTurnsOffEveryNote()
+        Using m As New Mainpage()
+            Dim sent = MidiSent(Sub() Raise(m.Button19, "Click"))
+            Assert.Equal(5 * 127, sent.Count(Function(l) l.StartsWith("midi 9") AndAlso l.EndsWith(" 00")))
+            Assert.Contains("midi 94 7F 00", sent)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainPageTuningChoiceTunesDownAHalfStepAndBack()
+        Using m As New Mainpage()
+            m.RadioButton2.Checked = True
+            Assert.Equal(1, SightReader_Module.gatpitch)
+            m.RadioButton1.Checked = True
+            Assert.Equal(0, SightReader_Module.gatpitch)
+        End Using
+    End Sub
+End Class
