@@ -962,7 +962,7 @@ Partial Class ETMovement
         Me.Clickvol.haslimits = True
         Me.Clickvol.islocked = False
         Me.Clickvol.labeler = False
-        Me.Clickvol.level = 0
+        Me.Clickvol.level = 10
         Me.Clickvol.Location = New System.Drawing.Point(6, 14)
         Me.Clickvol.max_ang = 315
         Me.Clickvol.min_ang = 0
