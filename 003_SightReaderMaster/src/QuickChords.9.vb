@@ -8,17 +8,23 @@ Partial Public Class QuickChords
     Private neckoffset() As Integer = {0, 10, 9, 10, 10, 10, 2, 11, 2, 4, 2, 4, 7, 6, 7, 5}
 
     ''' <summary>
+    ''' The fret row of each diagram that its label and, on a click, Fretter stand beside
+    ''' (PictureBoxN_Click), and whose fret playchord and scaleplay read from that label.
+    ''' </summary>
+    Private neckrow() As Integer = {0, 3, 1, 3, 5, 3, 1, 4, 1, 2, 4, 2, 3, 2, 3, 3}
+
+    ''' <summary>
     ''' For each key row (E = 1 to Eb = 12, as in populate_necks) and diagram: the neck picture in
     ''' data\necks ("nut" when the diagram starts at the open strings, else "neck") and the fret
-    ''' number of its first row.
+    ''' number of its labelled row.
     ''' </summary>
     Private Sub populate_neck_arrays()
         neckboard(1) = "nut"
         neckboard(2) = "neck"
         For c = 1 To 12
             For q = 1 To 15
-                neckfrets(c, q) = CStr((c - 1 + neckoffset(q)) Mod 12)
-                neckplan(c, q) = IIf(neckfrets(c, q) = "0", 1, 2)
+                neckfrets(c, q) = CStr((c - 1 + neckoffset(q)) Mod 12 + neckrow(q) - 1)
+                neckplan(c, q) = IIf((c - 1 + neckoffset(q)) Mod 12 = 0, 1, 2)
             Next
         Next
     End Sub
