@@ -673,7 +673,7 @@ Partial Public Class QuickChords
         ' + 5, and string 4 fret 6 (base + 20) comes before string 5 fret 1 (base + 19).
         For i = 1 To 6
             For y = 1 To 6
-                If SCscaleblock(viewchord, i, y) = "x" Then
+                If SCscaleblock(viewchord, i, y) Like "[xr]" Then
 
                     If i = 1 Then
                         scplaynotes(scplaycount) = ii + y - 1
