@@ -46,6 +46,18 @@ Partial Public Class QuickChords
         Next
     End Sub
 
+    ''' <summary>
+    ''' Shows one step of QuickChordsProg: the chord is drawn for the key even when neither name
+    ''' changes (setting an unchanged name raises nothing, and the key "C" leaves the diagrams as
+    ''' they are), and Fretter takes the fret of the enlarged diagram in this key.
+    ''' </summary>
+    Friend Sub progchord(ByVal key As String, ByVal chord As String)
+        Keylist.Text = key
+        If Chordslistbox.Text = chord Then Chordslistbox_SelectedIndexChanged(Chordslistbox, EventArgs.Empty)
+        Chordslistbox.Text = chord
+        If viewchord > 0 Then Fretter.Text = fretlabel(viewchord).Text
+    End Sub
+
     ''' <summary>Lists the chords, so list position n is chords row n + 1.</summary>
     Private Sub populate_chordlist()
         listnames(Chordslistbox.Items, chords)

@@ -33,8 +33,7 @@ Public Class QuickChordsProg
         End If
         Dim prog() As String = Split(ListBox1.Items(progstep), " ", 2)
         ListBox1.SelectedIndex = progstep
-        QuickChords.Keylist.Text = prog(0)
-        QuickChords.Chordslistbox.Text = prog(1)
+        QuickChords.progchord(prog(0), prog(1))
         QuickChords.Play_button.PerformClick()
         Timer1.Interval = 4 * 60000 / QuickChords.TempoTrackBar.Value
         progstep = progstep + 1
