@@ -1,6 +1,8 @@
 ' Stand-in for the Windows Media Player ActiveX control (AxWMPLib / WMPLib), which has no COM here:
 ' a plain control that opens a file, reads its duration (WAV or MP3) and, with no sound device,
-' moves its position at the set rate while playing.
+' moves its position at the set rate while playing. As the control does, media set by URL opens
+' only once the caller is back in the message loop: until then its duration is 0 and a play
+' waits for the opening.
 Imports System.IO
 Imports NAudio.Wave
 
@@ -10,6 +12,7 @@ Namespace WMPLib
         wmppsStopped = 1
         wmppsPaused = 2
         wmppsPlaying = 3
+        wmppsTransitioning = 9
         wmppsReady = 10
     End Enum
 
@@ -42,6 +45,8 @@ Namespace AxWMPLib
         Private lastTick As Double
         Private ReadOnly watch As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
         Private WithEvents clock As New System.Windows.Forms.Timer With {.Interval = 50}
+        Private WithEvents opener As New System.Windows.Forms.Timer With {.Interval = 100}
+        Friend playOnOpen As Boolean
 
         Public Sub New()
             Ctlcontrols = New PlayerControls(Me)
@@ -61,22 +66,37 @@ Namespace AxWMPLib
             End Get
             Set(ByVal value As String)
                 clock.Stop()
+                opener.Stop()
                 mediaUrl = value
                 position = 0
                 If String.IsNullOrEmpty(value) Then
                     currentMedia = Nothing
                     state = WMPLib.WMPPlayState.wmppsUndefined
                 Else
-                    currentMedia = newMedia(value)
-                    SetState(WMPLib.WMPPlayState.wmppsReady)
-                    If settings.autoStart Then Ctlcontrols.play()
+                    currentMedia = New Media(value)
+                    playOnOpen = settings.autoStart
+                    SetState(WMPLib.WMPPlayState.wmppsTransitioning)
+                    opener.Start()
                 End If
             End Set
         End Property
 
+        ' A media made by newMedia reads its duration at once.
         Public Function newMedia(ByVal path As String) As WMPLib.IWMPMedia
-            Return New Media(path)
+            Dim m As New Media(path)
+            m.Open()
+            Return m
         End Function
+
+        ' The URL's media opens (unless another, opened media has taken its place) and then plays
+        ' if autoStart or a play asked for it.
+        Private Sub opener_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles opener.Tick
+            opener.Stop()
+            Dim m As Media = TryCast(currentMedia, Media)
+            If m Is Nothing OrElse m.opened Then Return
+            m.Open()
+            SetState(If(playOnOpen, WMPLib.WMPPlayState.wmppsPlaying, WMPLib.WMPPlayState.wmppsReady))
+        End Sub
 
         Friend Sub SetState(ByVal newState As WMPLib.WMPPlayState)
             If newState = WMPLib.WMPPlayState.wmppsPlaying Then
@@ -107,7 +127,7 @@ Namespace AxWMPLib
         End Sub
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            If disposing Then clock.Dispose()
+            If disposing Then clock.Dispose() : opener.Dispose()
             MyBase.Dispose(disposing)
         End Sub
 
@@ -137,24 +157,35 @@ Namespace AxWMPLib
             End Set
         End Property
         Public Sub play()
-            If owner.currentMedia IsNot Nothing Then owner.SetState(WMPLib.WMPPlayState.wmppsPlaying)
+            Dim m As Media = TryCast(owner.currentMedia, Media)
+            If m Is Nothing Then Return
+            If m.opened Then owner.SetState(WMPLib.WMPPlayState.wmppsPlaying) Else owner.playOnOpen = True
         End Sub
         Public Sub pause()
             If owner.playState = WMPLib.WMPPlayState.wmppsPlaying Then owner.SetState(WMPLib.WMPPlayState.wmppsPaused)
         End Sub
         Public Sub [stop]()
             If owner.currentMedia Is Nothing Then Return
+            owner.playOnOpen = False
             owner.position = 0
             owner.SetState(WMPLib.WMPPlayState.wmppsStopped)
         End Sub
     End Class
 
-    ' A media file; its duration is 0 where the file cannot be read, as the player reports then.
+    ' A media file; its duration is 0 until it has opened, and where the file cannot be read, as the
+    ' player reports then.
     Friend Class Media
         Implements WMPLib.IWMPMedia
-        Private ReadOnly seconds As Double
+        Private ReadOnly path As String
+        Private seconds As Double
+        Friend opened As Boolean
 
         Public Sub New(ByVal path As String)
+            Me.path = path
+        End Sub
+
+        Friend Sub Open()
+            opened = True
             Try
                 If path.EndsWith(".wav", StringComparison.OrdinalIgnoreCase) Then
                     Using reader As New WaveFileReader(path)
