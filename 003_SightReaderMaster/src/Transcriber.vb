@@ -369,7 +369,7 @@ Public Class Transcriber
         FileOpen(1, Fappdata + "\data\RecentTranscription.swc", OpenMode.Output)
         Dim y As Integer = 0
         Do
-            If recentFiles(count, 0) <> "" Then
+            If recentFiles(y, 0) <> "" Then
                 Write(1, recentFiles(y, 0))
                 Write(1, recentFiles(y, 1))
             End If
