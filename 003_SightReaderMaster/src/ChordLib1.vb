@@ -22,6 +22,10 @@ Public Class ChordLib1
     ''' </summary>
     Private Sub LoadBttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadBttn.Click
         Dim c As Integer
+        If ListBox1.SelectedIndex = -1 Then
+            MsgBox("You have to select a chord group from the list to load it")
+            Exit Sub
+        End If
         ListBox2.Items.Clear()
         peevclist = -1
         FileOpen(1, Fappdata & "\data\ChordGroups\" & ListBox1.Text & ".swc", OpenMode.Input)
