@@ -17,6 +17,7 @@ Public Class FretboardLearner
             fretArray(i) = New Label With {.Size = New Size(30, 16), .Location = New Point((i Mod 16) * 35 + 4, (5 - i \ 16) * 20 + 4), .BackColor = Color.Transparent, .TextAlign = ContentAlignment.MiddleCenter}
             Fretboard.Controls.Add(fretArray(i))
         Next
+        Randomize()
         markfret(Int(Rnd() * 96))
     End Sub
 
@@ -45,6 +46,7 @@ Public Class FretboardLearner
     End Sub
 
     Private Sub Nextbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Nextbttn.Click
+        Randomize()
         markfret(Int(Rnd() * 96))
     End Sub
 End Class

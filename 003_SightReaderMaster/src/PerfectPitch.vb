@@ -42,6 +42,7 @@ Public Class PerfectPitch
     End Sub
 
     Private Sub Playbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Playbttn.Click
+        Randomize()
         note = Int(Rnd() * 12)
         Resultlabel.Text = "Which note is this?"
         playnote(note)
