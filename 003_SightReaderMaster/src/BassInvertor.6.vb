@@ -6,198 +6,27 @@ Partial Public Class BassInvertor
     ''' all 138 frets (6 strings × 23 frets), then rebuilds FA2 and calls getsounds.
     ''' </summary>
     Private Sub Saved_listbox_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Saved_listbox.SelectedIndexChanged
-        Dim m As Integer = 1
-        Dim d, i As Integer
-        Dim v, n, k As Integer
+        ' All rows 0 to 200 are scanned, and the last row with a matching name wins. If no row
+        ' matches, row 0 is loaded.
+        Dim d As Integer = findpattern(saved_scale, Saved_listbox.Text)
 
-        n = 2
-        Dim scaletoload As String = Saved_listbox.Text
-        '*************Change key*******************
-        For x = 0 To 200
-            ' All rows 0 to 200 are scanned, and the last row with a matching name wins. If no row
-            ' matches, d keeps its default of 0 and row 0 is loaded.
-            If saved_scale(x, 0) = scaletoload Then
-                d = x
-            End If
-        Next
-
-
-        ' The key must be set and rootnote_change run before the clearing loop below, because that
-        ' loop keeps every fret whose text equals Keylist.Text.
+        ' The key must be set and rootnote_change run before the pattern is loaded, because that
+        ' keeps every fret whose text equals Keylist.Text.
         Keylist.Text = saved_scale(d, 1)
         rootnote_change()
-        '*****************************************
-
-        For x = 0 To 137
-
-            If fretArray(x).Text <> Keylist.Text Then
-                fretArray(x).Text = ""
-            End If
-
-            ' FA2 is zeroed for all 138 frets, so a fret not circled in the loaded pattern cannot
-            ' keep a value from the previous board.
-            FA2(x, 1) = 0
-        Next
-        '*************************
-        k = 0
-        ' Each saved row holds the name in column 0 and the key in column 1. From column 2 there
-        ' is one pair per fret: note text, then state. Fret k uses columns 2+2k and 3+2k. For
-        ' example, string 3, fret 5 is k = 2*23+5 = 51, at columns 104 and 105. The last fret, k =
-        ' 137, ends at column 277.
-        i = 2
-        ' v counts strings from 1, and m counts frets from 0 to 22. k runs from 0 to 137 alongside
-        ' them, so k = (v-1)*23 + m.
-        For v = 1 To 6
-            For m = 0 To 22
-                ' Root frets are never overwritten from the saved row, so the root keeps the
-                ' current key's letter.
-                If fretArray(k).Text <> Keylist.Text Then
-                    ' Note text is restored only for states "1" and "2". Any other state leaves
-                    ' the fret blank, since it was cleared above.
-                    If saved_scale(d, i + 1) = "2" Or saved_scale(d, i + 1) = "1" Then
-                        fretArray(k).Text = saved_scale(d, i)
-                    End If
-                End If
-                Vfretboard111xy(v, m, 1) = fretArray(k).Text
-                Vfretboard111xy(v, m, 2) = saved_scale(d, i + 1)
-
-                ' An empty saved state counts as "0". A "0" fret that still shows text, which can
-                ' only be a root fret kept by the clearing loop, is promoted to "1", so a fret
-                ' showing a note is never left at state 0.
-                If Vfretboard111xy(v, m, 2) = "" Then Vfretboard111xy(v, m, 2) = "0"
-                If Vfretboard111xy(v, m, 2) = "0" And fretArray(k).Text <> "" Then Vfretboard111xy(v, m, 2) = "1"
-
-                ' Every state "2" fret gets notecircle, the root included. The root branch below
-                ' replaces it with circleroot only when CircleCheckBox1 is checked; otherwise the
-                ' root keeps notecircle and gets red text.
-                If saved_scale(d, i + 1) = "2" Then
-                    fretArray(k).Image = notecircle
-                End If
-
-                If fretArray(k).Text = Keylist.Text Then
-                    If saved_scale(d, i + 1) = "2" Then
-                        If CircleCheckBox1.Checked = True Then
-                            fretArray(k).Image = circleroot
-                            fretArray(k).ForeColor = Drawing.Color.Black
-                        End If
-
-                        If CircleCheckBox1.Checked = False Then
-                            fretArray(k).ForeColor = Drawing.Color.Red
-
-                        End If
-
-                    End If
-
-                End If
-                i = i + 2
-                k = k + 1
-
-            Next
-
-        Next
-
-        ' This second pass copies the loaded states into FA2 for each string, whose frets start at
-        ' indexes 0, 23, 46, 69, 92 and 115. State 2 becomes 1 and state 1 becomes 0. Blank frets
-        ' keep the 0 set in the clearing loop.
-        For x = 0 To 22
-            If fretArray(x).Text <> "" Then
-
-                ' The state is held as text such as "2", and VB converts it for the comparison
-                ' with a number.
-                If Vfretboard111xy(1, x, 2) = 1 Then
-                    FA2(x, 1) = 0
-                End If
-
-                If Vfretboard111xy(1, x, 2) = 2 Then
-                    FA2(x, 1) = 1
-                End If
-            End If
-
-            If fretArray(x + 23).Text <> "" Then
-
-                If Vfretboard111xy(2, x, 2) = 1 Then
-                    FA2(x + 23, 1) = 0
-                End If
-
-                If Vfretboard111xy(2, x, 2) = 2 Then
-                    FA2(x + 23, 1) = 1
-                End If
-            End If
-
-            If fretArray(x + 46).Text <> "" Then
-
-                If Vfretboard111xy(3, x, 2) = 1 Then
-                    FA2(x + 46, 1) = 0
-                End If
-
-                If Vfretboard111xy(3, x, 2) = 2 Then
-                    FA2(x + 46, 1) = 1
-                End If
-            End If
-
-            If fretArray(x + 69).Text <> "" Then
-
-                If Vfretboard111xy(4, x, 2) = 1 Then
-                    FA2(x + 69, 1) = 0
-                End If
-
-                If Vfretboard111xy(4, x, 2) = 2 Then
-                    FA2(x + 69, 1) = 1
-                End If
-            End If
-
-            If fretArray(x + 92).Text <> "" Then
-
-                If Vfretboard111xy(5, x, 2) = 1 Then
-                    FA2(x + 92, 1) = 0
-                End If
-
-                If Vfretboard111xy(5, x, 2) = 2 Then
-                    FA2(x + 92, 1) = 1
-                End If
-            End If
-
-            If fretArray(x + 115).Text <> "" Then
-
-                If Vfretboard111xy(6, x, 2) = 1 Then
-                    FA2(x + 115, 1) = 0
-                End If
-
-                If Vfretboard111xy(6, x, 2) = 2 Then
-                    FA2(x + 115, 1) = 1
-                End If
-            End If
-        Next
+        loadpattern(saved_scale, d, Keylist.Text, fretArray, Vfretboard111xy, FA2, CircleCheckBox1.Checked, notecircle, circleroot)
         ' getsounds is called only after FA2 has been rebuilt from the loaded pattern.
         getsounds()
     End Sub
 
     Private Sub Save_button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_button.Click
-
-        If Saved_textbox.Text = "" Then
-            MsgBox("Please Choose a name for your scale")
-            Exit Sub
-        End If
-
+        ' makescale refuses an empty name.
         makescale()
     End Sub
 
     Private Sub Delete_button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_button.Click
-
-        ' SelectedIndex is -1 when nothing is selected. Exiting here keeps deletescale from being
-        ' called with no item.
-        If Saved_listbox.SelectedIndex = -1 Then
-            MsgBox("You have to select a pattern from the list on the left to delete it")
-            Exit Sub
-        End If
-
-        Dim that As String = MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel)
-        ' Storing the MsgBoxResult in a String gives its number, and only Yes is 6. No and Cancel
-        ' both leave the pattern untouched.
-        If that <> "6" Then Exit Sub
-
-        deletescale(Saved_listbox.SelectedItem)
-
+        ' Only a chosen pattern that the user agrees to delete goes, so No and Cancel leave it.
+        If deletechosen(Saved_listbox) Then deletescale(Saved_listbox.SelectedItem)
     End Sub
 
     Private Sub ScaleListBox_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleListBox.SelectedIndexChanged
@@ -239,24 +68,7 @@ Partial Public Class BassInvertor
         ' The toggle state is read from the button's own caption, so the caption must start as
         ' exactly "View Saved Patterns". Any other text makes the first click take the hide
         ' branch.
-        If SavedControl_button.Text = "View Saved Patterns" Then
-
-            Saved_listbox.Visible = True
-            Save_button.Visible = True
-            Delete_button.Visible = True
-            Saved_textbox.Visible = True
-            SavedControl_button.Text = "Close Saved Patterns"
-
-        Else
-            SavedControl_button.Text = "View Saved Patterns"
-
-            Saved_listbox.Visible = False
-            Save_button.Visible = False
-            Delete_button.Visible = False
-            Saved_textbox.Visible = False
-
-        End If
-
+        showsaved(SavedControl_button, Saved_listbox, Save_button, Delete_button, Saved_textbox)
     End Sub
 
     Private Sub E6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles E6.Click

@@ -8,84 +8,9 @@ Partial Public Class BassInvertor
     ''' note is due, so a pattern ends when no branch re-enables it.
     ''' </summary>
     Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Timer1.Enabled = False
-        If PL1.Checked = True Then
-            ' Runs from 0 to Number_note inclusive, so note_player needs at least Number_note + 1
-            ' entries. playing stays within that range in every branch below.
-            For i = 0 To Number_note
-                Midi.Note_Off(1, note_player(i) + transpose)
-            Next
-        End If
-        If PL2.Checked = True Then
-            Timer1.Enabled = False
-            Midi.Note_Off(1, note_player(playing) + transpose)
-            If playing < Number_note Then
-                playing += 1
-                Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-                ' "/" gives a Double, which is rounded into the Integer interval. For example,
-                ' 60000 / 120 gives 500 ms. A zero tempo gives Infinity, and the conversion
-                ' throws.
-                Timer1.Interval = notespeed / tempo
-                Timer1.Enabled = True
-            End If
-        End If
-        If PL3.Checked = True Then
-            Timer1.Enabled = False
-            Midi.Note_Off(1, note_player(playing) + transpose)
-            If playing > 0 Then
-                playing -= 1
-                Midi.Note_On(0, note_player(playing) + transpose - gatpitch, 127)
-                Timer1.Interval = notespeed / tempo
-                Timer1.Enabled = True
-            End If
-        End If
-        If PL4.Checked = True Then
-            Timer1.Enabled = False
-            Midi.Note_Off(1, note_player(playing) + transpose)
-            ' Up-then-down: reaching the top note turns the direction down for good. The run stops
-            ' at note 0.
-            If playing = Number_note Then
-                upperscale = False
-            End If
-            If upperscale = True Then
-                If playing < Number_note Then
-                    playing += 1
-                    Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-                    Timer1.Interval = notespeed / tempo
-                    Timer1.Enabled = True
-                End If
-            Else
-                If playing > 0 Then
-                    playing -= 1
-                    Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-                    Timer1.Interval = notespeed / tempo
-                    Timer1.Enabled = True
-                End If
-            End If
-        End If
-        If PL5.Checked = True Then
-            Timer1.Enabled = False
-            Midi.Note_Off(1, note_player(playing) + transpose)
-            ' Down-then-up: reaching note 0 turns the direction up. The run stops at the top note.
-            If playing = 0 Then
-                upperscale = True
-            End If
-            If upperscale = True Then
-                If playing < Number_note Then
-                    playing += 1
-                    Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-                    Timer1.Interval = notespeed / tempo
-                    Timer1.Enabled = True
-                End If
-            Else
-                If playing > 0 Then
-                    playing -= 1
-                    Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-                    Timer1.Interval = notespeed / tempo
-                    Timer1.Enabled = True
-                End If
-            End If
-        End If
+        ' "/" gives a Double, which is rounded into the Integer interval. For example, 60000 / 120
+        ' gives 500 ms. A zero tempo gives Infinity, and the conversion throws.
+        stepnotes(playmode(PL1, PL2, PL3, PL4, PL5), 1, note_player, Number_note, transpose, playing, upperscale, Timer1, notespeed / tempo)
     End Sub
     Private Sub AcousticBassToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcousticBassToolStripMenuItem.Click
         ' Program numbers follow zero-based General MIDI: 32 acoustic, 33 electric finger, 35

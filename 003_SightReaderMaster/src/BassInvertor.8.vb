@@ -10,18 +10,6 @@ Partial Public Class BassInvertor
     ''' a pattern as makescale writes them) into saved_scale and lists their names.
     ''' </summary>
     Private Sub populate_savedlist()
-        Dim f As Integer = FreeFile()
-        Dim r As Integer = 0
-        Array.Clear(saved_scale, 0, saved_scale.Length)
-        Saved_listbox.Items.Clear()
-        FileOpen(f, Fappdata & "\data\saved_" & instrum & "bassinvertor.swc", OpenMode.Input)
-        Do Until EOF(f) Or r > 200
-            For c = 0 To 276
-                Input(f, saved_scale(r, c))
-            Next
-            Saved_listbox.Items.Add(saved_scale(r, 0))
-            r += 1
-        Loop
-        FileClose(f)
+        readpatterns(saved_scale, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 End Class

@@ -315,76 +315,8 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub makescale()
-        Dim counter As Integer
-        Dim variable0 As Integer
-        Dim variable2 As Integer
-        Dim variable3 As Integer
-        Dim variable1 As Integer
-        Dim testvalue2 As Boolean
-        Dim temp_x_value As String
-        Dim temp_y_value As String
-        variable0 = 0
-continue_search:
-        ' The new pattern takes the first row with an empty name. Names are not checked for
-        ' duplicates, so saving an existing name adds a second row.
-        testvalue2 = Not (saved_scale(variable0, 0) = "")
-        If testvalue2 Then
-            variable0 += 1
-            GoTo continue_search
-        End If
-
-        saved_scale(variable0, 0) = Saved_textbox.Text
-        saved_scale(variable0, 1) = Keylist.Text
-
-        variable1 = 2
-        variable2 = 1
-        Do
-
-            variable3 = 0
-            Do
-                ' Board cell k goes to columns 2+2k and 3+2k, with the fret loop innermost to
-                ' match the load order.
-                temp_x_value = Vfretboard111xy(variable2, variable3, 1)
-                temp_y_value = Vfretboard111xy(variable2, variable3, 2)
-                saved_scale(variable0, variable1) = temp_x_value
-                saved_scale(variable0, variable1 + 1) = temp_y_value
-                variable1 = variable1
-                variable1 += 2
-                variable3 += 1
-            Loop While variable3 <= 22
-            variable2 += 1
-        Loop While variable2 <= 6
-
-        ' instrum must be 4, 5 or 6: each has its own file, and no other value opens file 1.
-        If (instrum = 4) Then
-            ' Output mode truncates the file, so every named row is written out again.
-            FileOpen(1, Fappdata + "\data\saved_4bassinvertor.swc", OpenMode.Output)
-        End If
-        If (instrum = 5) Then
-            FileOpen(1, Fappdata + "\data\saved_5bassinvertor.swc", OpenMode.Output)
-        End If
-        If (instrum = 6) Then
-            FileOpen(1, Fappdata + "\data\saved_6bassinvertor.swc", OpenMode.Output)
-        End If
-        variable1 = 0
-        ' Rows with an empty name are skipped, so gaps in the table are not written.
-        Do
-            testvalue2 = Not (saved_scale(variable1, 0) = "")
-            If testvalue2 Then
-                variable0 = 0
-                Do
-                    Write(1, saved_scale(variable1, variable0))
-                    variable0 += 1
-                Loop While variable0 <= 276
-            End If
-
-            variable1 += 1
-        Loop While variable1 <= 200
-
-        FileClose(1)
-        Saved_textbox.Text = "" ' clear the text box
+        savepattern(saved_scale, Saved_textbox, Keylist.Text, Vfretboard111xy, "saved_" & instrum & "bassinvertor.swc")
         populate_savedlist()
-
     End Sub
 
     Private Sub Delete_button_Click(ByVal sender As System.Object, _
@@ -405,37 +337,9 @@ continue_search:
     End Sub
 
     Private Sub deletescale(ByVal b As String)
-        Dim counter As Integer
-        Dim variable0 As Integer
-        Dim variable2 As Integer
-        Dim variable1 As Integer
-        counter = 1
-        variable2 = 2
-        counter -= 1
         ' Rewrites the file with every named row except those named b, so all rows sharing that
         ' name go at once.
-        FileOpen(1, Fappdata + "\data\saved_" & instrum & "bassinvertor.swc", OpenMode.Output)
-
-        variable0 = 0
-
-        Do
-
-            If (Not (saved_scale(variable0, 0) = "")) Then
-                If (Not (saved_scale(variable0, 0) = b)) Then
-
-                    variable1 = 0
-                    Do
-                        Write(1, saved_scale(variable0, variable1))
-                        variable1 += 1
-                    Loop While variable1 <= 276
-                End If
-            End If
-
-            variable0 += 1
-        Loop While variable0 <= 200
-
-        FileClose(1)
-
+        writepatterns(saved_scale, b, "saved_" & instrum & "bassinvertor.swc")
         populate_savedlist()
     End Sub
 
@@ -468,28 +372,10 @@ continue_search:
     End Sub
 
     Private Sub getsounds()
-        Dim counter As Integer
         ' Rebuilds the play list from FA2 in index order, string by string and fret by fret, so up
         ' and down follow that order, not sorted pitch. Number_note ends as the last filled index,
         ' or -1 when nothing is marked.
-        Number_note = 0
-        counter = 0
-        Do
-            ' Zeroing first lets note_player(0) = 0 stand for an empty list, which Button3_Click
-            ' checks.
-            note_player(counter) = 0
-            counter += 1
-        Loop While counter <= 137
-
-        counter = 0
-        Do
-            If (FA2(counter, 1) = 1) Then
-                note_player(Number_note) = note_sounds(counter)
-                Number_note += 1
-            End If
-            counter += 1
-        Loop While counter <= 137
-        Number_note = Number_note - 1
+        Number_note = marknotes(FA2, note_sounds, note_player)
     End Sub
 
     Private Sub Assignsounds()
@@ -537,20 +423,7 @@ continue_search:
 
     End Sub
     Private Sub player1()
-        Dim variable0 As Integer
         Dim testvariable10 As Boolean
-        Dim testvariable11 As Boolean
-
-
-        ' update alarm interval
-        Timer1.Interval = (notespeed / tempo) ' this value times 60 makes associated bpm
-        variable0 = 0
-        ' Silences every key on channels 0 and 1 so notes from a previous run do not hang.
-        Do
-            Midi.Note_Off(1, variable0)
-            Midi.Note_Off(0, variable0)
-            variable0 += 1
-        Loop While variable0 <= 127
 
         ' transpose is -12 for 4 strings and -17 for 5 or 6, and must be set before any Note_On
         ' below.
@@ -567,58 +440,8 @@ continue_search:
             transpose = -17
         End If
 
-        testvariable10 = PL1.Checked
-        If testvariable10 Then
-            ' All marked notes start at once; a Number_note of -1 skips the loop.
-            For variable0 = 0 To Number_note
-                ' The sent pitch is the table value plus transpose less gatpitch; on a 4-string,
-                ' index 0 gives 40 - 12 = 28 before gatpitch.
-                Midi.Note_On(1, note_player(variable0) + transpose - gatpitch, 127)
-            Next
-            ' This overrides the tempo interval set above.
-            Timer1.Interval = 2000 ' play for 2 seconds
-            Timer1.Enabled = True
-        End If
-
-        testvariable10 = PL2.Checked
-        If testvariable10 Then
-
-            playing = 0
-
-            ' Modes 2 and 4 start at the first list entry, modes 3 and 5 at the last; upperscale
-            ' records the direction for modes 4 and 5.
-            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-
-            Timer1.Enabled = True
-        End If
-
-        testvariable10 = PL3.Checked
-        If testvariable10 Then
-            playing = Number_note
-
-            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-
-            Timer1.Enabled = True
-        End If
-
-        testvariable10 = PL4.Checked
-        If testvariable10 Then
-            playing = 0
-
-            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-            upperscale = True
-            Timer1.Enabled = True
-        End If
-
-        testvariable11 = PL5.Checked
-        If testvariable11 Then
-            playing = Number_note
-
-            Midi.Note_On(1, note_player(playing) + transpose - gatpitch, 127)
-            upperscale = False
-            Timer1.Enabled = True
-        End If
-
+        ' On a 4-string, index 0 sends 40 - 12 = 28 less gatpitch.
+        playnotes(playmode(PL1, PL2, PL3, PL4, PL5), 1, note_player, Number_note, transpose, playing, upperscale, Timer1, notespeed / tempo)
     End Sub
 
     ''' <summary>
@@ -639,39 +462,15 @@ continue_search:
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-
-        Dim variable0 As Integer
-
-        variable0 = 0
-        Do
-            ' Only channel 1, the channel player1 plays on, is silenced here.
-            Midi.Note_Off(1, variable0)
-            variable0 += 1
-        Loop While variable0 <= 127
-        Timer1.Enabled = False
+        ' Only channel 1, the channel player1 plays on, is silenced here.
+        stopnotes(1, Timer1)
     End Sub
 
     ''' <summary>
     ''' Each step halves the note length; any other item leaves notespeed unchanged.
     ''' </summary>
     Private Sub Notespeed_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Notespeed_list.SelectedIndexChanged
-        Dim testvalue2 As Boolean
-        testvalue2 = Notespeed_list.Text = "1/4 notes"
-        If testvalue2 Then
-            notespeed = 60000 ' milliseconds for basenote 60bpm
-        End If
-        testvalue2 = Notespeed_list.Text = "1/8 notes"
-        If testvalue2 Then
-            notespeed = 30000
-        End If
-        testvalue2 = Notespeed_list.Text = "1/16 notes"
-        If testvalue2 Then
-            notespeed = 15000
-        End If
-        testvalue2 = Notespeed_list.Text = "1/32 notes"
-        If testvalue2 Then
-            notespeed = 7500
-        End If
+        notespeed = notelength(Notespeed_list.Text, notespeed)
     End Sub
 
     Private Sub Inv_down_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inv_down.Click
