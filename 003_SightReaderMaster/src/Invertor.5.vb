@@ -173,7 +173,7 @@ Partial Public Class Invertor
     ''' <summary>
     ''' Sets up the board: the control arrays, the fret names from the designer labels (the notes
     ''' rootnote_change spells by key), the marker names add_marker matches, and the key and scale
-    ''' lists. Setting Keylist draws the key of C.
+    ''' lists, the tempo, note length and saved patterns. Setting Keylist draws the key of C.
     ''' </summary>
     Private Sub Invertor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.GFW
@@ -188,6 +188,9 @@ Partial Public Class Invertor
             FA(x, 1) = "0"
             AddHandler fretArray(x).MouseHover, AddressOf ToolTiper
         Next
+        tempo = TempoTrackBar.Value
+        Notespeed_list.Text = "1/4 notes"
+        populate_savedlist()
         populate_scalelist()
         For x = 1 To 20
             Keylist.Items.Add(keynames(x))
