@@ -1,32 +1,16 @@
 Partial Public Class BassInvertor
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Loads a saved pattern by name. It sets the pattern's key, restores note text and state for
-    ''' all 138 frets (6 strings × 23 frets), then rebuilds FA2 and calls getsounds.
-    ''' </summary>
     Private Sub Saved_listbox_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Saved_listbox.SelectedIndexChanged
-        ' All rows 0 to 200 are scanned, and the last row with a matching name wins. If no row
-        ' matches, row 0 is loaded.
-        Dim d As Integer = findpattern(saved_scale, Saved_listbox.Text)
-
-        ' The key must be set and rootnote_change run before the pattern is loaded, because that
-        ' keeps every fret whose text equals Keylist.Text.
-        Keylist.Text = saved_scale(d, 1)
-        rootnote_change()
-        loadpattern(saved_scale, d, Keylist.Text, fretArray, Vfretboard111xy, FA2, CircleCheckBox1.Checked, notecircle, circleroot)
-        ' getsounds is called only after FA2 has been rebuilt from the loaded pattern.
-        getsounds()
+        loadpattern(Saved_listbox, saved_scale, Keylist, fretArray, FA2, Vfretboard111xy, notecircle, circleroot, CircleCheckBox1, AddressOf rootnote_change, AddressOf getsounds)
     End Sub
 
     Private Sub Save_button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_button.Click
-        ' makescale refuses an empty name.
-        makescale()
+        savepattern(saved_scale, Saved_textbox, Keylist, Vfretboard111xy, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 
     Private Sub Delete_button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_button.Click
-        ' Only a chosen pattern that the user agrees to delete goes, so No and Cancel leave it.
-        If deletechosen(Saved_listbox) Then deletescale(Saved_listbox.SelectedItem)
+        deletepattern(Saved_listbox, saved_scale, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 
     Private Sub ScaleListBox_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleListBox.SelectedIndexChanged
@@ -65,9 +49,6 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub SavedControl_button_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SavedControl_button.Click
-        ' The toggle state is read from the button's own caption, so the caption must start as
-        ' exactly "View Saved Patterns". Any other text makes the first click take the hide
-        ' branch.
         showsaved(SavedControl_button, Saved_listbox, Save_button, Delete_button, Saved_textbox)
     End Sub
 

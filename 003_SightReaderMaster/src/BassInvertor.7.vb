@@ -3,14 +3,8 @@ Partial Public Class BassInvertor
 
 
 
-    ''' <summary>
-    ''' Timer1 runs one note at a time. Each tick stops it first and re-arms it only when another
-    ''' note is due, so a pattern ends when no branch re-enables it.
-    ''' </summary>
     Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' "/" gives a Double, which is rounded into the Integer interval. For example, 60000 / 120
-        ' gives 500 ms. A zero tempo gives Infinity, and the conversion throws.
-        stepnotes(playmode(PL1, PL2, PL3, PL4, PL5), 1, note_player, Number_note, transpose, playing, upperscale, Timer1, notespeed / tempo)
+        nextnote(Timer1, PL1, PL2, PL3, PL4, PL5, note_player, Number_note, playing, upperscale, notespeed, tempo, transpose, 1)
     End Sub
     Private Sub AcousticBassToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcousticBassToolStripMenuItem.Click
         ' Program numbers follow zero-based General MIDI: 32 acoustic, 33 electric finger, 35

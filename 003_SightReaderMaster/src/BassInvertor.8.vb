@@ -5,11 +5,7 @@ Partial Public Class BassInvertor
         SightReader_Module.populate_scalelist(ScaleListBox, Chordslistbox)
     End Sub
 
-    ''' <summary>
-    ''' Reads the saved patterns of the current bass (saved_4, _5 or _6bassinvertor.swc, 277 fields
-    ''' a pattern as makescale writes them) into saved_scale and lists their names.
-    ''' </summary>
     Private Sub populate_savedlist()
-        readpatterns(saved_scale, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
+        Invertor_Module.populate_savedlist(saved_scale, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 End Class

@@ -315,8 +315,7 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub makescale()
-        savepattern(saved_scale, Saved_textbox, Keylist.Text, Vfretboard111xy, "saved_" & instrum & "bassinvertor.swc")
-        populate_savedlist()
+        Invertor_Module.makescale(saved_scale, Saved_textbox, Keylist, Vfretboard111xy, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 
     Private Sub Delete_button_Click(ByVal sender As System.Object, _
@@ -337,10 +336,7 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub deletescale(ByVal b As String)
-        ' Rewrites the file with every named row except those named b, so all rows sharing that
-        ' name go at once.
-        writepatterns(saved_scale, b, "saved_" & instrum & "bassinvertor.swc")
-        populate_savedlist()
+        Invertor_Module.deletescale(b, saved_scale, Saved_listbox, "saved_" & instrum & "bassinvertor.swc")
     End Sub
 
     Private Sub BassInvertor_Resize(ByVal sender As Object, _
@@ -372,10 +368,28 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub getsounds()
+        Dim counter As Integer
         ' Rebuilds the play list from FA2 in index order, string by string and fret by fret, so up
         ' and down follow that order, not sorted pitch. Number_note ends as the last filled index,
         ' or -1 when nothing is marked.
-        Number_note = marknotes(FA2, note_sounds, note_player)
+        Number_note = 0
+        counter = 0
+        Do
+            ' Zeroing first lets note_player(0) = 0 stand for an empty list, which Button3_Click
+            ' checks.
+            note_player(counter) = 0
+            counter += 1
+        Loop While counter <= 137
+
+        counter = 0
+        Do
+            If (FA2(counter, 1) = 1) Then
+                note_player(Number_note) = note_sounds(counter)
+                Number_note += 1
+            End If
+            counter += 1
+        Loop While counter <= 137
+        Number_note = Number_note - 1
     End Sub
 
     Private Sub Assignsounds()
@@ -399,49 +413,7 @@ Partial Public Class BassInvertor
         Tempo_label.Text = tempo
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-
-        Dim testvariable1 As Boolean
-
-        ' A real entry is at least 40, so 0 here means no cell is marked.
-        testvariable1 = Not (note_player(0) = 0)
-        If testvariable1 Then
-            player1()
-        End If
-        testvariable1 = instrum = 4
-        If testvariable1 Then
-            transpose = -12
-        End If
-        testvariable1 = instrum = 5
-        If testvariable1 Then
-            transpose = -17
-        End If
-        testvariable1 = instrum = 6
-        If testvariable1 Then
-            transpose = -17
-        End If
-
-
-    End Sub
-    Private Sub player1()
-        Dim testvariable10 As Boolean
-
-        ' transpose is -12 for 4 strings and -17 for 5 or 6, and must be set before any Note_On
-        ' below.
-        testvariable10 = instrum = 4
-        If testvariable10 Then
-            transpose = -12
-        End If
-        testvariable10 = instrum = 5
-        If testvariable10 Then
-            transpose = -17
-        End If
-        testvariable10 = instrum = 6
-        If testvariable10 Then
-            transpose = -17
-        End If
-
-        ' On a 4-string, index 0 sends 40 - 12 = 28 less gatpitch.
-        playnotes(playmode(PL1, PL2, PL3, PL4, PL5), 1, note_player, Number_note, transpose, playing, upperscale, Timer1, notespeed / tempo)
+        playpattern(Timer1, PL1, PL2, PL3, PL4, PL5, note_player, Number_note, playing, upperscale, notespeed, tempo, instrum, transpose, 1)
     End Sub
 
     ''' <summary>
@@ -462,15 +434,11 @@ Partial Public Class BassInvertor
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        ' Only channel 1, the channel player1 plays on, is silenced here.
-        stopnotes(1, Timer1)
+        stopnotes(Timer1, 1)
     End Sub
 
-    ''' <summary>
-    ''' Each step halves the note length; any other item leaves notespeed unchanged.
-    ''' </summary>
     Private Sub Notespeed_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Notespeed_list.SelectedIndexChanged
-        notespeed = notelength(Notespeed_list.Text, notespeed)
+        setnotespeed(Notespeed_list, notespeed)
     End Sub
 
     Private Sub Inv_down_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Inv_down.Click

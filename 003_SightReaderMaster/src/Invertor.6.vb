@@ -16,26 +16,33 @@ Partial Public Class Invertor
     ''' Number_note ends as the last filled index, -1 when nothing is marked.
     ''' </summary>
     Private Sub getsounds()
+        Number_note = -1
         For i = 0 To 137
             note_sounds(i) = Choose(i \ 23 + 1, 40, 45, 50, 55, 59, 64) + i Mod 23
+            note_player(i) = 0
         Next
-        Number_note = marknotes(FA, note_sounds, note_player)
+        For i = 0 To 137
+            If FA(i, 1) = "1" Then
+                Number_note += 1
+                note_player(Number_note) = note_sounds(i)
+            End If
+        Next
     End Sub
 
     ''' <summary>
-    ''' Play, its timer and Stop work as the Bass Invertor's, on channel 0, the channel the Sounds
-    ''' menu sets, at the guitar's own pitch (no transpose).
+    ''' Play, its timer and Stop are the Bass Invertor's, on channel 0 (the channel the Sounds menu
+    ''' sets) at the guitar's own pitch: no instrum, no transpose.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        playnotes(playmode(PL1, PL2, PL3, PL4, PL5), 0, note_player, Number_note, 0, playing, upperscale, Timer1, notespeed / tempo)
+        playpattern(Timer1, PL1, PL2, PL3, PL4, PL5, note_player, Number_note, playing, upperscale, notespeed, tempo, 0, 0, 0)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        stepnotes(playmode(PL1, PL2, PL3, PL4, PL5), 0, note_player, Number_note, 0, playing, upperscale, Timer1, notespeed / tempo)
+        nextnote(Timer1, PL1, PL2, PL3, PL4, PL5, note_player, Number_note, playing, upperscale, notespeed, tempo, 0, 0)
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        stopnotes(0, Timer1)
+        stopnotes(Timer1, 0)
     End Sub
 
     Private Sub TempoTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TempoTrackBar.Scroll
@@ -44,7 +51,7 @@ Partial Public Class Invertor
     End Sub
 
     Private Sub Notespeed_list_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Notespeed_list.SelectedIndexChanged
-        notespeed = notelength(Notespeed_list.Text, notespeed)
+        setnotespeed(Notespeed_list, notespeed)
     End Sub
 
     Private Sub ClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearButton.Click
@@ -56,30 +63,18 @@ Partial Public Class Invertor
     End Sub
 
     Private Sub populate_savedlist()
-        readpatterns(saved_scale, Saved_listbox, savedfile)
+        Invertor_Module.populate_savedlist(saved_scale, Saved_listbox, savedfile)
     End Sub
 
     Private Sub Save_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_button.Click
-        savepattern(saved_scale, Saved_textbox, Keylist.Text, vfretboard1xy, savedfile)
-        populate_savedlist()
+        savepattern(saved_scale, Saved_textbox, Keylist, vfretboard1xy, Saved_listbox, savedfile)
     End Sub
 
     Private Sub Delete_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_button.Click
-        If deletechosen(Saved_listbox) Then
-            writepatterns(saved_scale, Saved_listbox.SelectedItem, savedfile)
-            populate_savedlist()
-        End If
+        deletepattern(Saved_listbox, saved_scale, savedfile)
     End Sub
 
-    ''' <summary>
-    ''' Loads the chosen pattern: its key is drawn first, since loadpattern keeps the frets showing
-    ''' the root, then its frets, marks and play list.
-    ''' </summary>
     Private Sub Saved_listbox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Saved_listbox.SelectedIndexChanged
-        Dim d As Integer = findpattern(saved_scale, Saved_listbox.Text)
-        Keylist.Text = saved_scale(d, 1)
-        rootnote_change()
-        loadpattern(saved_scale, d, Keylist.Text, fretArray, vfretboard1xy, FA, CircleCheckBox1.Checked, notecircle, circleroot)
-        getsounds()
+        loadpattern(Saved_listbox, saved_scale, Keylist, fretArray, FA, vfretboard1xy, notecircle, circleroot, CircleCheckBox1, AddressOf rootnote_change, AddressOf getsounds)
     End Sub
 End Class
