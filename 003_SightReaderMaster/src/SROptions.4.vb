@@ -58,10 +58,6 @@ Partial Public Class SROptions
                     octave = Mid(text1, Len(text1), 1)
                     If fretarray(maxin).Text <> "" Then
                         vfrets(maxin, 0) = fretarray(maxin).Text & octave
-                        ' In this branch the index advances only when the label has text, so file
-                        ' lines are matched to labelled cells in order. In the other branches
-                        ' every non-blank line uses up one cell, whether or not that cell's label
-                        ' has text.
                         If maxin = 46 Then
                             vfrets(maxin, 0) = "B2"
                         End If
@@ -72,8 +68,8 @@ Partial Public Class SROptions
                         If maxin = 68 Then
                             vfrets(maxin, 0) = "B2"
                         End If
-                        maxin += 1
                     End If
+                    maxin += 1
                     If vfrets(68, 0) = "B1" Then
                         vfrets(68, 0) = "B2"
                     End If

@@ -605,9 +605,44 @@ Partial Public Class SROptions
         Bassguitar.Checked = Not ToolStripMenuItem2.Checked
         instrumentname = "Guitar"
         If Bassguitar.Checked Then instrumentname = sender.Text & " Bass"
+        showinstrument()
         fretboardclick = False
         loadscale()
         fretboardposition()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the fretboard of the instrument in instrumentname: each fret label takes its note from
+    ''' the instrument's names file (one name a fret, "-" where the instrument has no string, whose
+    ''' labels are disabled and string box hidden), a bass's string boxes are named by their open
+    ''' notes, SRWindow takes the instrument's view and clef, and the note names and tones it draws
+    ''' and plays are loaded, a bass's 20 above its pitch since SRWindow lowers them.
+    ''' </summary>
+    Friend Sub showinstrument()
+        Dim n As String = ""
+        Dim f As Integer = FreeFile()
+        Dim strings() As CheckBox = {EstringCB, AstringCB, DstringCB, GstringCB, BstringCB, HEstringCB}
+        Static guitarstrings() As String = Array.ConvertAll(strings, Function(c) c.Text)
+        FileOpen(f, Fappdata & "\data\" & If(Bassguitar.Checked, "Bass" & Mid(instrumentname, 1, 1), "") & "Notenames.swc", OpenMode.Input)
+        For i = 0 To 95
+            Input(f, n)
+            fretarray(i).Enabled = (n <> "-")
+            strings(i \ 16).Visible = (n <> "-")
+            addscalefretboardnotes(i) = If(n = "-", "", Mid(n, 1, Len(n) - 1))
+            If i Mod 16 = 0 Then strings(i \ 16).Text = If(Bassguitar.Checked, addscalefretboardnotes(i), guitarstrings(i \ 16))
+        Next
+        FileClose(f)
+        If Bassguitar.Checked Then
+            get_bassnotenames(instrumentname, 20)
+        Else
+            get_notenames()
+        End If
+        Select Case instrumentname
+            Case "4 String Bass" : SRWindow.Bass4String.PerformClick()
+            Case "5 String Bass" : SRWindow.Bass5String.PerformClick()
+            Case "6 String Bass" : SRWindow.Bass6String.PerformClick()
+            Case Else : If Not SRWindow.GatConcert.Checked Then SRWindow.Gatnormal.PerformClick()
+        End Select
     End Sub
 
     ''' <summary>
@@ -637,6 +672,7 @@ Partial Public Class SROptions
         ToolStripMenuItem5.Checked = (f(1) = "4 String Bass")
         ToolStripMenuItem6.Checked = (f(1) = "5 String Bass")
         ToolStripMenuItem7.Checked = (f(1) = "6 String Bass")
+        showinstrument()
         EstringCB.Checked = (f(2) = "T")
         AstringCB.Checked = (f(3) = "T")
         DstringCB.Checked = (f(4) = "T")

@@ -138,6 +138,8 @@ Partial Public Class SRWindow
         notevol1.myscale = 0.4
 
         SROptions.Show()
+        ' The note names loaded above are the guitar's: the options put back the chosen instrument's.
+        SROptions.showinstrument()
 
     End Sub
     Private Sub OptionsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

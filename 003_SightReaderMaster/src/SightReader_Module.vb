@@ -2,8 +2,10 @@
 ''' State shared by SightReader Master, its options page, the theory tools and the note classes, and
 ''' the note-name routines. The chord and scale routines are in SightReader_Module.2.vb.
 ''' Note names are a letter, an accidental ("", "#", "b", "x" or "^") and an octave digit. Octaves
-''' are counted from the instrument's lowest E, so "E0" is the guitar's open low E and "Eb1" lies
-''' just below "E1".
+''' start on E (the guitar's names, which the theory tools' bass clef takes an octave down) and on B
+''' on a bass fretboard, and a flat of that letter lies in the octave below: "E0" is the guitar's
+''' open low E and "Eb0" the tone under "E1"; "B0" is the 5 string bass's low B, "E0" its open low
+''' E and "Bb0" the tone under "B1".
 ''' </summary>
 Partial Module SightReader_Module
     Public fretboardclick As Boolean
@@ -38,24 +40,32 @@ Partial Module SightReader_Module
     'Note names of the loaded clef (0 name, 1 tone) and how many there are
     Public notevalues(200, 1) As String
     Public testrange As Integer
-    Private clefstep As Integer = 11    'step of the middle stave line: B1 in treble, D0 in bass
-    Private clefE0 As Integer = 40      'MIDI tone of E0
+    Private clefstep As Integer = 11    'step of the middle stave line: B1 in treble, D0 in bass (D1 a bass's)
+    Private clefletters As String = "EFGABCD"   'letters of an octave from the one it starts on
+    Private clef0 As Integer = 40       'MIDI tone of octave 0's first note: E0 on guitar, B0 on bass
     Private keyaccs(6) As String        'accidental the key gives C, D, E, F, G, A and B
 
+    ''' <summary>True for a flat of an octave's first letter, such as "Eb0", which lies under the next
+    ''' octave's ("E1") and is drawn on its line.</summary>
+    Private Function flatfirst(ByVal note As String) As Boolean
+        Return Left(note, 1) = Left(clefletters, 1) And Mid(note, 2, 1) Like "[b^]"
+    End Function
+
     Private Function notestep(ByVal note As String) As Integer
-        Return Val(Right(note, 1)) * 7 + InStr("EFGABCD", Left(note, 1)) - 1
+        Return Val(Right(note, 1)) * 7 + InStr(clefletters, Left(note, 1)) - 1 + If(flatfirst(note), 7, 0)
     End Function
 
     ''' <summary>MIDI tone of a note name, 0 for none.</summary>
     Public Function notetone(ByVal note As String) As Integer
         If note = "" Then Return 0
-        notetone = clefE0 + Val(Right(note, 1)) * 12 + Choose(InStr("EFGABCD", Left(note, 1)), 0, 1, 3, 5, 7, 8, 10)
+        notetone = clef0 + Val(Right(note, 1)) * 12 + (InStr("C D EF G A B", Left(note, 1)) - InStr("C D EF G A B", Left(clefletters, 1)) + 12) Mod 12
         Select Case Mid(note, 2, Len(note) - 2)
             Case "#" : notetone += 1
             Case "x" : notetone += 2
             Case "b" : notetone -= 1
             Case "^" : notetone -= 2
         End Select
+        If flatfirst(note) Then notetone += 12
     End Function
 
     ''' <summary>y of the note glyph on the stave: 77 is the middle line, 6 pixels a step.</summary>
@@ -77,19 +87,26 @@ Partial Module SightReader_Module
 
     ''' <summary>Loads the treble note names that the guitar fretboard shows.</summary>
     Public Sub get_notenames()
-        loadnotenames("Notenames.swc", 11, 40)
+        loadnotenames("Notenames.swc", "EFGABCD", 11, 40)
     End Sub
 
-    ''' <summary>Loads the bass-clef note names of the 4 string bass fretboard.</summary>
-    Public Sub get_bassnotenames()
-        loadnotenames("Bass4Notenames.swc", 6, 28)
+    ''' <summary>Loads the bass-clef note names: the guitar's an octave down, or those of the bass
+    ''' fretboard named (such as "5 String Bass") with tones lift above its pitch, as SightReader
+    ''' Master lowers its bass tones by 20.</summary>
+    Public Sub get_bassnotenames(Optional ByVal bass As String = "", Optional ByVal lift As Integer = 0)
+        If bass = "" Then
+            loadnotenames("Notenames.swc", "EFGABCD", 6, 28)
+        Else
+            loadnotenames("Bass" & Left(bass, 1) & "Notenames.swc", "BCDEFGA", 9, 23 + lift)
+        End If
     End Sub
 
-    Private Sub loadnotenames(ByVal file As String, ByVal middlestep As Integer, ByVal e0tone As Integer)
+    Private Sub loadnotenames(ByVal file As String, ByVal letters As String, ByVal middlestep As Integer, ByVal tone0 As Integer)
         Dim n As String = ""
         Dim f As Integer = FreeFile()
+        clefletters = letters
         clefstep = middlestep
-        clefE0 = e0tone
+        clef0 = tone0
         testrange = 0
         For i = 0 To 200
             notevalues(i, 0) = ""
