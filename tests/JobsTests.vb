@@ -69,7 +69,8 @@ Public Class JobsTests
 
     <Fact>
     Public Sub ResourcesLoadsThePictureChosen()
-        Dim picture = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".jpg")
+        ' Its own folder, since Mono's dialog deadlocks while it makes thumbnails of the folder it shows.
+        Dim picture = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName, "picture.jpg")
         Using b As New Bitmap(37, 21)
             b.Save(picture, Imaging.ImageFormat.Jpeg)
         End Using

@@ -20,7 +20,9 @@ done
 export DISPLAY=":$(head -n1 "$data/display")"
 xdpyinfo >/dev/null || { cat "$data/xvfb.log"; exit 1; }
 # Mono may crash in GDI+ finalizers after the last test has run, so the results file, not the exit code, decides.
-timeout 1200 mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -noappdomain -xml "$results" || true
+# HOME is the fresh folder too, so Mono's file dialogs start from a folder of their own each run: they
+# deadlock on closing while they still make thumbnails of pictures in the folder they show.
+HOME="$data" timeout 1200 mono "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/Tests.dll -noshadow -parallel none -noappdomain -xml "$results" || true
 python3 - "$results" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")
