@@ -1,21 +1,4 @@
 Public Class InvertorTests
-    ' Runs act while a timer answers the message box it opens with the button named answer, as a
-    ' user would; says whether a box was answered.
-    Private Function Answered(ByVal answer As String, ByVal act As Action) As Boolean
-        Dim done As Boolean = False
-        Using t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal).ToList()
-                                       box.Controls.OfType(Of Button)().First(Function(b) b.Text = answer).PerformClick()
-                                       done = True
-                                   Next
-                               End Sub
-            t.Start()
-            act()
-        End Using
-        Return done
-    End Function
-
     ' The marked frets play descending from the highest (G on the high E string, 67) one a tick;
     ' Stop ends the run, and after Clear Fretboard Play has nothing to play.
     <Fact>

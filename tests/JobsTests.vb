@@ -1,53 +1,16 @@
 Public Class JobsTests
     Private ReadOnly F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
-    Private Declare Function dup Lib "libc" (ByVal fd As Integer) As Integer
-    Private Declare Function dup2 Lib "libc" (ByVal fd As Integer, ByVal fd2 As Integer) As Integer
-    Private Declare Function close Lib "libc" (ByVal fd As Integer) As Integer
-
-    ' The MIDI stand-in prints each message it is sent on standard error: this gathers what an action sends.
-    Private Function MidiSent(ByVal action As Action) As String()
-        Dim file = Path.GetTempFileName()
-        Dim saved = dup(2)
-        Using out = IO.File.OpenWrite(file)
-            dup2(out.SafeFileHandle.DangerousGetHandle().ToInt32(), 2)
-            action()
-            dup2(saved, 2)
-            close(saved)
-        End Using
-        Dim lines = IO.File.ReadAllLines(file)
-        IO.File.Delete(file)
-        Return lines
-    End Function
-
-    ' Answers a file dialog as a user would, typing the name into its box and pressing Open or Save, then closes
-    ' the message boxes that follow; disposing the timer ends it.
-    Private Function Answer(ByVal dialog As FileDialog, ByVal name As String) As Timer
-        Dim inner = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(dialog)
-        Dim t As New Timer With {.Interval = 300, .Enabled = True}
-        AddHandler t.Tick, Sub()
-                               If CType(inner("fileNameComboBox"), ComboBox).Visible Then
-                                   CType(inner("fileNameComboBox"), ComboBox).Text = name
-                                   CType(inner("openSaveButton"), Button).PerformClick()
-                               End If
-                               For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.GetType().Name = "MessageBoxForm").ToList()
-                                   m.Close()
-                               Next
-                           End Sub
-        Return t
-    End Function
 
     <Fact>
     Public Sub AbilityTrainerPlaysBackItsRecording()
         Using f As New AbilityTrainer()
             f.Show()
             Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-            Dim until = DateTime.Now.AddSeconds(2)
-            While DateTime.Now < until : Application.DoEvents() : End While
+            Pump(2000)
             Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-            until = DateTime.Now.AddSeconds(10)
-            While Not f.RecBttn.Enabled AndAlso DateTime.Now < until : Application.DoEvents() : End While
+            Pump(10000, Function() f.RecBttn.Enabled)
             Raise(f, "KeyDown", New KeyEventArgs(Keys.P))
-            While f.Player.Ctlcontrols.currentPosition < 1 AndAlso DateTime.Now < until : Application.DoEvents() : End While
+            Pump(10000, Function() f.Player.Ctlcontrols.currentPosition >= 1)
             Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, f.Player.playState)
             Assert.InRange(f.Player.currentMedia.duration, 2.4, 3.2) ' two seconds and the half second the stop waits
         End Using
