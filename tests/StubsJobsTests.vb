@@ -10,8 +10,7 @@ Public Class StubsJobsTests
         While watch.ElapsedMilliseconds < 1500 : Application.DoEvents() : End While
         Raise(rec.RecorderBttn, "Load")
         ' The player learns the take's duration once it has opened it, back in the message loop.
-        Dim opening = Diagnostics.Stopwatch.StartNew()
-        While rec.WMplayer.currentMedia.duration = 0 AndAlso opening.ElapsedMilliseconds < 2000 : Application.DoEvents() : End While
+        Pump(2000, Function() rec.WMplayer.currentMedia.duration <> 0)
         Using wav As New NAudio.Wave.WaveFileReader(folder & "GFWRecordedFile.wav")
             Assert.InRange(wav.TotalTime.TotalSeconds, 1.45, watch.Elapsed.TotalSeconds)
             Assert.InRange(rec.WMplayer.currentMedia.duration, wav.TotalTime.TotalSeconds - 0.1, wav.TotalTime.TotalSeconds + 0.3)
