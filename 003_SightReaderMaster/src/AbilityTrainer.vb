@@ -65,7 +65,9 @@ Public Class AbilityTrainer
                 Player.Ctlcontrols.play()
                 ' The finish marker range is reset to the loaded media's length in sixteenths of a
                 ' second.
-                FinishBar.Maximum = Player.currentMedia.duration * 16
+                If Player.currentMedia IsNot Nothing Then
+                    FinishBar.Maximum = Player.currentMedia.duration * 16
+                End If
             Else
                 Player.Ctlcontrols.pause()
             End If
@@ -259,7 +261,7 @@ Public Class AbilityTrainer
             Dim onlyfile As String = System.IO.Path.GetFileNameWithoutExtension(SaveFileDialog1.FileName)
             fullname = SaveFileDialog1.FileName
             ' This strips the file name to leave the folder path with a trailing separator.
-            fullname = fullname.Replace(onlyfile & ".wav", "")
+            fullname = fullname.Substring(0, fullname.Length - System.IO.Path.GetFileName(fullname).Length)
 
             ' The saved file is a copy of the one fixed recording file. Without a take there is
             ' nothing to copy.
@@ -430,15 +432,20 @@ Public Class AbilityTrainer
         ' The new rate is read back from the label text, so the label format and these Replace
         ' strings must stay in step.
         Player.settings.rate = Val(stray) / 100
+        speedrate = Val(stray) / 100
         Player.Select()
     End Sub
 
     Private Sub minusbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles minusbttn.Click
-        MoveRate(-5)
+        If CInt(Player.settings.rate * 100) > 50 Then
+            MoveRate(-5)
+        End If
     End Sub
 
     Private Sub plusbuttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles plusbuttn.Click
-        MoveRate(+5)
+        If CInt(Player.settings.rate * 100) < 250 Then
+            MoveRate(+5)
+        End If
     End Sub
 
     Dim vol As Integer
@@ -462,7 +469,13 @@ Public Class AbilityTrainer
                 waveFormat = New WaveFormat(16000, 16, 1)
                 writer = New WaveFileWriter(outputFilename, waveFormat)
                 ' Recording always uses wave-in device 0.
-                waveInStream = New WaveInStream(0, waveFormat, Me)
+                Try
+                    waveInStream = New WaveInStream(0, waveFormat, Me)
+                Catch
+                    writer.Close()
+                    writer = Nothing
+                    Throw
+                End Try
                 AddHandler waveInStream.DataAvailable, AddressOf waveInStream_DataAvailable
                 waveInStream.StartRecording()
                 RecBttn.Enabled = False
@@ -483,7 +496,9 @@ Public Class AbilityTrainer
     End Sub
     Private Sub pausetimer_Tick(sender As Object, e As EventArgs) Handles pausetimer.Tick
         ' StopRecording runs once, then the timer turns itself off.
-        StopRecording()
+        If waveInStream IsNot Nothing Then
+            StopRecording()
+        End If
         pausetimer.Enabled = False
     End Sub
 
