@@ -24,6 +24,7 @@ Public NotInheritable Class AboutBox1
         ' transparent panel and labels let it show through.
         Dim b As New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Width, 0), Color.White, Color.Blue)
         g.FillRectangle(b, ClientRectangle)
+        b.Dispose()
 
     End Sub
 End Class
