@@ -182,15 +182,23 @@ Partial Public Class AddChord
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
 
         Dim g As Graphics = e.Graphics
-        Dim BlueBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), Color.White, Color.SeaShell)
-        g.FillRectangle(BlueBrush, Me.ClientRectangle)
+        Using BlueBrush As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), Color.White, Color.SeaShell)
+            g.FillRectangle(BlueBrush, Me.ClientRectangle)
+        End Using
     End Sub
+
+    Private fret_tool_tip As New ToolTip()
+
+    Private Sub AddChord_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        fret_tool_tip.Dispose()
+    End Sub
+
     Sub ToolTiper(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Finds the fretboard control whose name matches the sender's name. Controls with empty
         ' text get no tooltip.
         Dim temp As String = DirectCast(sender, Windows.Forms.Control).Name
 
-        Dim tool_tip As New ToolTip()
+        Dim tool_tip As ToolTip = fret_tool_tip
 
         For Each cntrl As Control In Fretboard.Controls
             If cntrl.Name = temp Then
