@@ -1624,7 +1624,7 @@ Partial Class AddChord
         '
         Me.Flat7.AutoSize = True
         Me.Flat7.Font = New System.Drawing.Font("Nom", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Flat7.Location = New System.Drawing.Point(393, 530)
+        Me.Flat7.Location = New System.Drawing.Point(12, 14)
         Me.Flat7.Name = "Flat7"
         Me.Flat7.Size = New System.Drawing.Size(37, 19)
         Me.Flat7.TabIndex = 29
@@ -2170,6 +2170,7 @@ Partial Class AddChord
         '
         Me.GroupBox10.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox10.Controls.Add(Me.Clearb7)
+        Me.GroupBox10.Controls.Add(Me.Flat7)
         Me.GroupBox10.Location = New System.Drawing.Point(424, 516)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Size = New System.Drawing.Size(136, 37)
@@ -2319,7 +2320,6 @@ Partial Class AddChord
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1076, 748)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.Flat7)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.PictureBox7)
         Me.Controls.Add(Me.PictureBox6)
