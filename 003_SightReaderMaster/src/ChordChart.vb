@@ -49,11 +49,16 @@ Public Class ChordChart
             ' cc is 0 on the first pass, so nothing is removed then.
             For n1 = 0 To cc - 1
                 Me.Controls.Remove(chordchoices(n1))
+                RemoveHandler chordchoices(n1).ItemCheck, AddressOf Me.chordChoices_ItemChecked
+                Dim oldFont As Font = chordchoices(n1).Font
+                chordchoices(n1).Dispose()
+                oldFont.Dispose()
             Next n1
         End If
 
         chchshow = True
         Dim ghh As Graphics = Me.CreateGraphics()
+        ghh.Dispose()
         load_control_arrays()
 
         Dim ke As Integer = 0
@@ -130,8 +135,12 @@ Public Class ChordChart
             k = k + 1
         Loop
 
+        linelength = 0
         For n1 = 1 To scales(ke, 1)
             note_count2 = 0
+            For i = 0 To 80
+                note_array(n1, i) = ""
+            Next i
             For j1 = 1 To k
                 ' chords(j1, 1) is the note count and chords(j1, 2 ..) the intervals. temp_chord
                 ' has room for at most 12 notes.
@@ -149,12 +158,11 @@ Public Class ChordChart
                 Next y
                 If note_count = chords(j1, 1) Then
                     ' Fitting chord names are stored from column 0 of this degree's row. Rows are
-                    ' not cleared between rebuilds, so a shorter new list leaves older names after
-                    ' it.
+                    ' cleared before each degree is filled.
                     note_array(n1, note_count2) = chords(j1, 0)
                     note_count2 = note_count2 + 1
-                    ' linelength is the largest number of chords in any column. It is never reset,
-                    ' so it keeps the largest value seen since the form was created.
+                    ' linelength is the largest number of chords in any column. It is reset at
+                    ' each rebuild.
                     If note_count2 > linelength Then linelength = note_count2
                 End If
             Next j1
@@ -286,6 +294,7 @@ Public Class ChordChart
         ' remove_listbox1 goes into Me.ch, and the item text goes into chh.
         Dim ch As String = CType(ch1.SelectedItem, String)
         chh = ch
+        Me.ch = ""
 
         If e.CurrentValue = CheckState.Unchecked Then
             ' The two-character spellings are tested first. The single-letter tests that follow
@@ -388,7 +397,8 @@ Public Class ChordChart
                 add_listbox1()
             End If
 
-            ' These checks run even when a two-character spelling above has already matched.
+            ' These checks run only when no two-character spelling above has matched.
+            If Me.ch = "" Then
             If Mid(ch, 1, 1) = "C" Then
                 Me.ch = "48"
                 add_listbox1()
@@ -416,6 +426,7 @@ Public Class ChordChart
             If Mid(ch, 1, 1) = "B" Then
                 Me.ch = "59"
                 add_listbox1()
+            End If
             End If
         Else
             If Mid(ch, 1, 2) = "C#" Then
@@ -516,6 +527,7 @@ Public Class ChordChart
                 remove_listbox1()
             End If
 
+            If Me.ch = "" Then
             If Mid(ch, 1, 1) = "C" Then
                 Me.ch = "48"
                 remove_listbox1()
@@ -543,6 +555,7 @@ Public Class ChordChart
             If Mid(ch, 1, 1) = "B" Then
                 Me.ch = "59"
                 remove_listbox1()
+            End If
             End If
         End If
 
