@@ -12,6 +12,7 @@ Public Class ChordNotes
 
     Private Sub ChordstoScale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim g As Graphics = Me.CreateGraphics()
+        g.Dispose()
         load_control_arrays()
         Dim index As Integer
         Dim degree As Integer
