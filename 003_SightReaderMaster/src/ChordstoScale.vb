@@ -60,7 +60,7 @@ Public Class ChordstoScale
                 Case "4"
                     degrees(i).Text = "IV"
                 Case "#4"
-                    degrees(i).Text = "#VI"
+                    degrees(i).Text = "#IV"
                 Case "b5"
                     degrees(i).Text = "bV"
                 Case "5"
@@ -123,6 +123,7 @@ Public Class ChordstoScale
             Next j
         Next i
 
+        xr.Dispose()
         ' This forces a Paint now that note_array and linelength are filled.
         Refresh()
     End Sub
@@ -164,6 +165,7 @@ Public Class ChordstoScale
         Dim k As Integer, myPen As Pen, notecut As String, s As String, printhight As Integer
         Dim i As Integer, BB As Integer, xcoor As Integer
         myPen = New Pen(Drawing.Color.Black, 1)
+        Dim freakFont As New Font("freak", 10)
 
         notecut = ""
         s = ""
@@ -173,7 +175,7 @@ Public Class ChordstoScale
             ' The rows are split at 40, 80 and 120, and the chords start at 130 with 20 per line.
             ' For example, with linelength 5 the bottom is at 240.
             e.Graphics.DrawLine(myPen, xcoor, 40, xcoor, linelength * 20 + 140)
-            degrees(BB).Left = xcoor + 20
+            If BB <= 12 Then degrees(BB).Left = xcoor + 20
             notes(BB).Left = xcoor + 20
             printhight = 130
             Do While note_array(BB, k) <> ""
@@ -184,7 +186,7 @@ Public Class ChordstoScale
                 s = note_array(BB, i)
                 If s <> "" Then
                     notecut = notecut & s
-                    e.Graphics.DrawString(notecut, New Font("freak", 10), Brushes.Black, xcoor + 10, printhight)
+                    e.Graphics.DrawString(notecut, freakFont, Brushes.Black, xcoor + 10, printhight)
                     printhight = printhight + 20
                 End If
             Next i
@@ -198,20 +200,21 @@ Public Class ChordstoScale
         photox = Width
         photoy = linelength * 20 + 140 + 20
         myPen.Dispose()
+        freakFont.Dispose()
     End Sub
 
     Private Sub Camerabttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Camerabttn.Click
         ' CopyFromScreen takes screen coordinates, not form coordinates.
-        Dim r2 As Rectangle = New Rectangle(0, 20, photox, photoy)
+        Dim r2 As Rectangle = New Rectangle(PointToScreen(New Point(0, 20)), New Size(photox, photoy))
         ' build
         Dim bitmap As New Bitmap(r2.Width, r2.Height, PixelFormat.Format32bppArgb)
         Dim g As Graphics = Graphics.FromImage(bitmap)
 
         g.CopyFromScreen(r2.Location, New Point(0, 0), r2.Size) ' pull the picture
+        g.Dispose()
 
 
         worksheetnu = worksheetnu + 1
-        WS(worksheetnu) = New Bitmap(photox, photoy)
         WS(worksheetnu) = bitmap
 
         ' The size is stored in the same slot number as its bitmap.
