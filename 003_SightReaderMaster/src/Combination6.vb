@@ -133,10 +133,10 @@ Partial Public Class Combination6
             If resting(i) = False Then
                 'here we draw the note as a slash first
                 If slasher = True Then
-                    g.DrawString("I", New Font("gfn2", 19), Brushes.Black, x(i) + 5, Top(i) + 30)
+                    DrawGlyph(g, "I", "gfn2", 19, x(i) + 5, Top(i) + 30)
                 End If
                 If chordactive(i) = False And slasher = False Then
-                    g.DrawString("O", New Font("gfn2", 38), Brushes.Black, x(i), Top(i))
+                    DrawGlyph(g, "O", "gfn2", 38, x(i), Top(i))
                 End If
                 If chordactive(i) = True Then
                     Dim chdr As Object
@@ -196,25 +196,27 @@ Partial Public Class Combination6
                     End If
                 End If
                 ' ledgermore holds the y of the ledger glyph. 0 means no ledger line.
-                If ledgermore(i) <> 0 And slasher = False Then g.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, x(i) - 3, ledgermore(i))
-                If accidental(i) = "n" Then g.DrawString("&", New Font("gfn2", 32), Brushes.Black, x(i) - 10, Top(i) + 25)
-                If accidental(i) = "#" Then g.DrawString("$", New Font("gfn2", 32), Brushes.Black, x(i) - 10, Top(i) + 25)
-                If accidental(i) = "b" Then g.DrawString("%", New Font("gfn2", 32), Brushes.Black, x(i) - 10, Top(i) + 25)
-                If accidental(i) = "^" Then g.DrawString("^", New Font("freak", 20), Brushes.Black, x(i) - 13, Top(i) + 25)
-                If accidental(i) = "x" Then g.DrawString("x", New Font("gfn2", 25), Brushes.Black, x(i) - 10, Top(i) + 24)
-                If shownames = True And chordactive(i) = False And resting(i) = False Then g.DrawString(notenames(i), New Font("freak", 10), Brushes.Black, x(i) + 5, 220)
+                If ledgermore(i) <> 0 And slasher = False Then DrawGlyph(g, "=", "gfn2", 36.25, x(i) - 3, ledgermore(i))
+                If accidental(i) = "n" Then DrawGlyph(g, "&", "gfn2", 32, x(i) - 10, Top(i) + 25)
+                If accidental(i) = "#" Then DrawGlyph(g, "$", "gfn2", 32, x(i) - 10, Top(i) + 25)
+                If accidental(i) = "b" Then DrawGlyph(g, "%", "gfn2", 32, x(i) - 10, Top(i) + 25)
+                If accidental(i) = "^" Then DrawGlyph(g, "^", "freak", 20, x(i) - 13, Top(i) + 25)
+                If accidental(i) = "x" Then DrawGlyph(g, "x", "gfn2", 25, x(i) - 10, Top(i) + 24)
+                If shownames = True And chordactive(i) = False And resting(i) = False Then DrawGlyph(g, notenames(i), "freak", 10, x(i) + 5, 220)
             Else
                 ' Rests use a fixed y, and Tails selects which rest glyph is drawn.
-                If Tails = 1 Then g.DrawString("S", New Font("gfn2", 36), Brushes.Black, x(i), 101)
-                If Tails = 2 Then g.DrawString("T", New Font("gfn2", 36), Brushes.Black, x(i), 113)
+                If Tails = 1 Then DrawGlyph(g, "S", "gfn2", 36, x(i), 101)
+                If Tails = 2 Then DrawGlyph(g, "T", "gfn2", 36, x(i), 113)
             End If
         Next
+        p1.Dispose()
         p1 = New Pen(Color.Black, 6)
         If Up = True Then g.DrawLine(p1, x(1) + 20, noteTops(1) + 5, x(4) + 20, noteTops(4) + 5)
         If Up = False Then g.DrawLine(p1, x(1) + 8, noteTops(1) + 90, x(4) + 8, noteTops(4) + 90)
         ' The second beam starts at note 2, so note 1 keeps one beam and notes 2 to 4 get two.
         If Up = True Then g.DrawLine(p1, x(2) + 20, noteTops(1) + 12, x(4) + 20, noteTops(4) + 12)
         If Up = False Then g.DrawLine(p1, x(2) + 8, noteTops(1) + 83, x(4) + 8, noteTops(4) + 83)
+        p1.Dispose()
         p1 = New Pen(Color.Black, 1)
         If Up = True Then
             ' The bracket covers notes 2 to 4. It leaves a gap between x(3) + 13 and x(3) + 27 for
@@ -223,15 +225,21 @@ Partial Public Class Combination6
             g.DrawLine(p1, x(3) + 20 + 7, noteTops(1) - 5, x(4) + 20, noteTops(3) - 5)
             g.DrawLine(p1, x(2) + 20, noteTops(1) - 5, x(2) + 20, noteTops(3) - 1)
             g.DrawLine(p1, x(4) + 20, noteTops(1) - 5, x(4) + 20, noteTops(3) - 1)
-            g.DrawString("3", New Font("arial", 8), Brushes.Black, x(3) + 15, noteTops(4) - 13)
+            DrawGlyph(g, "3", "arial", 8, x(3) + 15, noteTops(4) - 13)
         Else
             g.DrawLine(p1, x(2) + 8, noteTops(1) + 100, x(3) + 3, noteTops(3) + 100)
             g.DrawLine(p1, x(3) + 13, noteTops(1) + 100, x(4) + 8, noteTops(3) + 100)
             g.DrawLine(p1, x(2) + 8, noteTops(1) + 100, x(2) + 8, noteTops(3) + 96)
             g.DrawLine(p1, x(4) + 8, noteTops(1) + 100, x(4) + 8, noteTops(3) + 96)
-            g.DrawString("3", New Font("arial", 8), Brushes.Black, x(3) + 5, noteTops(4) + 94)
+            DrawGlyph(g, "3", "arial", 8, x(3) + 5, noteTops(4) + 94)
         End If
         p1.Dispose()
+        p2.Dispose()
         g.Dispose()
+    End Sub
+    Private Sub DrawGlyph(ByVal g As Graphics, ByVal s As String, ByVal fontName As String, ByVal size As Single, ByVal px As Single, ByVal py As Single)
+        Using f As New Font(fontName, size)
+            g.DrawString(s, f, Brushes.Black, px, py)
+        End Using
     End Sub
 End Class
