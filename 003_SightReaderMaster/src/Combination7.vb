@@ -143,9 +143,9 @@ Public Class Combination7
             If slasher = True Then Top(i) = 77
             If resting(i) = False Then
                 If slasher Then
-                    myGraphic.DrawString("I", New Font("gfn2", 19), System.Drawing.Brushes.Black, xposer(i) + 5, Top(i) + 30) 'this Is the stem
+                    drawglyph(myGraphic, "I", "gfn2", 19, xposer(i) + 5, Top(i) + 30) 'this Is the stem
                 End If
-                If chordactive(i) = False And slasher = False Then myGraphic.DrawString("O", New Font("gfn2", 38), System.Drawing.Brushes.Black, xposer(i), Top(i)) 'this Is the notehead
+                If chordactive(i) = False And slasher = False Then drawglyph(myGraphic, "O", "gfn2", 38, xposer(i), Top(i)) 'this Is the notehead
                 If chordactive(i) = True Then
                     ' chorang is an Object, so its members are bound late and checked only at run
                     ' time.
@@ -201,23 +201,24 @@ Public Class Combination7
                     End If
                 End If
                 ' ledgermore holds the y of the ledger glyph; a value of 0 means no ledger line.
-                If Not ledgermore(i) = 0 And slasher = False Then myGraphic.DrawString("=", New Font("gfn2", 36.25), System.Drawing.Brushes.Black, xposer(i) - 3, ledgermore(i)) 'this Is the ledger
+                If Not ledgermore(i) = 0 And slasher = False Then drawglyph(myGraphic, "=", "gfn2", 36.25, xposer(i) - 3, ledgermore(i)) 'this Is the ledger
                 ' Each accidental code maps to a glyph character in the gfn2 font. Only "^" uses
                 ' the freak font instead.
-                If accidental(i) = "n" Then myGraphic.DrawString("&", New Font("gfn2", 32), System.Drawing.Brushes.Black, xposer(i) - 10, Top(i) + 25)
-                If accidental(i) = "#" Then myGraphic.DrawString("$", New Font("gfn2", 32), System.Drawing.Brushes.Black, xposer(i) - 10, Top(i) + 25)
-                If accidental(i) = "b" Then myGraphic.DrawString("%", New Font("gfn2", 32), System.Drawing.Brushes.Black, xposer(i) - 10, Top(i) + 25)
-                If accidental(i) = "^" Then myGraphic.DrawString("^", New Font("freak", 20), System.Drawing.Brushes.Black, xposer(i) - 13, Top(i) + 25)
-                If accidental(i) = "x" Then myGraphic.DrawString("x", New Font("gfn2", 25), System.Drawing.Brushes.Black, xposer(i) - 10, Top(i) + 24)
+                If accidental(i) = "n" Then drawglyph(myGraphic, "&", "gfn2", 32, xposer(i) - 10, Top(i) + 25)
+                If accidental(i) = "#" Then drawglyph(myGraphic, "$", "gfn2", 32, xposer(i) - 10, Top(i) + 25)
+                If accidental(i) = "b" Then drawglyph(myGraphic, "%", "gfn2", 32, xposer(i) - 10, Top(i) + 25)
+                If accidental(i) = "^" Then drawglyph(myGraphic, "^", "freak", 20, xposer(i) - 13, Top(i) + 25)
+                If accidental(i) = "x" Then drawglyph(myGraphic, "x", "gfn2", 25, xposer(i) - 10, Top(i) + 24)
                 ' Note names sit on a fixed baseline at y 220, whatever the pitch.
-                If shownames = True And chordactive(i) = False And resting(i) = False Then myGraphic.DrawString(notenames(i), New Font("freak", 10), System.Drawing.Brushes.Black, xposer(i) + 5, 220) 'this Is the note name
+                If shownames = True And chordactive(i) = False And resting(i) = False Then drawglyph(myGraphic, notenames(i), "freak", 10, xposer(i) + 5, 220) 'this Is the note name
             Else
                 ' A rest draws only when Tails is 1 or 2; any other value leaves a blank.
-                If Tails = 1 Then myGraphic.DrawString("S", New Font("gfn2", 36), System.Drawing.Brushes.Black, xposer(i), 101)
-                If Tails = 2 Then myGraphic.DrawString("T", New Font("gfn2", 36), System.Drawing.Brushes.Black, xposer(i), 113)
+                If Tails = 1 Then drawglyph(myGraphic, "S", "gfn2", 36, xposer(i), 101)
+                If Tails = 2 Then drawglyph(myGraphic, "T", "gfn2", 36, xposer(i), 113)
             End If
         Next
 
+        myPen1.Dispose()
         myPen1 = New Pen(System.Drawing.Color.Black, 6)
         If Up Then
             myGraphic.DrawLine(myPen1, xposer(1) + 20, ed(1) + 5, xposer(4) + 20, ed(4) + 5) 'this Is the main part of the stem
@@ -234,6 +235,7 @@ Public Class Combination7
             myGraphic.DrawLine(myPen1, xposer(1) + 8, ed(1) + 83, xposer(3) + 8, ed(4) + 83) 'this is the beam
         End If
         '***********************************************
+        myPen1.Dispose()
         myPen1 = New Pen(System.Drawing.Color.Black, 1)
         If Up Then
             ' The bracket has a gap between xposer(2)+13 and +27 that leaves room for the "3". It
@@ -242,16 +244,22 @@ Public Class Combination7
             myGraphic.DrawLine(myPen1, xposer(2) + 27, ed(1) - 5, xposer(3) + 20, ed(3) - 5)
             myGraphic.DrawLine(myPen1, xposer(1) + 20, ed(1) - 5, xposer(1) + 20, ed(3) - 1)
             myGraphic.DrawLine(myPen1, xposer(3) + 20, ed(1) - 5, xposer(3) + 20, ed(3) - 1)
-            myGraphic.DrawString("3", New Font("arial", 8), System.Drawing.Brushes.Black, xposer(2) + 15, ed(4) - 13)
+            drawglyph(myGraphic, "3", "arial", 8, xposer(2) + 15, ed(4) - 13)
         Else
             myGraphic.DrawLine(myPen1, xposer(1) + 8, ed(1) + 100, xposer(2) + 3, ed(3) + 100) 'this is the part on the left that connects 1 with 2 and 3
             myGraphic.DrawLine(myPen1, xposer(2) + 13, ed(1) + 100, xposer(3) + 8, ed(3) + 100)
             myGraphic.DrawLine(myPen1, xposer(1) + 8, ed(1) + 100, xposer(1) + 8, ed(3) + 96)
             myGraphic.DrawLine(myPen1, xposer(3) + 8, ed(1) + 100, xposer(3) + 8, ed(3) + 96)
-            myGraphic.DrawString("3", New Font("arial", 8), System.Drawing.Brushes.Black, xposer(2) + 5, ed(4) + 94)
+            drawglyph(myGraphic, "3", "arial", 8, xposer(2) + 5, ed(4) + 94)
         End If
         '****************************
         myPen1.Dispose()
+        bPen.Dispose()
         myGraphic.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
