@@ -196,10 +196,10 @@ Public Class Combination8
             If Me.resting(noter) = False Then
                 Dim flagger As Boolean = slasher
                 If flagger Then
-                    now.DrawString("I", New Font("gfn2", 19), Brushes.Black, vvp(noter) + 5, Me.Top(noter) + 30)
+                    drawglyph(now, "I", "gfn2", 19, vvp(noter) + 5, Me.Top(noter) + 30)
                 End If
                 If Me.chordactive(noter) = False And slasher = False Then
-                    now.DrawString("O", New Font("gfn2", 38), Brushes.Black, vvp(noter), Me.Top(noter))
+                    drawglyph(now, "O", "gfn2", 38, vvp(noter), Me.Top(noter))
                 End If
                 If Me.chordactive(noter) = True Then
                     Dim chd As Object = New chorddraw
@@ -248,25 +248,26 @@ Public Class Combination8
                     If Me.ties(4) = "T" And Not Me.chordactive(4) Then now.DrawArc(myPen4, vvp(4) + 17, Me.Top(4) + 27, spacing, 20, 180, 180)
                     If Me.ties(5) = "T" And Not Me.chordactive(5) Then
                         now.DrawArc(myPen4, vvp(5) + 17, Me.Top(5) + 27, shunt - length - 4, 20, 180, 180)
-                        bartieup = True
+                        bartieup = False
                     End If
                     If bartied = True And Me.chordactive(5) = False Then now.DrawArc(myPen4, vvp(5) + 17, Me.Top(5) + 27, tied, 20, 180, 180)
-                    If Me.ledgermore(noter) <> 0 And Not slasher Then now.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, vvp(noter) - 3, Me.ledgermore(noter))
-                    If Me.accidental(noter) = "n" Then now.DrawString("&", New Font("gfn2", 32), Brushes.Black, vvp(noter) - 10, Me.Top(noter) + 25)
-                    If Me.accidental(noter) = "#" Then now.DrawString("$", New Font("gfn2", 32), Brushes.Black, vvp(noter) - 10, Me.Top(noter) + 25)
-                    If Me.accidental(noter) = "b" Then now.DrawString("%", New Font("gfn2", 32), Brushes.Black, vvp(noter) - 10, Me.Top(noter) + 25)
-                    If Me.accidental(noter) = "^" Then now.DrawString("^", New Font("freak", 20), Brushes.Black, vvp(noter) - 13, Me.Top(noter) + 25)
-                    If Me.accidental(noter) = "x" Then now.DrawString("x", New Font("gfn2", 25), Brushes.Black, vvp(noter) - 10, Me.Top(noter) + 24)
-                    ' Note names go on a fixed baseline at y 220, whatever the pitch.
-                    If shownames = True And Me.chordactive(noter) = False And Me.resting(noter) = False Then now.DrawString(Me.notenames(noter), New Font("freak", 10), Brushes.Black, vvp(noter) + 5, 220)
                 End If
+                    If Me.ledgermore(noter) <> 0 And Not slasher Then drawglyph(now, "=", "gfn2", 36.25, vvp(noter) - 3, Me.ledgermore(noter))
+                    If Me.accidental(noter) = "n" Then drawglyph(now, "&", "gfn2", 32, vvp(noter) - 10, Me.Top(noter) + 25)
+                    If Me.accidental(noter) = "#" Then drawglyph(now, "$", "gfn2", 32, vvp(noter) - 10, Me.Top(noter) + 25)
+                    If Me.accidental(noter) = "b" Then drawglyph(now, "%", "gfn2", 32, vvp(noter) - 10, Me.Top(noter) + 25)
+                    If Me.accidental(noter) = "^" Then drawglyph(now, "^", "freak", 20, vvp(noter) - 13, Me.Top(noter) + 25)
+                    If Me.accidental(noter) = "x" Then drawglyph(now, "x", "gfn2", 25, vvp(noter) - 10, Me.Top(noter) + 24)
+                    ' Note names go on a fixed baseline at y 220, whatever the pitch.
+                    If shownames = True And Me.chordactive(noter) = False And Me.resting(noter) = False Then drawglyph(now, Me.notenames(noter), "freak", 10, vvp(noter) + 5, 220)
             Else
                 'resting note draw
-                If Tails = 1 Then now.DrawString("S", New Font("gfn2", 36), Brushes.Black, vvp(noter), 101)
-                If Tails = 2 Then now.DrawString("T", New Font("gfn2", 36), Brushes.Black, vvp(noter), 113)
+                If Tails = 1 Then drawglyph(now, "S", "gfn2", 36, vvp(noter), 101)
+                If Tails = 2 Then drawglyph(now, "T", "gfn2", 36, vvp(noter), 113)
             End If
         Next
 
+        myPen.Dispose()
         myPen = New Pen(Color.Black, 1)
         If Up Then
             ' This bracket spans notes 3 to 5, with the "3" centred over note 4.
@@ -274,15 +275,16 @@ Public Class Combination8
             now.DrawLine(myPen, vvp(4) + 27, me8tops(1) - 5, vvp(5) + 20, me8tops(3) - 5)
             now.DrawLine(myPen, vvp(3) + 20, me8tops(1) - 5, vvp(3) + 20, me8tops(3) - 1)
             now.DrawLine(myPen, vvp(5) + 20, me8tops(1) - 5, vvp(5) + 20, me8tops(3) - 1)
-            now.DrawString("3", New Font("arial", 8), Brushes.Black, vvp(4) + 15, me8tops(4) - 13)
+            drawglyph(now, "3", "arial", 8, vvp(4) + 15, me8tops(4) - 13)
         Else
             now.DrawLine(myPen, vvp(3) + 8, me8tops(1) + 100, vvp(4) + 3, me8tops(3) + 100)
             now.DrawLine(myPen, vvp(4) + 13, me8tops(1) + 100, vvp(5) + 8, me8tops(3) + 100)
             now.DrawLine(myPen, vvp(3) + 8, me8tops(1) + 100, vvp(3) + 8, me8tops(3) + 96)
             now.DrawLine(myPen, vvp(5) + 8, me8tops(1) + 100, vvp(5) + 8, me8tops(3) + 96)
-            now.DrawString("3", New Font("arial", 8), Brushes.Black, vvp(4) + 5, me8tops(4) + 94)
+            drawglyph(now, "3", "arial", 8, vvp(4) + 5, me8tops(4) + 94)
         End If
 
+        myPen.Dispose()
         myPen = New Pen(Color.Black, 6)
 
         If Up Then now.DrawLine(myPen, vvp(1) + 20, me8tops(1) + 5, vvp(5) + 20, me8tops(5) + 5)
@@ -292,8 +294,14 @@ Public Class Combination8
         If Not Up Then now.DrawLine(myPen, vvp(3) + 8, me8tops(1) + 83, vvp(5) + 8, me8tops(5) + 83)
 
         myPen.Dispose()
+        myPen4.Dispose()
         now.Dispose()
 
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
 End Class
