@@ -445,8 +445,7 @@ Partial Class ETIntervals
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "F:\Projects\SightReader dot Net\SightReader Master\SightReader Master\bin\Debug\data" & _
-            "\GuitarFreakWorkstation.chm"
+        Me.HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
         '
         'ETIntervals
         '
