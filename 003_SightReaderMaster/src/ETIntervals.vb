@@ -191,7 +191,7 @@ Public Class ETIntervals
                 Do
                     Do
                         locate = Int(Rnd() * v)
-                    Loop While notevalues(locate, 1) < notevalues(playnotes(0), 1) Or notevalues(locate, 1) = notevalues(playnotes(buttonid), 1)
+                    Loop While notevalues(locate, 1) < notevalues(playnotes(0), 1) Or PitchUsed(locate, tag)
                     accident = Mid(notevalues(locate, 0), 1, 2) = "E#" Or Mid(notevalues(locate, 0), 1, 2) = "Fb" Or Mid(notevalues(locate, 0), 1, 2) = "Cb" Or Mid(notevalues(locate, 0), 1, 2) = "B#"
                 Loop While accident
                 playnotes(tag) = locate
@@ -211,6 +211,14 @@ Public Class ETIntervals
         play_harmonically()
 
     End Sub
+
+    Private Function PitchUsed(ByVal locate As Integer, ByVal upto As Integer) As Boolean
+        Dim k As Integer
+        For k = 0 To upto - 1
+            If notevalues(locate, 1) = notevalues(playnotes(k), 1) Then Return True
+        Next k
+        Return False
+    End Function
 
     Private Sub drawnote(ByVal noteName As String)
         Dim i As Integer
@@ -418,9 +426,8 @@ Public Class ETIntervals
         Next y
         If melodic = False Then Exit Sub
         playtime = playtime + 1
-        ' The group has count + 1 notes, so stopping here relies on the slider not having moved
-        ' since musicgroup ran.
-        If playtime = Intervaltrackbar.Value Then
+        ' The group has count + 1 notes, in playnotes(0) to playnotes(count).
+        If playtime > count Then
             Exit Sub
         End If
         Timer1.Interval = SoundTrackBar.Value
@@ -448,8 +455,9 @@ Public Class ETIntervals
 
         ' The gradient runs from white at the left edge to light green at the form's width.
         ' MyBase.OnPaint is not called, so Paint handlers attached to the form are not raised.
-        Dim rect As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), Color.White, Color.LightGreen)
-        g.FillRectangle(rect, Me.ClientRectangle)
+        Using rect As Drawing2D.LinearGradientBrush = New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), Color.White, Color.LightGreen)
+            g.FillRectangle(rect, Me.ClientRectangle)
+        End Using
 
     End Sub
 
