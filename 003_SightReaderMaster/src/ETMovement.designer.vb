@@ -827,7 +827,7 @@ Partial Class ETMovement
         Me.Keybox.Font = New System.Drawing.Font("Freak", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Keybox.ForeColor = System.Drawing.Color.Yellow
         Me.Keybox.FormattingEnabled = True
-        Me.Keybox.Items.AddRange(New Object() {"C", "D", "E", "F", "G", "A", "B", "C#", "D#", "F#", "G#", "A#", "Db", "Eb", "Gb", "Ab", "Db"})
+        Me.Keybox.Items.AddRange(New Object() {"C", "D", "E", "F", "G", "A", "B", "C#", "D#", "F#", "G#", "A#", "Db", "Eb", "Gb", "Ab", "Bb"})
         Me.Keybox.Location = New System.Drawing.Point(341, 175)
         Me.Keybox.Name = "Keybox"
         Me.Keybox.Size = New System.Drawing.Size(76, 44)
