@@ -101,6 +101,8 @@ Partial Public Class ETScalesandChords
             RecognizeScalesToolStripMenuItem.Checked = False
             Choicelistbox.Items.Clear()
             scalestrue = False
+            RecognizeChordsToolStripMenuItem.Checked = True
+            populate_chordlist()
             PlayModeToolStripMenuItem.Visible = True
         End If
     End Sub
@@ -130,6 +132,9 @@ Partial Public Class ETScalesandChords
             RecognizeChordsToolStripMenuItem.Checked = False
             scalestrue = True
             Choicelistbox.Items.Clear()
+            RecognizeScalesToolStripMenuItem.Checked = True
+            populate_scalelist()
+            PlayModeToolStripMenuItem.Visible = False
         End If
     End Sub
     Private Sub populate_chordlist()
@@ -146,10 +151,11 @@ Partial Public Class ETScalesandChords
             tester(x) = ""
         Next
 
+        Dim count As Integer
         count = 0
         count = chooserListBox.Items.Count
         Choicelistbox.Items.Clear()
-        If count < 1 Then
+        If chooserListBox.CheckedItems.Count < 1 Then
             MsgBox("You have to choose at least 2 items otherwise it's not really a test is it?")
         Else
             For x = 0 To count - 1
@@ -228,9 +234,15 @@ Partial Public Class ETScalesandChords
         End While
         Namer.Text = tos
         If savedarray(x, 1) = "True" Then
+            scalestrue = True
+            RecognizeScalesToolStripMenuItem.Checked = True
+            RecognizeChordsToolStripMenuItem.Checked = False
             populate_scalelist()
         End If
         If savedarray(x, 1) = "False" Then
+            scalestrue = False
+            RecognizeChordsToolStripMenuItem.Checked = True
+            RecognizeScalesToolStripMenuItem.Checked = False
             populate_chordlist()
         End If
         ' Items sit in columns 3 to count + 2. For a count of 4 that is columns 3 to 6.
@@ -1016,6 +1028,7 @@ Partial Public Class ETScalesandChords
           Color.LightGreen)
 
         graphicsObj.FillRectangle(myBrush, Me.ClientRectangle)
+        myBrush.Dispose()
 
     End Sub
 
