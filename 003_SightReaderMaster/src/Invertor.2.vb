@@ -287,7 +287,7 @@ Partial Public Class Invertor
         frets(1, 2) = 31
         frets(1, 3) = 43
         frets(1, 4) = 56
-        frets(1, 5) = 67
+        frets(1, 5) = 68
         frets(1, 6) = 72
         frets(1, 7) = 84
         frets(1, 8) = 98
