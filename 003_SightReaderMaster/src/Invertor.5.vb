@@ -27,6 +27,7 @@ Partial Public Class Invertor
             KeyboardToolStripMenuItem.Checked = False
             OverdrivenGuitarToolStripMenuItem.Checked = False
             CleanGuitarToolStripMenuItem.Checked = False
+            JazzGuitarToolStripMenuItem.Checked = False
             AcousticSteelStringToolStripMenuItem.Checked = False
             Midi.ProgramChange(24, 0)
         Else
@@ -72,7 +73,7 @@ Partial Public Class Invertor
     Sub ToolTiper(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim mm As String = CType(sender, Control).Name
         Dim ddif As Control
-        Dim tt As New ToolTip
+        Static tt As New ToolTip
         For Each ddif In Fretboard.Controls
             If ddif.Name = mm Then
                 If Not ddif.Text = "" Then
@@ -130,24 +131,24 @@ Partial Public Class Invertor
 
                 '' The + 2 keeps the red frame out of the capture
                 graphic.CopyFromScreen(Fretboard.PointToScreen(New Point(StartPoint.X + 2, StartPoint.Y + 2)), New Point(0, 0), bit.Size)
+                graphic.Dispose()
                 worksheetnu = worksheetnu + 1
-                WS(worksheetnu) = New Bitmap(bit.Width, bit.Height)
                 WS(worksheetnu) = bit
                 WSdim(worksheetnu, 0) = bit.Width
                 WSdim(worksheetnu, 1) = bit.Height
 
             End If
 
-            ' An up-left drag is also sized at the drag extent minus 4, but it is copied from
-            ' EndPoint. For example, a drag from (110,60) to (10,10) gives a 96x46 image read from
-            ' (10,10).
+            ' An up-left drag is also sized at the drag extent minus 4, and it is copied from
+            ' EndPoint plus 2. For example, a drag from (110,60) to (10,10) gives a 96x46 image read from
+            ' (12,12).
             If EndPoint.X < StartPoint.X - 4 And EndPoint.Y < StartPoint.Y - 4 Then
                 Dim bit As Bitmap = New Bitmap(StartPoint.X - 4 - EndPoint.X, StartPoint.Y - 4 - EndPoint.Y)
                 Dim graphic As Graphics = Graphics.FromImage(bit)
 
-                graphic.CopyFromScreen(Fretboard.PointToScreen(New Point(EndPoint.X, EndPoint.Y)), New Point(0, 0), bit.Size)
+                graphic.CopyFromScreen(Fretboard.PointToScreen(New Point(EndPoint.X + 2, EndPoint.Y + 2)), New Point(0, 0), bit.Size)
+                graphic.Dispose()
                 worksheetnu = worksheetnu + 1
-                WS(worksheetnu) = New Bitmap(bit.Width, bit.Height)
                 WS(worksheetnu) = bit
                 WSdim(worksheetnu, 0) = bit.Width
                 WSdim(worksheetnu, 1) = bit.Height
@@ -166,6 +167,7 @@ Partial Public Class Invertor
             ' The fifth point repeats StartPoint so that DrawLines closes the rectangle.
             Dim strtpnt() As Point = New Point() {StartPoint, New Point(EndPoint.X, StartPoint.Y), EndPoint, New Point(StartPoint.X, EndPoint.Y), StartPoint}
             e.Graphics.DrawLines(pe, strtpnt)
+            pe.Dispose()
         End If
 
     End Sub
