@@ -463,8 +463,7 @@ Partial Class Mainpage
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "F:\Projects\SightReader dot Net\SightReader Master\SightReader Master\bin\Debug\data" & _
-    "\GuitarFreakWorkstation.chm"
+        Me.HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
         '
         'ComboBox1
         '
