@@ -561,10 +561,11 @@ Partial Public Class Mainpage
     Private Sub Internetupdate()
         Dim myStreamReader As System.IO.StreamReader
         Dim myReceiver As IO.Stream
+        Dim myResponse As System.Net.WebResponse = Nothing
         If IsConnected() Then
             Try
                 Dim myRequest As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.lornefen.com/updater.html")
-                Dim myResponse As System.Net.WebResponse = myRequest.GetResponse()
+                myResponse = myRequest.GetResponse()
                 myReceiver = myResponse.GetResponseStream()
                 myStreamReader = New System.IO.StreamReader(myReceiver)
                 vertionater(1) = myStreamReader.ReadLine
@@ -574,8 +575,9 @@ Partial Public Class Mainpage
             Catch ex As Exception
                 updatebutton.Visible = False
             Finally
-                If IsConnected() AndAlso myStreamReader IsNot Nothing Then myStreamReader.Close()
-                If IsConnected() AndAlso myReceiver IsNot Nothing Then myReceiver.Close()
+                If myStreamReader IsNot Nothing Then myStreamReader.Close()
+                If myReceiver IsNot Nothing Then myReceiver.Close()
+                If myResponse IsNot Nothing Then myResponse.Close()
             End Try
         End If
     End Sub
