@@ -663,7 +663,7 @@ Partial Class Metronome
         Me.Clicker_list.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Clicker_list.FormattingEnabled = True
         Me.Clicker_list.ItemHeight = 29
-        Me.Clicker_list.Items.AddRange(New Object() {"2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "26", "28", "29", "30", "31", "32", "48", "64", "72", "128"})
+        Me.Clicker_list.Items.AddRange(New Object() {"2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "32", "48", "64", "72", "128"})
         Me.Clicker_list.Location = New System.Drawing.Point(14, 33)
         Me.Clicker_list.Name = "Clicker_list"
         Me.Clicker_list.Size = New System.Drawing.Size(57, 33)
@@ -739,8 +739,7 @@ Partial Class Metronome
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "F:\Projects\SightReader dot Net\SightReader Master\SightReader Master\bin\Debug\data" & _
-    "\GuitarFreakWorkstation.chm"
+        Me.HelpProvider1.HelpNamespace = Fappdata & "\data\GuitarFreakWorkstation.chm"
         '
         'Timer1
         '
