@@ -186,6 +186,13 @@ Public Class Metronome
         ' Stopping the timers keeps ticks from reaching controls after the form has closed.
         Timer1.Enabled = False
         Timer2.Enabled = False
+        If waveInStream IsNot Nothing Then
+            waveInStream.StopRecording()
+            waveInStream.Dispose()
+            waveInStream = Nothing
+            writer.Close()
+            writer = Nothing
+        End If
     End Sub
 
     Private Sub Metronome_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.GotFocus
@@ -348,7 +355,7 @@ Public Class Metronome
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        tempo_trackbar.Value = tempo_trackbar.Value - 10
+        tempo_trackbar.Value = Math.Max(tempo_trackbar.Minimum, tempo_trackbar.Value - 10)
         Tempolable.Text = tempo_trackbar.Value & " bpm"
     End Sub
 
@@ -358,7 +365,7 @@ Public Class Metronome
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        tempo_trackbar.Value = tempo_trackbar.Value + 10
+        tempo_trackbar.Value = Math.Min(tempo_trackbar.Maximum, tempo_trackbar.Value + 10)
         Tempolable.Text = tempo_trackbar.Value & " bpm"
     End Sub
 
@@ -372,6 +379,7 @@ Public Class Metronome
         Dim colors As LinearGradientBrush = _
               New LinearGradientBrush(New System.Drawing.Point(0, 0), New System.Drawing.Point(Me.Width, 0), System.Drawing.Color.White, System.Drawing.Color.Goldenrod)
         g.FillRectangle(colors, Me.ClientRectangle)
+        colors.Dispose()
     End Sub
 
     Private Sub tempo_trackbar_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles tempo_trackbar.Scroll
@@ -565,7 +573,13 @@ Public Class Metronome
 
             ' 16 kHz, 16-bit mono is 32000 bytes of WAV data per second.
             writer = New NAudio.Wave.WaveFileWriter(outputFilename, newFormat)
-            waveInStream = New NAudio.Wave.WaveInStream(0, newFormat, Me)
+            Try
+                waveInStream = New NAudio.Wave.WaveInStream(0, newFormat, Me)
+            Catch
+                writer.Close()
+                writer = Nothing
+                Throw
+            End Try
             AddHandler waveInStream.DataAvailable, AddressOf waveInStream_DataAvailable
             waveInStream.StartRecording()
         End If
