@@ -51,7 +51,7 @@ Module Midi
     ''' failure from the result.
     ''' </summary>
     Function MidiOpen(ByVal DevID As Integer) As MIDIOUTCAPS
-        RetVal = midiOutGetDevCaps(DevID, Caps, 0)
+        RetVal = midiOutGetDevCaps(DevID, Caps, Marshal.SizeOf(GetType(MIDIOUTCAPS)))
         If Not RetVal = 0 Then
             MsgBox("GetCaps error " + RetVal.ToString)
             Return (Caps)
@@ -115,7 +115,7 @@ Module Midi
     End Sub
 
     Function MidiOpenOutPort(ByVal DevID As Integer) As MIDIOUTCAPS
-        RetVal = midiOutGetDevCaps(DevID, OutCaps, 0)
+        RetVal = midiOutGetDevCaps(DevID, OutCaps, Marshal.SizeOf(GetType(MIDIOUTCAPS)))
         If Not RetVal = 0 Then
             MsgBox("GetCaps error " + RetVal.ToString)
             Return (OutCaps)
