@@ -95,7 +95,7 @@ Module Module1
             Case 11
                 Deduce_degree = "7"
         End Select
-        If Chord0 = "C" And NoteA = "Ab" Then Deduce_degree = "b5"
+        If Chord0 = "C" And NoteA = "Ab" Then Deduce_degree = "#5"
     End Function
     ''' <summary>
     ''' Returns the strings "Y" or "N" rather than a Boolean, so callers compare the result against
@@ -441,13 +441,13 @@ Module Module1
                 Case "B^"
                     swap_notes = "A"
                 Case "C^"
-                    swap_notes = "Bb"
+                    swap_notes = "A#"
                 Case "D^"
                     swap_notes = "C"
                 Case "E^"
                     swap_notes = "D"
                 Case "F^"
-                    swap_notes = "Eb"
+                    swap_notes = "D#"
                 Case "G^"
                     swap_notes = "F"
             End Select
