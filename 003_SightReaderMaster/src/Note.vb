@@ -318,11 +318,11 @@ Public Class singlewholenote
 
             tiepen = New Pen(Color.Black, 1)
             If slasher = True Then
-                graph.DrawString("H", New Font("gfn2", 19), Brushes.Black, xposition + 5, height + 30)
+                drawglyph(graph, "H", "gfn2", 19, xposition + 5, height + 30)
             End If
 
             If slasher = False And chordactive(1) = False Then
-                graph.DrawString("W", New Font("gfn2", 38), Brushes.Black, xposition, height)
+                drawglyph(graph, "W", "gfn2", 38, xposition, height)
             End If
             ' Chords are drawn entirely by chorddraw, and the single-note glyph is skipped. chordy
             ' is an Object, so its members are bound only at run time.
@@ -368,44 +368,52 @@ Public Class singlewholenote
             If ledger = 0 Or slasher = True Then
 
             Else
-                graph.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, xposition - 3, ledger)
+                drawglyph(graph, "=", "gfn2", 36.25, xposition - 3, ledger)
             End If
+            bartiepen.Dispose()
+            tiepen.Dispose()
         End If
 
         ' Rests sit at a fixed y of 86, whatever height holds.
         If rest = True Then
-            graph.DrawString("U", New Font("gfn2", 36), Brushes.Black, xposition, 86)
+            drawglyph(graph, "U", "gfn2", 36, xposition, 86)
         End If
 
         ' Accidentals are drawn 10 pixels left of the note, as glyphs of the gfn2 font. This block
         ' runs for rests as well as notes.
         If accidental = "n" Then
-            graph.DrawString("&", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "&", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "#" Then
-            graph.DrawString("$", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "$", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "b" Then
-            graph.DrawString("%", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "%", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         ' This accidental alone uses the freak font, shifted 13 pixels left.
         If accidental = "^" Then
-            graph.DrawString("^", New Font("freak", 20), Brushes.Black, xposition - 13, height + 25)
+            drawglyph(graph, "^", "freak", 20, xposition - 13, height + 25)
         End If
 
         If accidental = "x" Then
-            graph.DrawString("x", New Font("gfn2", 25), Brushes.Black, xposition - 10, height + 24)
+            drawglyph(graph, "x", "gfn2", 25, xposition - 10, height + 24)
         End If
 
         ' Names go on a fixed line at y 220. They are drawn only for single, non-rest notes.
         If shownames = True And chordactive(1) = False And rest = False Then
-            graph.DrawString(notenames, New Font("freak", 10), Brushes.Black, xposition + 5, 220)
+            drawglyph(graph, notenames, "freak", 10, xposition + 5, 220)
         End If
         graph.Dispose()
 
+    End Sub
+
+    Private Sub drawglyph(ByVal graph As Graphics, ByVal glyph As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using glyphfont As New Font(family, size)
+            graph.DrawString(glyph, glyphfont, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
 'single minim class
@@ -513,7 +521,7 @@ Public Class singleminim
 
             If slasher = False Then
                 If chordactive(1) = False Then
-                    graph.DrawString("V", New Font("gfn2", 38), Brushes.Black, xposition, height)
+                    drawglyph(graph, "V", "gfn2", 38, xposition, height)
                 End If
                 If chordactive(1) = True Then
                     chordy = New chorddraw
@@ -545,17 +553,17 @@ Public Class singleminim
             End If
 
             If slasher = True Then
-                graph.DrawString("H", New Font("gfn2", 19), Brushes.Black, xposition + 5, height + 30)
+                drawglyph(graph, "H", "gfn2", 19, xposition + 5, height + 30)
             End If
 
             ' A dot on a line is drawn 5 pixels higher than a dot in a space (height - 2 against
             ' height + 3).
             If dotyes = True And dotline = False Then
 
-                graph.DrawString(".", New Font("gfn2", 64), Brushes.Black, xposition + 8, height + 3)
+                drawglyph(graph, ".", "gfn2", 64, xposition + 8, height + 3)
             End If
             If dotyes = True And dotline = True Then
-                graph.DrawString(".", New Font("gfn2", 64), Brushes.Black, xposition + 8, height - 2)
+                drawglyph(graph, ".", "gfn2", 64, xposition + 8, height - 2)
             End If
             ' The stem is drawn at x + 20 from height + 5 to height + 43 when Up is False. When Up
             ' is True, it is drawn at x + 8 from height + 48 to height + 90.
@@ -577,43 +585,51 @@ Public Class singleminim
             If ledger = 0 Or slasher = True Then
 
             Else
-                graph.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, xposition - 3, ledger)
+                drawglyph(graph, "=", "gfn2", 36.25, xposition - 3, ledger)
             End If
+            bartiepen.Dispose()
+            tiepen.Dispose()
         End If
 
         If rest = True Then
-            graph.DrawString("U", New Font("gfn2", 36), Brushes.Black, xposition, 86)
+            drawglyph(graph, "U", "gfn2", 36, xposition, 86)
             ' The dot after a rest uses fixed coordinates, matching the rest's fixed y of 86.
             If dotyes = True Then
-                graph.DrawString(".", New Font("gfn2", 64), Brushes.Black, xposition + 20, 82)
+                drawglyph(graph, ".", "gfn2", 64, xposition + 20, 82)
 
             End If
         End If
         If accidental = "n" Then
-            graph.DrawString("&", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "&", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "#" Then
-            graph.DrawString("$", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "$", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "b" Then
-            graph.DrawString("%", New Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(graph, "%", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "^" Then
-            graph.DrawString("^", New Font("freak", 20), Brushes.Black, xposition - 13, height + 25)
+            drawglyph(graph, "^", "freak", 20, xposition - 13, height + 25)
         End If
 
         If accidental = "x" Then
-            graph.DrawString("x", New Font("gfn2", 25), Brushes.Black, xposition - 10, height + 24)
+            drawglyph(graph, "x", "gfn2", 25, xposition - 10, height + 24)
         End If
 
         ' Names are drawn only for single, non-rest notes, on the same y 220 line as whole notes.
         If shownames = True And chordactive(1) = False And rest = False Then
-            graph.DrawString(notenames, New Font("freak", 10), Brushes.Black, xposition + 5, 220)
+            drawglyph(graph, notenames, "freak", 10, xposition + 5, 220)
         End If
         graph.Dispose()
+    End Sub
+
+    Private Sub drawglyph(ByVal graph As Graphics, ByVal glyph As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using glyphfont As New Font(family, size)
+            graph.DrawString(glyph, glyphfont, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
 
