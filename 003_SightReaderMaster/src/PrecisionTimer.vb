@@ -7,6 +7,7 @@ Public Class PrecisionTimer
     Public Sub New(ByVal interval As TimeSpan)
         thrd = New Threading.Thread(AddressOf Poll)
         thrd.Priority = Threading.ThreadPriority.Highest
+        thrd.IsBackground = True
         thrd.Start(interval)
     End Sub
 
