@@ -78,6 +78,7 @@ Partial Public Class QuickChords
         Next f
 
         Dim picbox As PictureBox = PictureBox1
+        Dim ownedimage(15) As Boolean
         Dim l As Integer
         For j As Integer = 1 To 15
             If j = 1 Then
@@ -167,7 +168,11 @@ Partial Public Class QuickChords
                         If SCscaleblock(j, xx, yy) = "c" Then
                             h.DrawImage(chordnote, l, x)
                         End If
+                        h.Dispose()
+                        Dim oldimage As Image = picbox.Image
                         picbox.Image = Chordpicture
+                        If ownedimage(j) Then oldimage.Dispose()
+                        ownedimage(j) = True
                     End If
                 Next yy
             Next xx
@@ -359,7 +364,11 @@ Partial Public Class QuickChords
                         If draw = True Then
                             h.DrawImage(newchestlter, l, x)
                         End If
+                        h.Dispose()
+                        Dim oldimage As Image = picbox.Image
                         picbox.Image = Chordpicture
+                        If ownedimage(j) Then oldimage.Dispose()
+                        ownedimage(j) = True
                     End If
 
                 Next yy
@@ -576,7 +585,7 @@ Partial Public Class QuickChords
         chplaycount = chplaycount - 1
 
 
-        For j As Integer = 0 To chplaycount - 1
+        For j As Integer = 0 To chplaycount
             ' Channel 1 at velocity 127, shifted down by gatpitch.
             Midi.Note_On(1, chplaynotes(j) - gatpitch, 127)
 
