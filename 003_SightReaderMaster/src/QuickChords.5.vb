@@ -189,7 +189,10 @@ Loop0:
                         If SCscaleblock(ar, col, tor) = "r" Then
                             G.DrawImage(scaleroot, chcol, chtor) 'place the root scale dot
                         End If
+                        G.Dispose()
+                        Dim oldimage As Image = CurrentPic.Image
                         CurrentPic.Image = bmp
+                        oldimage.Dispose()
 
                     End If
                 Next tor
@@ -315,8 +318,11 @@ Loop5:
                         Dim G As Graphics = Graphics.FromImage(bmp)
                         G.DrawImage(CurrentPic.Image, 0, 0, CurrentPic.Image.Width, CurrentPic.Image.Height)
                         G.DrawImage(noteimage, chcol, chtor) 'place the chord dot
+                        G.Dispose()
+                        Dim oldimage As Image = CurrentPic.Image
 
                         CurrentPic.Image = bmp
+                        oldimage.Dispose()
 
                     End If
                 Next tor
@@ -594,8 +600,11 @@ Loop5:
                         Dim G As Graphics = Graphics.FromImage(bmp)
                         G.DrawImage(CurrentPic.Image, 0, 0, CurrentPic.Image.Width, CurrentPic.Image.Height)
                         G.DrawImage(noteimage, chcol, chtor) 'place the chord dot
+                        G.Dispose()
+                        Dim oldimage As Image = CurrentPic.Image
 
                         CurrentPic.Image = bmp
+                        oldimage.Dispose()
 
                     End If
                 Next tor
