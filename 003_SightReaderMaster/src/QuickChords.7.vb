@@ -159,6 +159,7 @@ Partial Public Class QuickChords
 
             End Try
         End If
+        Printprew.Dispose()
     End Sub
 
 
@@ -308,94 +309,97 @@ Partial Public Class QuickChords
             reg = New Rectangle(0, 0, PictureBox.Width + 30, PictureBox.Height + 30)
             PictureBox.DrawToBitmap(bmp, reg)
             e.Graphics.DrawImage(bmp, imagePositionX, imagePositionY, PictureBox.Width + 30, PictureBox.Height + 30)
+            bmp.Dispose()
         Next
 
         ' A one-character label is shifted 3 px right and any other length, including empty, 5 px
         ' left. Single note names therefore sit 8 px further right than two-character names like
         ' sharps or flats.
         Dim centrespace As Integer = -5
+        Dim labelFont As New Font("Arial", 12, FontStyle.Bold)
         If Len(Label15.Text) = 1 Then
             centrespace = 3
         End If
         ' Label positions pair with the diagram rows: y values near 253 to 349 fall on the first
         ' row, 453 to 522 on the second, 676 to 722 on the third, and 874 to 900 on the fourth.
-        e.Graphics.DrawString(Label15.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 60 + centrespace, 300)
+        e.Graphics.DrawString(Label15.Text, labelFont, Brushes.Black, 60 + centrespace, 300)
         centrespace = -5
         If Len(Label1.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label1.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 210 + centrespace, 253)
+        e.Graphics.DrawString(Label1.Text, labelFont, Brushes.Black, 210 + centrespace, 253)
         centrespace = -5
         If Len(Label2.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label2.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 360 + centrespace, 300)
+        e.Graphics.DrawString(Label2.Text, labelFont, Brushes.Black, 360 + centrespace, 300)
         centrespace = -5
         If Len(Label3.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label3.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 510 + centrespace, 349)
+        e.Graphics.DrawString(Label3.Text, labelFont, Brushes.Black, 510 + centrespace, 349)
         centrespace = -5
         If Len(Label4.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label4.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 660 + centrespace, 300)
+        e.Graphics.DrawString(Label4.Text, labelFont, Brushes.Black, 660 + centrespace, 300)
         centrespace = -5
         If Len(Label5.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label5.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 60 + centrespace, 453)
+        e.Graphics.DrawString(Label5.Text, labelFont, Brushes.Black, 60 + centrespace, 453)
         centrespace = -5
         If Len(Label6.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label6.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 210 + centrespace, 522)
+        e.Graphics.DrawString(Label6.Text, labelFont, Brushes.Black, 210 + centrespace, 522)
         centrespace = -5
         If Len(Label7.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label7.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 360 + centrespace, 453)
+        e.Graphics.DrawString(Label7.Text, labelFont, Brushes.Black, 360 + centrespace, 453)
         centrespace = -5
         If Len(Label8.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label8.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 60 + centrespace, 676)
+        e.Graphics.DrawString(Label8.Text, labelFont, Brushes.Black, 60 + centrespace, 676)
         centrespace = -5
         If Len(Label9.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label9.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 210 + centrespace, 722)
+        e.Graphics.DrawString(Label9.Text, labelFont, Brushes.Black, 210 + centrespace, 722)
         centrespace = -5
         If Len(Label10.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label10.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 360 + centrespace, 676)
+        e.Graphics.DrawString(Label10.Text, labelFont, Brushes.Black, 360 + centrespace, 676)
         centrespace = -5
         If Len(Label11.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label11.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 60 + centrespace, 900)
+        e.Graphics.DrawString(Label11.Text, labelFont, Brushes.Black, 60 + centrespace, 900)
         centrespace = -5
         If Len(Label12.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label12.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 210 + centrespace, 874)
+        e.Graphics.DrawString(Label12.Text, labelFont, Brushes.Black, 210 + centrespace, 874)
         centrespace = -5
         If Len(Label13.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label13.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 360 + centrespace, 900)
+        e.Graphics.DrawString(Label13.Text, labelFont, Brushes.Black, 360 + centrespace, 900)
         centrespace = -5
         If Len(Label14.Text) = 1 Then
             centrespace = 3
         End If
-        e.Graphics.DrawString(Label14.Text, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, 510 + centrespace, 900)
+        e.Graphics.DrawString(Label14.Text, labelFont, Brushes.Black, 510 + centrespace, 900)
+        labelFont.Dispose()
     End Sub
 
     Private Sub Camerabttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Camerabttn.Click
-        ' CopyFromScreen reads screen coordinates, not form coordinates. It captures whatever is
-        ' on screen in this fixed 173 x 176 area, wherever the form has been moved.
-        Dim bounds As Rectangle = New Rectangle(275, 251, 173, 176)
+        ' CopyFromScreen reads screen coordinates, not form coordinates, so this 173 x 176 area
+        ' is offset by the form's position on screen.
+        Dim bounds As Rectangle = New Rectangle(Me.Left + 275, Me.Top + 251, 173, 176)
 
         ' The bitmap is 32-bit ARGB and exactly the size of the capture area, so the copy starts
         ' at its top-left corner with no offset.
@@ -403,12 +407,11 @@ Partial Public Class QuickChords
         Dim g As System.Drawing.Graphics
         g = Graphics.FromImage(bmp)
         g.CopyFromScreen(bounds.Location, New Point(0, 0), bounds.Size)
+        g.Dispose()
         ' The counter is raised before storing, so afterwards it always holds the index of the
         ' newest capture. WSdim keeps that capture's width in column 0 and height in column 1.
         worksheetnu = worksheetnu + 1
-        WS(worksheetnu) = New Bitmap(173, 176)
-        ' The stored bitmap replaces the blank one made on the line above, so the slot ends up
-        ' holding the screen capture itself.
+        ' The slot holds the screen capture itself.
         WS(worksheetnu) = bmp
         WSdim(worksheetnu, 0) = 173
         WSdim(worksheetnu, 1) = 176
@@ -426,6 +429,7 @@ Partial Public Class QuickChords
             New Point(0, 0), New Point(Width, 0), _
             Color.White, Color.Orange)
         g.FillRectangle(lineGradientBrush, ClientRectangle)
+        lineGradientBrush.Dispose()
 
 
     End Sub
