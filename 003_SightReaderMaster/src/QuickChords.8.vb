@@ -137,6 +137,7 @@ Partial Public Class QuickChords
         fretarraY(122) = neckwindow.B6
         fretarraY(123) = neckwindow.C6
         fretarraY(124) = neckwindow.Db6
+        fretarraY(125) = neckwindow.D6
         fretarraY(126) = neckwindow.Eb6
         fretarraY(127) = neckwindow.E61
         fretarraY(128) = neckwindow.F61
@@ -204,6 +205,7 @@ Partial Public Class QuickChords
         'ChK = The particular chord.
         'ChKey = The particular key.
         'J = The number of matching notes per key.
+        CHplurals.ListBox1.Items.Clear()
         ChK = 1
         ' The scan stops at the first row with an empty name, so chord rows must run unbroken from
         ' row 1.
@@ -233,20 +235,25 @@ Partial Public Class QuickChords
 
                 ' This branch is for slash chords. The candidate has one note fewer than the
                 ' selected chord, and all but one of the selected notes paired up. Only the first
-                ' non-matching pair is kept, because ChChordfound blocks later ones.
+                ' selected note with no match is kept, because ChChordfound blocks later ones.
                 If Val(chords(ChK, 1)) + 1 = ChChordAlt2 And CInt(ChJ + 1) = ChChordAlt2 Then 'Doesn't finish sufficient for seventh chords to have unique names.
-                    For TR = 2 To CInt(Val(chords(ChK, 1)) + 1)
+                    For A = 2 To ChChordAlt2 + 1 ' Read to here last
+                        ChNotefound = False
+                        ChChordAlt = CStr(Chord_degree(Keylist.Text, chords(CHViewChord, A), "Y"))
 
-                        For A = 2 To ChChordAlt2 + 1 ' Read to here last
+                        For TR = 2 To CInt(Val(chords(ChK, 1)) + 1)
 
-                            ChChordAlt = CStr(Chord_degree(Keylist.Text, chords(CHViewChord, A), "Y"))
                             ChChordTrue = CStr(Chord_degree(keys(ChKey, 1), chords(ChK, TR), "Y"))
 
-                            If SameNote(ChChordAlt, ChChordTrue) <> "Y" And ChChordfound = False Then
-                                ChChordTrue2 = ChChordAlt
-                                ChChordfound = True
+                            If SameNote(ChChordAlt, ChChordTrue) = "Y" Then
+                                ChNotefound = True
                             End If
                         Next
+
+                        If ChNotefound = False And ChChordfound = False Then
+                            ChChordTrue2 = ChChordAlt
+                            ChChordfound = True
+                        End If
                     Next
                 End If
 
