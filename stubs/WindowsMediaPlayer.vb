@@ -23,6 +23,10 @@ End Namespace
 
 Namespace AxWMPLib
     Public Class _WMPOCXEvents_PlayStateChangeEvent
+        Public newState As Integer
+        Public Sub New(ByVal newState As Integer)
+            Me.newState = newState
+        End Sub
     End Class
 
     Public Class _WMPOCXEvents_PositionChangeEvent
@@ -107,7 +111,7 @@ Namespace AxWMPLib
             End If
             If state <> newState Then
                 state = newState
-                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent)
+                RaiseEvent PlayStateChange(Me, New _WMPOCXEvents_PlayStateChangeEvent(newState))
             End If
         End Sub
 

@@ -65,14 +65,20 @@ Public Class RecordUDevice
                 writer = New WaveFileWriter(outputFilename, waveFormat)
 
 
-                waveInStream = New WaveInStream(0, waveFormat, Me)
+                Try
+                    waveInStream = New WaveInStream(0, waveFormat, Me)
+                Catch
+                    writer.Close()
+                    writer = Nothing
+                    Throw
+                End Try
                 AddHandler waveInStream.DataAvailable, AddressOf waveInStream_DataAvailable
                 waveInStream.StartRecording()
             End If
             Me.Select()
 
         Else
-            RecorderBttn.ButtonFunction = "Stop"
+            RecorderBttn.ButtonFunction = "Record"
             PlayBttn.Visible = True
             PauseBttn.Visible = True
             RecPicture.Visible = False
@@ -171,6 +177,10 @@ Public Class RecordUDevice
         WMplayer.Ctlcontrols.currentPosition() = starterbar.Value.ToString / 16
     End Sub
     Private Sub WMplayer_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles WMplayer.PlayStateChange
+        ' The duration is only known once the media is open and playing.
+        If e.newState = WMPLib.WMPPlayState.wmppsPlaying AndAlso WMplayer.currentMedia IsNot Nothing Then
+            starterbar.Maximum = CInt(WMplayer.currentMedia.duration) * 16
+        End If
         Me.Select()
     End Sub
 End Class
