@@ -18,7 +18,9 @@ Public Class Resourcesform
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' A blank name is dropped and the current picture is kept.
             If OpenFileDialog1.FileName = "" Then Exit Sub
+            Dim oldImage As Image = Me.PictureBox1.Image
             Me.PictureBox1.Image = Bitmap.FromFile(OpenFileDialog1.FileName)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
     Private Sub CopyImageFromClipboardToCurrentLibraryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyImageFromClipboardToCurrentLibraryToolStripMenuItem.Click
@@ -51,6 +53,7 @@ Public Class Resourcesform
         ' Prints the PictureBox control as rendered (800 by 1050, image stretched), not the source
         ' file, drawn from the page origin. At the printer's default 1/100 inch units that is 8 by
         ' 10.5 inches.
+        If printBmp IsNot Nothing Then printBmp.Dispose()
         printBmp = New Bitmap(PictureBox1.Width, PictureBox1.Height)
         'Draw current screen in printBmp 
         PictureBox1.DrawToBitmap(printBmp, New Rectangle(0, 0, PictureBox1.Width, PictureBox1.Height))
@@ -61,6 +64,7 @@ Public Class Resourcesform
     Private Sub CopyPresentGarphicToClipboardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyPresentGarphicToClipboardToolStripMenuItem.Click
         ' Captures the control at its own size, so the clipboard gets the stretched page, or a
         ' blank white page if nothing is loaded.
+        If printBmp IsNot Nothing Then printBmp.Dispose()
         printBmp = New Bitmap(PictureBox1.Width, PictureBox1.Height)
         'Draw current screen in printBmp 
         PictureBox1.DrawToBitmap(printBmp, New Rectangle(0, 0, PictureBox1.Width, PictureBox1.Height))
@@ -72,7 +76,7 @@ Public Class Resourcesform
     End Sub
 
     Private Sub PrintThisPageToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintThisPageToolStripMenuItem1.Click
-        Dim pdlg As New PrintPreviewDialog
+        Using pdlg As New PrintPreviewDialog
         If PrintWin.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 pdlg.Document = pd
@@ -82,6 +86,7 @@ Public Class Resourcesform
                 MsgBox(ex.Message)
             End Try
         End If
+        End Using
     End Sub
 
     Private Sub PageSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSetupToolStripMenuItem.Click
@@ -89,6 +94,7 @@ Public Class Resourcesform
             ' The dialog edits this same PageSettings object, so choices persist between openings.
             SetupPage.PageSettings = PrintPageSettings
             SetupPage.ShowDialog()
+            pd.DefaultPageSettings = PrintPageSettings
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
