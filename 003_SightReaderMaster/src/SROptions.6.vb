@@ -22,7 +22,7 @@ Partial Public Class SROptions
         Dim nstack(,) As String
         Dim firstime As String
         Dim bundlefdg(7) As String
-        Dim bndx As Integer
+        Dim bndx, prevvclist As Integer
         Dim kk, t As Integer
         Dim higherX As Integer
 
@@ -112,6 +112,7 @@ Partial Public Class SROptions
                     End If
 
                     If bunky = True Then
+                        prevvclist = vclist
                         fndok = False
                         ' just do E here as its more typical
                         If PVCL(h, 1) = "E" Then
@@ -196,9 +197,9 @@ Partial Public Class SROptions
                         If ChordenharmonicCB.Checked = True Then enharm = "N"
                         If ChordenharmonicCB.Checked = False Then enharm = "Y"
 
-                        ' Keeps the index vclist - 1 from becoming -1 before any row has been
-                        ' written.
-                        If vclist > 0 Then
+                        ' Only fills the row written for this voicing, which also keeps the
+                        ' index vclist - 1 from becoming -1.
+                        If vclist > prevvclist Then
                             ' Vcl(vclist-1,1) etc will contain the degrees in pairs of four
                             ' Vcl(vclist-1,7) etc will contain the note stacks in pairs of four
                             Adegree = PVCL(h, 3)
