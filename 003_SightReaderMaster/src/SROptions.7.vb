@@ -316,15 +316,18 @@ Partial Public Class SROptions
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim g = e.Graphics
-        Dim brush As New LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), _
+        Using brush As New LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), _
                   Color.White, Color.LightBlue)
-        g.FillRectangle(brush, Me.ClientRectangle)
+            g.FillRectangle(brush, Me.ClientRectangle)
+        End Using
+        MyBase.OnPaint(e)
     End Sub
+    Private fretToolTip As New ToolTip
     Sub ToolTiper(sender As Object, e As EventArgs)
         Dim xx As String = DirectCast(sender, Control).Name
-        ' A new ToolTip is created on every call, and the text shown is the scale degree of the
+        ' One ToolTip is shared by all calls, and the text shown is the scale degree of the
         ' note in the current key.
-        Dim MyToolTip As New ToolTip
+        Dim MyToolTip As ToolTip = fretToolTip
         For Each ctl As Control In Fretboard.Controls
             If ctl.Name = xx Then
                 If ctl.Text <> "" Then
