@@ -302,6 +302,7 @@ Partial Public Class SRWindow
         Dim b As New Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), _
         Color.White, Color.Blue)
         g.FillRectangle(b, Me.ClientRectangle)
+        b.Dispose()
     End Sub
 
     Private Sub Bartime_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
