@@ -128,8 +128,9 @@ Partial Public Class SRWindow
         ' This snapshot must come after the stave is set as the background image so that the stave
         ' is part of the bitmap. Bars 1 and 2 then share this one bitmap.
         PictureBox1.DrawToBitmap(restgraphics, New Rectangle(0, 0, PictureBox1.Width, PictureBox1.Height))
-        Dim g As Graphics = Graphics.FromImage(restgraphics)
-        g.DrawString("U", New Font("gfn2", 36, FontStyle.Regular), System.Drawing.Brushes.Black, 170, 86)
+        Using g As Graphics = Graphics.FromImage(restgraphics), f As New Font("gfn2", 36, FontStyle.Regular)
+            g.DrawString("U", f, System.Drawing.Brushes.Black, 170, 86)
+        End Using
         PictureBox1.Image = restgraphics
         PictureBox2.Image = restgraphics
 
@@ -155,8 +156,10 @@ Partial Public Class SRWindow
         ' copied too, and a repaint of PictureBox1 or PictureBox2 wipes the copy. Me.PointToScreen
         ' expects PictureBox3 and PictureBox4 to sit directly on the form.
         g1.CopyFromScreen(Me.PointToScreen(PictureBox3.Location), New Point(0, 0), PictureBox1.Size)
+        g1.Dispose()
         g1 = PictureBox2.CreateGraphics
         g1.CopyFromScreen(Me.PointToScreen(PictureBox4.Location), New Point(0, 0), PictureBox2.Size)
+        g1.Dispose()
     End Sub
 
     Sub SetControlArray()
@@ -285,6 +288,7 @@ Partial Public Class SRWindow
 
         If optionstrue = False Then
             MsgBox("Please Open the Options Windows and choose some chord groupings before you begin")
+            Bartime.Enabled = True
             Exit Sub
         End If
         ' The interval is milliseconds per beat: 60000 / bpm. For example, 120 gives 500 ms and 70
