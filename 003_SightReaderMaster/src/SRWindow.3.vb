@@ -14,7 +14,7 @@ Partial Public Class SRWindow
         Select Case beat
             Case 1
                 ' Releases the previous beat's bass note before the new bar picks its own.
-                Midi.Note_Off(2, bassnote)
+                If bassnote <> 0 Then Midi.Note_Off(2, bassnote - gatpitch)
                 Notetimer.Enabled = False
                 If Tempo.Enabled = False Then
                     Tempo.Interval = Math.Round(60000 / Val(TempoLabel.Text), 0)
@@ -160,7 +160,7 @@ Partial Public Class SRWindow
                 Else
                     ' This is the second bar of the pair. The bass comes from nomer2 and the notes
                     ' from bar2.
-                    Midi.Note_Off(2, bassnote)
+                    If bassnote <> 0 Then Midi.Note_Off(2, bassnote - gatpitch)
                     If nomer2(1, 1) <> "" And SROptions.ChordChartCB.Checked = True Then
                         bassnote = Val(nomer2(1, 1)) - 12
                     End If
@@ -203,7 +203,7 @@ Partial Public Class SRWindow
                 End If
                 'Beat = 2
             Case 2
-                Midi.Note_Off(2, bassnote)
+                If bassnote <> 0 Then Midi.Note_Off(2, bassnote - gatpitch)
                 If starter = True Then
                     If nomer1(2, 1) <> "" And SROptions.ChordChartCB.Checked = True Then
                         bassnote = Val(nomer1(2, 1)) - 12
@@ -233,7 +233,7 @@ Partial Public Class SRWindow
 
             Case 3
 
-                Midi.Note_Off(2, bassnote)
+                If bassnote <> 0 Then Midi.Note_Off(2, bassnote - gatpitch)
                 If starter = True Then
 
                     If nomer1(3, 1) <> "" And SROptions.ChordChartCB.Checked = True Then
@@ -261,7 +261,7 @@ Partial Public Class SRWindow
                     Midi.Note_On(9, 60, clickvol1)
                 End If
             Case 4
-                Midi.Note_Off(2, bassnote)
+                If bassnote <> 0 Then Midi.Note_Off(2, bassnote - gatpitch)
                 If starter = True Then
 
                     If nomer1(4, 1) <> "" And SROptions.ChordChartCB.Checked = True Then
