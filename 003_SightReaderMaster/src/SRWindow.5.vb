@@ -154,7 +154,7 @@ randombar:
             If qnm = 2 And Not totalnoteval = 16 And Not totalnoteval = 8 Then GoTo randombar    '16,8
             If qnm = 3 And Not totalnoteval = 16 And Not totalnoteval = 12 Then GoTo randombar    '16,12
             If qnm = 4 And Not totalnoteval = 16 Then GoTo randombar   '16
-            If qnm = 6 And totalnoteval = 13 And totalnoteval = 5 And totalnoteval = 9 Then GoTo randombar
+            If qnm = 6 And (totalnoteval = 13 Or totalnoteval = 5 Or totalnoteval = 9) Then GoTo randombar
             ' Codes 7, 12, 13 and 14 (8 units each) need 16 or 8 left.
             If qnm = 7 And Not totalnoteval = 16 And Not totalnoteval = 8 Then GoTo randombar
             ' These 4-unit groups need 16, 12, 8 or 4 left, so they start only where the units
@@ -405,7 +405,7 @@ randombar:
                     bar(arraynumber, 0, 0) = "8"
                     bar(arraynumber + 1, 0, 0) = "8"
                     noteval = 2
-                    If totalnoteval = 0 Then totalnoteval = 2
+                    If totalnoteval = 0 Then totalnoteval = 4
 
                 End If
                 If bar(arraynumber, 5, 0) = "" And bar(arraynumber, 5, 1) = "R" Then
@@ -415,7 +415,7 @@ randombar:
                     ' rest loop sees it and leaves it.
                     bar(arraynumber + 1, 5, 0) = "R"
                     noteval = 2
-                    If totalnoteval = 0 Then totalnoteval = 2
+                    If totalnoteval = 0 Then totalnoteval = 4
                 End If
                 ' qnm is reread so the checks below act on the new code and not the old one.
                 qnm = Val(bar(arraynumber, 0, 0))
@@ -434,7 +434,7 @@ randombar:
                     bar(arraynumber, 0, 0) = "20"
                     bar(arraynumber + 1, 0, 0) = "20"
                     noteval = 1
-                    If totalnoteval = 0 Then totalnoteval = 1
+                    If totalnoteval = 0 Then totalnoteval = 2
 
                 End If
                 If bar(arraynumber, 5, 0) = "" And bar(arraynumber, 5, 1) = "R" Then
@@ -442,7 +442,7 @@ randombar:
                     bar(arraynumber + 1, 0, 0) = "20"
                     bar(arraynumber + 1, 5, 0) = "R"
                     noteval = 1
-                    If totalnoteval = 0 Then totalnoteval = 1
+                    If totalnoteval = 0 Then totalnoteval = 2
                 End If
                 qnm = Val(bar(arraynumber, 0, 0))
             End If
@@ -460,14 +460,14 @@ randombar:
                     bar(arraynumber, 5, 0) = "R"
                     bar(arraynumber + 1, 0, 0) = "20"
                     noteval = 3
-                    If totalnoteval = 0 Then totalnoteval = 1
+                    If totalnoteval = 0 Then totalnoteval = 4
                 End If
                 If bar(arraynumber, 5, 0) = "" And bar(arraynumber, 5, 1) = "R" Then
                     bar(arraynumber, 0, 0) = "9"
                     bar(arraynumber + 1, 0, 0) = "20"
                     bar(arraynumber + 1, 5, 0) = "R"
                     noteval = 3
-                    If totalnoteval = 0 Then totalnoteval = 1
+                    If totalnoteval = 0 Then totalnoteval = 4
                 End If
                 qnm = Val(bar(arraynumber, 0, 0))
             End If
@@ -510,12 +510,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -529,12 +529,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -548,12 +548,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -567,12 +567,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -586,12 +586,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -628,16 +628,16 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 2
-                    If totalnoteval = 0 Then totalnoteval = 2
+                    If totalnoteval = 0 Then totalnoteval = 4
                 End If
 
                 ' Checked after the split above, which also matches three rests, so this slot
@@ -645,6 +645,8 @@ randombar:
                 If bar(arraynumber, 5, 0) = "R" And bar(arraynumber, 5, 1) = "R" And bar(arraynumber, 5, 2) = "R" Then
                     bar(arraynumber, 0, 0) = "5"
                     bar(arraynumber + 1, 0, 0) = ""
+                    bar(arraynumber + 1, 5, 0) = ""
+                    bar(arraynumber + 2, 5, 0) = ""
                     noteval = 4
                     If totalnoteval = 4 Then totalnoteval = 0
                 End If
@@ -663,12 +665,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -683,12 +685,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -703,12 +705,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -723,12 +725,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -743,12 +745,12 @@ randombar:
                         bar(arraynumber, 0, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 1) = "R" Then
-                        bar(arraynumber + 1, 0, 0) = "R"
+                    If bar(arraynumber, 5, 1) = "R" Then
+                        bar(arraynumber + 1, 5, 0) = "R"
 
                     End If
-                    If bar(arraynumber, 0, 2) = "R" Then
-                        bar(arraynumber + 2, 0, 0) = "R"
+                    If bar(arraynumber, 5, 2) = "R" Then
+                        bar(arraynumber + 2, 5, 0) = "R"
 
                     End If
                     noteval = 1
@@ -973,7 +975,7 @@ randombar:
 
             ' A split group ties its first note into the part stored in the next slot, which
             ' copies the pitch through tied_over.
-            If tied = True And Not arraynumber = 0 Then
+            If tied = True Then
                 bar(arraynumber, 11, 0) = "T"
                 tied_over = True
                 tiednote = bar(arraynumber, 3, 0)
@@ -1095,8 +1097,8 @@ randombar:
                 If k < 0 Then bar(arraynumber, 2, 0) = "False"
                 If k > 0 Then bar(arraynumber, 2, 0) = "True"
                 If bar(arraynumber, 0, 0) = "1" Then
-                    If Val(bar(arraynumber, 13, i)) <= 77 Then bar(arraynumber, 2, 0) = "False"
-                    If Val(bar(arraynumber, 13, i)) > 77 Then bar(arraynumber, 2, 0) = "True"
+                    If Val(bar(arraynumber, 13, 0)) <= 77 Then bar(arraynumber, 2, 0) = "False"
+                    If Val(bar(arraynumber, 13, 0)) > 77 Then bar(arraynumber, 2, 0) = "True"
                 End If
                 If staffup = 1 And Not bar(arraynumber, 2, 0) = "True" Then staffup = 2
             Else
@@ -1116,24 +1118,24 @@ randombar:
                 If k > 0 And lastnote > 1 Then bar(arraynumber, 2, 0) = "True"
 
                 If bar(arraynumber, 0, 0) = "1" Then
-                    If Val(bar(arraynumber, 13, i)) <= 83 Then bar(arraynumber, 2, 0) = "False"
-                    If Val(bar(arraynumber, 13, i)) > 86 Then bar(arraynumber, 2, 0) = "True"
+                    If Val(bar(arraynumber, 13, 0)) <= 83 Then bar(arraynumber, 2, 0) = "False"
+                    If Val(bar(arraynumber, 13, 0)) > 86 Then bar(arraynumber, 2, 0) = "True"
                 End If
                 If staffup = 1 And Not bar(arraynumber, 2, 0) = "True" Then staffup = 2
             End If
 
             If bar(arraynumber, 0, 0) = "4" Or bar(arraynumber, 0, 0) = "7" Then
                 If bar(arraynumber, 2, 0) = "True" Then
+                    k = 150
                     For i = 0 To lastnote - 1
-                        k = 150
                         If Val(bar(arraynumber, 13, i)) < k Then k = Val(bar(arraynumber, 13, i))
                     Next
                     bar(arraynumber, 22, 0) = k - 38
 
                 End If
                 If bar(arraynumber, 2, 0) = "False" Then
+                    k = 0
                     For i = 0 To lastnote - 1
-                        k = 0
                         If Val(bar(arraynumber, 13, i)) > k Then k = Val(bar(arraynumber, 13, i))
                     Next
                     bar(arraynumber, 22, 0) = k + 38
