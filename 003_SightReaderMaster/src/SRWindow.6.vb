@@ -29,8 +29,8 @@ Partial Public Class SRWindow
                             Next
                             If bar(j, 11, 0) = "" Then
                                 If instrumentname = "Guitar" Then
+                                    gf = 0
                                     For q = 0 To 1
-                                        gf = 0
                                         If Val(bar(j, 13, q)) <= 77 Then gf = gf + -1
                                         If Val(bar(j, 13, q)) > 77 Then gf = gf + 1
                                     Next
@@ -41,13 +41,13 @@ Partial Public Class SRWindow
                                         If Val(bar(j, 13, q)) > 77 Then bar(j, 2, 0) = "True"
                                     End If
                                 Else
+                                    gf = 0
                                     For q = 0 To 1
-                                        gf = 0
-                                        If Val(bar(arraynumber, 13, q)) <= 83 Then gf = gf + -1
-                                        If Val(bar(arraynumber, 13, q)) > 84 Then gf = gf + 1
+                                        If Val(bar(j, 13, q)) <= 83 Then gf = gf + -1
+                                        If Val(bar(j, 13, q)) > 84 Then gf = gf + 1
                                     Next
-                                    If gf < 0 Then bar(arraynumber, 2, 0) = "True"
-                                    If gf > 0 Then bar(arraynumber, 2, 0) = "False"
+                                    If gf < 0 Then bar(j, 2, 0) = "True"
+                                    If gf > 0 Then bar(j, 2, 0) = "False"
                                 End If
                             End If
                         End If
@@ -84,7 +84,7 @@ Partial Public Class SRWindow
         Dim k As Integer = 0
         ' Each removal shifts every later row up by one. It also lowers mmkd and arraynumber, so
         ' the count keeps matching the rows in use.
-        Do While k < mmkd
+        Do While k <= mmkd
             If bar(k, 0, 0) = "delete" Then
                 For deleteTicker = k + 1 To mmkd
                     For j1 = 0 To 24
