@@ -241,13 +241,13 @@ Partial Public Class SRWindow
                     Case "M."
                         notetime = 12
                     Case "M3"
-                        notetime = 16
+                        notetime = 16 / 3
                     Case "C"
                         notetime = 4
                     Case "C."
                         notetime = 6
                     Case "C3"
-                        notetime = 8
+                        notetime = 8 / 3
                     Case "Q"
                         notetime = 2
                     Case "Q."
@@ -255,9 +255,9 @@ Partial Public Class SRWindow
                     Case "Q3"
                         notetime = 4 / 3
                     Case "Q5"
-                        notetime = 8
+                        notetime = 8 / 5
                     Case "Q6"
-                        notetime = 8
+                        notetime = 8 / 6
                     Case "S"
                         notetime = 1
                     Case "S3"
