@@ -456,6 +456,7 @@ Partial Class SRWindow
         '
         'ToolStripLabel3
         '
+        Me.ToolStripLabel3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SeeTheHelpForThisToolToolStripMenuItem, Me.SeeTheHelpForTheSightReaderOptionsPageToolStripMenuItem, Me.SeeTheTipsOnSightreadingPDFToolStripMenuItem})
         Me.ToolStripLabel3.ForeColor = System.Drawing.Color.Yellow
         Me.ToolStripLabel3.Name = "ToolStripLabel3"
         Me.ToolStripLabel3.Size = New System.Drawing.Size(45, 22)
