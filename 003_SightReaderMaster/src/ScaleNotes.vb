@@ -12,6 +12,7 @@ Public Class ScaleNotes
     Dim linelength As Integer
     Private Sub ChordstoScale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim graphic = Me.CreateGraphics
+        graphic.Dispose()
         Dim j As Integer, F As Integer
         load_control_arrays()
         ' The chosen scale name must exist in Module1.scales, because this loop has no other stop.
