@@ -129,6 +129,11 @@ Partial Public Class TheoryTesting
         ' Unlike the scales handler, the chord handler relabels the buttons only while degrees are
         ' shown.
         If DegreesToolStripMenuItem.Checked = True Then
+            FileOpen(1, fappdata & "\data\choicedegree.txt", OpenMode.Input)
+            For Each dude As Control In Me.GroupBox1.Controls
+                Input(1, dude.Text)
+            Next
+            FileClose(1)
             For Each dude As Control In Me.GroupBox1.Controls
                 If ScalesToolStripMenuItem.Checked = True Then
                     dude.Text = dude.Text.Replace("9", "2")
