@@ -243,7 +243,7 @@ Partial Public Class TheoryTesting
         If ScalesToolStripMenuItem.Checked = True And NotesToolStripMenuItem.Checked = False And recog = True Then testtype = 9 ' scale degree
 
         If ScalesToolStripMenuItem.Checked = True And NotesToolStripMenuItem.Checked = True And recog = False Then testtype = 6 ' Notes in scale
-        If IntervalRecognitionToolStripMenuItem.Checked = True And recog = False Then testtype = 7
+        If IntervalRecognitionToolStripMenuItem.Checked = True And recog = True Then testtype = 7
         If IntervalRecognitionToolStripMenuItem.Checked = True And recog = False Then testtype = 10
 
         If LearnGuideTones3And7ToolStripMenuItem.Checked = True Then testtype = 11
