@@ -12,6 +12,7 @@ Partial Public Class TheoryTesting
         ' right.
         x = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(Me.Width, 0), Color.White, Color.Orange)
         g.FillRectangle(x, ClientRectangle)
+        x.Dispose()
 
     End Sub
 #End Region
@@ -406,7 +407,7 @@ Partial Public Class TheoryTesting
                     End If
                 Loop
             Next
-            If note1 > 0 Then MsgBox("You need to import chords that have a 3 and a 7 (like 4 note chords without sus2 etc...)") : Exit Sub
+            If note1 >= 0 Then MsgBox("You need to import chords that have a 3 and a 7 (like 4 note chords without sus2 etc...)") : Exit Sub
 
 
             switchon = CInt(Int((Rnd() * Choicelistbox.Items.Count)))
