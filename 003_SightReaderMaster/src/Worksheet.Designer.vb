@@ -204,7 +204,7 @@ Partial Class WorkSheet
         'FlipVerticallyToolStripMenuItem
         '
         Me.FlipVerticallyToolStripMenuItem.Name = "FlipVerticallyToolStripMenuItem"
-        Me.FlipVerticallyToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F12
+        Me.FlipVerticallyToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.F12), System.Windows.Forms.Keys)
         Me.FlipVerticallyToolStripMenuItem.Size = New System.Drawing.Size(206, 22)
         Me.FlipVerticallyToolStripMenuItem.Text = "Flip Vertically"
         '
