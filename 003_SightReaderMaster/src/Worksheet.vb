@@ -63,7 +63,14 @@ Public Class WorkSheet
     Private Sub add_thumbnail()
         Dim place As Integer
         Dim place1 As Integer = 0
+        Dim oldControls(Panel1.Controls.Count - 1) As Control
+        Panel1.Controls.CopyTo(oldControls, 0)
         Panel1.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            Dim oldFont As Font = If(oldControl.Name.StartsWith("clipboardsender "), oldControl.Font, Nothing)
+            oldControl.Dispose()
+            If oldFont IsNot Nothing Then oldFont.Dispose()
+        Next
         For place = 0 To worksheetnu
             panellabel(place) = New System.Windows.Forms.Label
             panellabel(place).Text = place
@@ -342,8 +349,8 @@ Public Class WorkSheet
             For i = 0 To 3
                 X = corners(i).X
                 Y = corners(i).Y
-                corners(i).X = X * cos_theta + Y * sin_theta
-                corners(i).Y = -X * sin_theta + Y * cos_theta
+                corners(i).X = X * cos_theta - Y * sin_theta
+                corners(i).Y = X * sin_theta + Y * cos_theta
             Next i
 
             ' Translate so X >= 0 and Y >= 0 for all corners.
@@ -372,6 +379,8 @@ Public Class WorkSheet
             ' corners and infers the fourth, which is why corners is trimmed to its first three
             ' entries.
             gr_dest.DrawImage(bm1, corners)
+            gr_dest.Dispose()
+            bm1.Dispose()
             ' For 90 and 270, width and height swap, so the new bitmap size becomes the base in
             ' shapesXY before the stored percentage is applied again.
             shapes(selected).Width = bm2.Width()
@@ -546,6 +555,7 @@ Public Class WorkSheet
         PictureBox1.DrawToBitmap(bmp, New Rectangle(0, 0, PictureBox1.Width, PictureBox1.Height))
 
         e.Graphics.DrawImage(bmp, 0, 0, PictureBox1.Width, PictureBox1.Height)
+        bmp.Dispose()
     End Sub
 
     Private Sub SaveThisFileYouveCreatedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveThisFileYouveCreatedToolStripMenuItem.Click
@@ -563,11 +573,15 @@ Public Class WorkSheet
         If result = Windows.Forms.DialogResult.OK AndAlso sv.FileName <> "" Then
             Try
                 ' Any save error is shown in a message box and does not leave this handler.
-                bmp.Save(sv.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                Dim saveFormat As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Jpeg
+                If sv.FilterIndex = 2 Then saveFormat = System.Drawing.Imaging.ImageFormat.Bmp
+                If sv.FilterIndex = 3 Then saveFormat = System.Drawing.Imaging.ImageFormat.Gif
+                bmp.Save(sv.FileName, saveFormat)
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
         End If
+        bmp.Dispose()
 
     End Sub
 
@@ -594,6 +608,8 @@ Public Class WorkSheet
         onpage = -1
         textonpage = -1
         worksheetnu = -1
+        SelectedType = ""
+        shapesXY = New Integer(100, 2) {}
     End Sub
 
     ''' <summary>
@@ -657,6 +673,7 @@ Public Class WorkSheet
         Try
             SetupPage.PageSettings = PrintPageSettings
             SetupPage.ShowDialog()
+            pd.DefaultPageSettings = PrintPageSettings
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -674,6 +691,7 @@ Public Class WorkSheet
                 MsgBox(ex.Message)
             End Try
         End If
+        pppp.Dispose()
     End Sub
 
     Private Sub PressF1ForHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PressF1ForHelpToolStripMenuItem.Click
