@@ -391,6 +391,9 @@ Partial Public Class AddChord
         If Sharp9.Checked = True Then
             If fretclicker = False Then surffretboard("#9")
 
+        Else
+            cleannote("#9")
+
         End If
 
     End Sub
@@ -530,8 +533,10 @@ Partial Public Class AddChord
                     For I = 11 To 1 Step -1
                         ' A Nothing slot compares equal to "", so unset entries count as empty.
                         ' z(0) is never written here.
-                        If z(I - 1) <> "" Or I = 1 Then
+                        If I = 1 Then
                             z(I) = xxy
+                        ElseIf z(I - 1) <> "" Then
+                            z(I) = z(I - 1)
                         End If
 
                     Next
