@@ -142,9 +142,9 @@ Public Class dot16_8
             If slasher = True Then Top(i) = 77
 
             If slasher = True Then
-                g.DrawString("I", New Font("gfn2", 19), Brushes.Black, xloc(i) + 5, Top(i) + 30)
+                drawGlyph(g, "I", New Font("gfn2", 19), xloc(i) + 5, Top(i) + 30)
             End If
-            If chordactive(i) = False And slasher = False Then g.DrawString("O", New Font("gfn2", 38), Brushes.Black, xloc(i), Top(i))
+            If chordactive(i) = False And slasher = False Then drawGlyph(g, "O", New Font("gfn2", 38), xloc(i), Top(i))
             'notehead
             If chordactive(i) = True Then
                 Dim store As Object = New chorddraw
@@ -177,7 +177,7 @@ Public Class dot16_8
             ' from 0 sweeping 180 curve below the head, from 180 above.
             If Up = True Then
                 g.DrawLine(p, (xloc(i)) + 20, q(i) + 5, (xloc(i)) + 20, Top(i) + 43) 'steam
-                If Ties(1) = "T" And chordactive(1) = False Then g.DrawArc(ppp, xloc(1) + 16, Top(i) + 45, linewidth, 20, 0, 180)
+                If Ties(1) = "T" And chordactive(1) = False Then g.DrawArc(ppp, xloc(1) + 16, Top(1) + 45, linewidth, 20, 0, 180)
                 If Ties(2) = "T" And chordactive(2) = False Then g.DrawArc(ppp, xloc(2) + 16, Top(2) + 45, spacing - length - 5, 20, 0, 180)
                 ' Recording the side lets the next bar's incoming tie curve the same way.
                 If bartied = True And chordactive(2) = False Then g.DrawArc(ppp, xloc(2) + 16, Top(2) + 45, (((440 - xposition) * 2) - length) - 5, 20, 0, 180) : bartieup = True
@@ -190,25 +190,26 @@ Public Class dot16_8
             End If
 
             ' ledgermore holds the y of the ledger glyph; 0 means no ledger line.
-            If ledgermore(i) <> 0 And slasher = False Then g.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, CInt(xloc(i) - 3), CInt(ledgermore(i)))
+            If ledgermore(i) <> 0 And slasher = False Then drawGlyph(g, "=", New Font("gfn2", 36.25), CInt(xloc(i) - 3), CInt(ledgermore(i)))
             Select Case accidental(i)
-                Case "n" : g.DrawString("&", New Font("gfn2", 32), Brushes.Black, CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "#" : g.DrawString("$", New Font("gfn2", 32), Brushes.Black, CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "b" : g.DrawString("%", New Font("gfn2", 32), Brushes.Black, CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "^" : g.DrawString("^", New Font("freak", 20), Brushes.Black, CInt(xloc(i) - 13), CInt(Top(i) + 25))
-                Case "x" : g.DrawString("x", New Font("gfn2", 25), Brushes.Black, CInt(xloc(i) - 10), CInt(Top(i) + 24))
+                Case "n" : drawGlyph(g, "&", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "#" : drawGlyph(g, "$", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "b" : drawGlyph(g, "%", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "^" : drawGlyph(g, "^", New Font("freak", 20), CInt(xloc(i) - 13), CInt(Top(i) + 25))
+                Case "x" : drawGlyph(g, "x", New Font("gfn2", 25), CInt(xloc(i) - 10), CInt(Top(i) + 24))
             End Select
 
             ' Names print at a fixed y of 220 beneath the staff, never for chords or rests.
-            If shownames = True And chordactive(i) = False And resting(i) = False Then g.DrawString(notenames(i), New Font("freak", 10), Brushes.Black, CInt(xloc(i) + 5), CInt(220))
+            If shownames = True And chordactive(i) = False And resting(i) = False Then drawGlyph(g, notenames(i), New Font("freak", 10), CInt(xloc(i) + 5), CInt(220))
         Next
         ' dotline raises the dot by 5 pixels.
         If dotline = False Then
-            g.DrawString(".", New Font("gfn2", 64), Brushes.Black, CInt(xloc(2) + 8), CInt(Top(2) + 3))
+            drawGlyph(g, ".", New Font("gfn2", 64), CInt(xloc(2) + 8), CInt(Top(2) + 3))
         End If
         If dotline = True Then
-            g.DrawString(".", New Font("gfn2", 64), Brushes.Black, CInt(xloc(2) + 8), CInt(Top(2) - 2))
+            drawGlyph(g, ".", New Font("gfn2", 64), CInt(xloc(2) + 8), CInt(Top(2) - 2))
         End If
+        p.Dispose()
         p = New Pen(Color.Black, 6)
         If Up = True Then
             g.DrawLine(p, (xloc(1)) + 20, q(1) + 5, (xloc(2)) + 20, q(2) + 5)
@@ -224,6 +225,11 @@ Public Class dot16_8
             g.DrawLine(p, (xloc(1)) + 8, q(1) + 83, (xloc(1)) + 8 + lowesty, q(2) + 83)
         End If
         p.Dispose()
+        ppp.Dispose()
         g.Dispose()
+    End Sub
+    Private Sub drawGlyph(ByVal g As Graphics, ByVal s As String, ByVal f As Font, ByVal x As Single, ByVal y As Single)
+        g.DrawString(s, f, Brushes.Black, x, y)
+        f.Dispose()
     End Sub
 End Class
