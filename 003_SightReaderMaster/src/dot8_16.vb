@@ -133,8 +133,8 @@ Public Class dot8_16
         length = MyBase.length - 9
         For loop1 = 1 To 2
             If slasher = True Then Top(loop1) = 77
-            If slasher = True Then dbg.DrawString("I", New Font("gfn2", 19), Brushes.Black, CInt(xleft(loop1) + 5), CInt(Top(loop1) + 30))
-            If chordactive(loop1) = False And slasher = False Then dbg.DrawString("O", New Font("gfn2", 38), Brushes.Black, xleft(loop1), Top(loop1))
+            If slasher = True Then drawglyph(dbg, "I", "gfn2", 19, CInt(xleft(loop1) + 5), CInt(Top(loop1) + 30))
+            If chordactive(loop1) = False And slasher = False Then drawglyph(dbg, "O", "gfn2", 38, xleft(loop1), Top(loop1))
             If chordactive(loop1) = True Then
                 Dim mk As Object = New chorddraw
                 mk.up = Up
@@ -168,7 +168,7 @@ Public Class dot8_16
             If Up = True Then
                 dbg.DrawLine(p4, xleft(loop1) + 20, xpos(loop1) + 5, xleft(loop1) + 20, Top(loop1) + 43)
                 If Ties(1) = "T" And chordactive(1) = False Then
-                    dbg.DrawArc(p6, CInt(xleft(1) + 15) + 1, Top(loop1) + 45, length, 20, 0, 180)
+                    dbg.DrawArc(p6, CInt(xleft(1) + 15) + 1, Top(1) + 45, length, 20, 0, 180)
                 End If
                 If Ties(2) = "T" And chordactive(2) = False Then dbg.DrawArc(p6, CInt(xleft(2) + 15) + 1, Top(2) + 45, CInt(shunt - MyBase.length) - 5, 20, 0, 180)
                 ' bartieup records which side this arc curves, so the tied note in the next bar
@@ -181,21 +181,21 @@ Public Class dot8_16
                 If bartied = True And chordactive(2) = False Then dbg.DrawArc(p6, CInt(xleft(2) + 15) + 2, Top(2) + 27, (440 - xposition) * 2 - MyBase.length - 7, 20, 180, 180) : bartieup = False
             End If
             ' ledgermore is an absolute y position; 0 means no ledger line.
-            If ledgermore(loop1) <> 0 And slasher = False Then dbg.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, xleft(loop1) - 3, ledgermore(loop1))
-            If accidental(loop1) = "n" Then dbg.DrawString("&", New Font("gfn2", 32), Brushes.Black, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
-            If accidental(loop1) = "#" Then dbg.DrawString("$", New Font("gfn2", 32), Brushes.Black, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
-            If accidental(loop1) = "b" Then dbg.DrawString("%", New Font("gfn2", 32), Brushes.Black, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
-            If accidental(loop1) = "^" Then dbg.DrawString("^", New Font("freak", 20), Brushes.Black, CInt(xleft(loop1) - 13), CInt(Top(loop1) + 25))
-            If accidental(loop1) = "x" Then dbg.DrawString("x", New Font("gfn2", 25), Brushes.Black, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 24))
+            If ledgermore(loop1) <> 0 And slasher = False Then drawglyph(dbg, "=", "gfn2", 36.25, xleft(loop1) - 3, ledgermore(loop1))
+            If accidental(loop1) = "n" Then drawglyph(dbg, "&", "gfn2", 32, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
+            If accidental(loop1) = "#" Then drawglyph(dbg, "$", "gfn2", 32, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
+            If accidental(loop1) = "b" Then drawglyph(dbg, "%", "gfn2", 32, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 25))
+            If accidental(loop1) = "^" Then drawglyph(dbg, "^", "freak", 20, CInt(xleft(loop1) - 13), CInt(Top(loop1) + 25))
+            If accidental(loop1) = "x" Then drawglyph(dbg, "x", "gfn2", 25, CInt(xleft(loop1) - 10), CInt(Top(loop1) + 24))
             ' Names go at a fixed y of 220 and are left off chords and rests.
             If shownames = True And chordactive(loop1) = False And resting(loop1) <> True Then
-                dbg.DrawString(notenames(loop1), New Font("freak", 10), Brushes.Black, CInt(xleft(loop1) + 5), CInt(220))
+                drawglyph(dbg, notenames(loop1), "freak", 10, CInt(xleft(loop1) + 5), CInt(220))
             End If
         Next
         ' The dot belongs only to the first note. dotline raises it 5 px (Top - 2 instead of Top +
         ' 3).
-        If dotline = False Then dbg.DrawString(".", New Font("gfn2", 64), Brushes.Black, CInt(xleft(1) + 8), CInt(Top(1) + 3))
-        If dotline = True Then dbg.DrawString(".", New Font("gfn2", 64), Brushes.Black, CInt(xleft(1) + 8), CInt(Top(1) - 2))
+        If dotline = False Then drawglyph(dbg, ".", "gfn2", 64, CInt(xleft(1) + 8), CInt(Top(1) + 3))
+        If dotline = True Then drawglyph(dbg, ".", "gfn2", 64, CInt(xleft(1) + 8), CInt(Top(1) - 2))
         Dim p7 As New System.Drawing.Pen(Color.Black, 6)
         If Up = True Then
             ' Full-width primary beam; the next line adds a shorter beam 7 px inside it.
@@ -208,6 +208,13 @@ Public Class dot8_16
             dbg.DrawLine(p7, CInt(xleft(1) + 9 - 1 + left), CInt(xpos(1) + 90 - 7), CInt(xleft(2) + 9 - 1), CInt(xpos(2) + 90 + 7 - 14))
         End If
         p7.Dispose()
+        p4.Dispose()
+        p6.Dispose()
         dbg.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal face As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(face, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
