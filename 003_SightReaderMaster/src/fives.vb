@@ -189,11 +189,11 @@ Public Class fives
 
 
                 If slasher = True Then
-                    g.DrawString("I", New System.Drawing.Font("gfn2", 19), Brushes.Black, noteposition(b) + 5, Me.Top(b) + 30)
+                    drawglyph(g, "I", "gfn2", 19, noteposition(b) + 5, Me.Top(b) + 30)
                 End If
 
                 If chordactive(b) = False And slasher = False Then
-                    g.DrawString("O", New System.Drawing.Font("gfn2", 38), Brushes.Black, noteposition(b), Me.Top(b))
+                    drawglyph(g, "O", "gfn2", 38, noteposition(b), Me.Top(b))
                 End If
 
                 If chordactive(b) = True Then
@@ -221,6 +221,7 @@ Public Class fives
                     If Me.Ties(b) = "T" Then
                         chord.chordtie = True
                         chord.chtiedist = i
+                        If b = 5 Then chord.chtiedist = MyBase.shunt - MyBase.length - 4
                     End If
                     chord.drawChords(nowbox)
                 End If
@@ -287,25 +288,25 @@ Public Class fives
 
 
                 ' ledgermore holds the y of the ledger glyph. 0 means no ledger lines.
-                If Not Me.ledgermore(b) = 0 And slasher = False Then g.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, noteposition(b) - 3, Me.ledgermore(b))
+                If Not Me.ledgermore(b) = 0 And slasher = False Then drawglyph(g, "=", "gfn2", 36.25, noteposition(b) - 3, Me.ledgermore(b))
 
 
 
 
-                If accidental(b) = "n" Then g.DrawString("&", New System.Drawing.Font("gfn2", 32), Brushes.Black, noteposition(b) - 10, Me.Top(b) + 25)
-                If accidental(b) = "#" Then g.DrawString("$", New System.Drawing.Font("gfn2", 32), Brushes.Black, noteposition(b) - 10, Me.Top(b) + 25)
-                If accidental(b) = "b" Then g.DrawString("%", New System.Drawing.Font("gfn2", 32), Brushes.Black, noteposition(b) - 10, Me.Top(b) + 25)
-                If accidental(b) = "^" Then g.DrawString("^", New System.Drawing.Font("freak", 20), Brushes.Black, noteposition(b) - 13, Me.Top(b) + 25)
-                If accidental(b) = "x" Then g.DrawString("x", New System.Drawing.Font("gfn2", 25), Brushes.Black, noteposition(b) - 10, Me.Top(b) + 24)
+                If accidental(b) = "n" Then drawglyph(g, "&", "gfn2", 32, noteposition(b) - 10, Me.Top(b) + 25)
+                If accidental(b) = "#" Then drawglyph(g, "$", "gfn2", 32, noteposition(b) - 10, Me.Top(b) + 25)
+                If accidental(b) = "b" Then drawglyph(g, "%", "gfn2", 32, noteposition(b) - 10, Me.Top(b) + 25)
+                If accidental(b) = "^" Then drawglyph(g, "^", "freak", 20, noteposition(b) - 13, Me.Top(b) + 25)
+                If accidental(b) = "x" Then drawglyph(g, "x", "gfn2", 25, noteposition(b) - 10, Me.Top(b) + 24)
                 ' Names go at a fixed y below the staff. Chords and rests get none.
-                If shownames = True And chordactive(b) = False And resting(b) = False Then g.DrawString(notenames(b), New System.Drawing.Font("freak", 10), Brushes.Black, noteposition(b) + 5, 220)
+                If shownames = True And chordactive(b) = False And resting(b) = False Then drawglyph(g, notenames(b), "freak", 10, noteposition(b) + 5, 220)
 
 
 
             Else
                 ' Only rests reach here. The rest glyph and its y depend on Tails.
-                If Me.Tails = 1 Then g.DrawString("S", New System.Drawing.Font("gfn2", 36), Brushes.Black, noteposition(b), 101)
-                If Me.Tails = 2 Then g.DrawString("T", New System.Drawing.Font("gfn2", 36), Brushes.Black, noteposition(b), 113)
+                If Me.Tails = 1 Then drawglyph(g, "S", "gfn2", 36, noteposition(b), 101)
+                If Me.Tails = 2 Then drawglyph(g, "T", "gfn2", 36, noteposition(b), 113)
             End If
         Next
 
@@ -319,13 +320,13 @@ Public Class fives
                 g.DrawLine(p1, noteposition(3) + 27, sstear(1) - 5, noteposition(5) + 20, sstear(3) - 5)
                 g.DrawLine(p1, noteposition(1) + 20, sstear(1) - 5, noteposition(1) + 20, sstear(1) - 1)
                 g.DrawLine(p1, noteposition(5) + 20, sstear(5) - 5, noteposition(5) + 20, sstear(5) - 1)
-                g.DrawString("5", New System.Drawing.Font("arial", 8), Brushes.Black, noteposition(3) + 15, sstear(3) - 13)
+                drawglyph(g, "5", "arial", 8, noteposition(3) + 15, sstear(3) - 13)
             Else
                 g.DrawLine(p1, noteposition(1) + 8, sstear(1) + 100, noteposition(3) + 3, sstear(2) + 100)
                 g.DrawLine(p1, noteposition(3) + 17, sstear(1) + 100, noteposition(5) + 8, sstear(3) + 100)
                 g.DrawLine(p1, noteposition(1) + 8, sstear(1) + 100, noteposition(1) + 8, sstear(3) + 96)
                 g.DrawLine(p1, noteposition(5) + 8, sstear(1) + 100, noteposition(5) + 8, sstear(3) + 96)
-                g.DrawString("5", New System.Drawing.Font("arial", 8), Brushes.Black, noteposition(3) + 5, sstear(3) + 94)
+                drawglyph(g, "5", "arial", 8, noteposition(3) + 5, sstear(3) + 94)
             End If
 
 
@@ -334,6 +335,7 @@ Public Class fives
         ' DRAW LINES THING
 
 
+        p1.Dispose()
         p1 = New System.Drawing.Pen(Color.Black, 6)
         Dim tqt As String = ""
         c = 1
@@ -377,7 +379,7 @@ Public Class fives
 
 
                 ' When only one note sounds, a flag is drawn in place of a beam.
-                If resting(c) = False And c = i Then g.DrawString(tqt, New System.Drawing.Font("gfn2", 38), Brushes.Black, noteposition(c) + tailx, sstear(1) + taily)
+                If resting(c) = False And c = i Then drawglyph(g, tqt, "gfn2", 38, noteposition(c) + tailx, sstear(1) + taily)
 
                 ' The first beam joins the first and last sounding notes, so leading and trailing
                 ' rests sit outside it.
@@ -400,7 +402,7 @@ Public Class fives
                 End If
 
 
-                If resting(c) = False And c = i Then g.DrawString(tqt, New System.Drawing.Font("gfn2", 38), Brushes.Black, noteposition(c) + tailx, sstear(1) + taily)
+                If resting(c) = False And c = i Then drawglyph(g, tqt, "gfn2", 38, noteposition(c) + tailx, sstear(1) + taily)
                 g.DrawLine(p1, noteposition(c) + 8, sstear(1) + 90, noteposition(i) + 8, sstear(1) + 90)
             End If
 
@@ -434,9 +436,16 @@ Public Class fives
             End If
         Next
         p1.Dispose()
+        p2.Dispose()
         g.Dispose()
 
 
+    End Sub
+
+    Private Sub drawglyph(ByVal g As System.Drawing.Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New System.Drawing.Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
 End Class
