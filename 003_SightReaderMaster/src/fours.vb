@@ -149,11 +149,11 @@ Public Class fours
             If slasher = True Then : Top(i) = 77 : End If
             If resting(i) = False Then
                 If slasher = True Then
-                    nowg.DrawString("I", New Font("gfn2", 19), Brushes.Black, xpos(i) + 5, Top(i) + 30)
+                    drawglyph(nowg, "I", "gfn2", 19, xpos(i) + 5, Top(i) + 30)
                 End If
                 If slasher = False Then
                     If chordactive(i) = False Then
-                        nowg.DrawString("O", New Font("gfn2", 38), Brushes.Black, xpos(i), Top(i))
+                        drawglyph(nowg, "O", "gfn2", 38, xpos(i), Top(i))
                     End If
 
                     If chordactive(i) = True Then
@@ -182,6 +182,7 @@ Public Class fours
                         If Ties(i) = "T" Then           ' old code originaly pre live chord revision
                             ch.chordtie = True
                             ch.chtiedist = xpos(2) - xpos(1)
+                            If i = 4 Then ch.chtiedist = physshunt - length
                         End If
                         ch.drawChords(nowbox)
                     End If
@@ -227,37 +228,38 @@ Public Class fours
                 End If
                 ' Slash notation never draws ledger lines.
                 If ledgermore(i) <> 0 And slasher = False Then
-                    nowg.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, xpos(i) - 3, ledgermore(i))
+                    drawglyph(nowg, "=", "gfn2", 36.25, xpos(i) - 3, ledgermore(i))
                 End If
                 If accidental(i) = "n" Then
-                    nowg.DrawString("&", New Font("gfn2", 32), Brushes.Black, xpos(i) - 10, Top(i) + 25)
+                    drawglyph(nowg, "&", "gfn2", 32, xpos(i) - 10, Top(i) + 25)
                 End If
                 If accidental(i) = "#" Then
-                    nowg.DrawString("$", New Font("gfn2", 32), Brushes.Black, xpos(i) - 10, Top(i) + 25)
+                    drawglyph(nowg, "$", "gfn2", 32, xpos(i) - 10, Top(i) + 25)
                 End If
                 If accidental(i) = "b" Then
-                    nowg.DrawString("%", New Font("gfn2", 32), Brushes.Black, xpos(i) - 10, Top(i) + 25)
+                    drawglyph(nowg, "%", "gfn2", 32, xpos(i) - 10, Top(i) + 25)
                 End If
                 If accidental(i) = "^" Then             'triple sharp
-                    nowg.DrawString("^", New Font("freak", 20), Brushes.Black, xpos(i) - 13, Top(i) + 25)
+                    drawglyph(nowg, "^", "freak", 20, xpos(i) - 13, Top(i) + 25)
                 End If
                 If accidental(i) = "x" Then
-                    nowg.DrawString("x", New Font("gfn2", 25), Brushes.Black, xpos(i) - 10, Top(i) + 24)
+                    drawglyph(nowg, "x", "gfn2", 25, xpos(i) - 10, Top(i) + 24)
                 End If
                 ' Names appear only for single playing notes, all on one fixed line at y 220.
                 If shownames = True And chordactive(i) = False And resting(i) = False Then
-                    nowg.DrawString(notenames(i), New Font("freak", 10), Brushes.Black, xpos(i) + 5, 220)
+                    drawglyph(nowg, notenames(i), "freak", 10, xpos(i) + 5, 220)
                 End If
             Else    ' if chord is resting, write only tails
                 ' Tails decides the rest glyph. A rest gets no stem, accidental or name.
-                If Tails = 1 Then : nowg.DrawString("S", New Font("gfn2", 36), Brushes.Black, xpos(i), 101) : End If
-                If Tails = 2 Then : nowg.DrawString("T", New Font("gfn2", 36), Brushes.Black, xpos(i), 113) : End If
+                If Tails = 1 Then : drawglyph(nowg, "S", "gfn2", 36, xpos(i), 101) : End If
+                If Tails = 2 Then : drawglyph(nowg, "T", "gfn2", 36, xpos(i), 113) : End If
             End If
         Next
 
         ' top half of note done (above)
         ' bottom half of note starts below
 
+        linepen.Dispose()
         linepen = New Pen(Color.Black, 6)
 
         ' contains code to write the bottom half of the note (bar, tails etc)
@@ -286,14 +288,14 @@ Public Class fours
                 ' A flag glyph is drawn only when a single note plays (tel = tsusedrst). Otherwise
                 ' the beam below joins the first and last playing notes.
                 If resting(tel) = False And tel = tsusedrst Then
-                    nowg.DrawString(xl, New Font("gfn2", 38), Brushes.Black, xpos(tel) + lx, tietop(1) + ln)
+                    drawglyph(nowg, xl, "gfn2", 38, xpos(tel) + lx, tietop(1) + ln)
                 End If
                 nowg.DrawLine(linepen, xpos(tel) + 20, tietop(1) + 5, xpos(tsusedrst) + 20, tietop(1) + 5)
             Else
                 If Tails = 1 Then : xl = "," : lx = 0 : ln = 50 : End If
                 If Tails = 2 Then : xl = "-" : lx = 0 : ln = 50 : End If
                 If resting(tel) = False And tel = tsusedrst Then
-                    nowg.DrawString(xl, New Font("gfn2", 38), Brushes.Black, xpos(tel) + lx, tietop(1) + ln)
+                    drawglyph(nowg, xl, "gfn2", 38, xpos(tel) + lx, tietop(1) + ln)
                 End If
                 nowg.DrawLine(linepen, xpos(tel) + 8, tietop(1) + 90, xpos(tsusedrst) + 8, tietop(1) + 90)
             End If
@@ -315,6 +317,12 @@ Public Class fours
             End If
         Next
         linepen.Dispose()
+        imagepen.Dispose()
         nowg.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
