@@ -109,7 +109,7 @@ Partial Public Class neckwindow
             If count = Val(chords(cyl, 1)) Then ScalestoChordsCombo.Items.Add(scales(scaleCycle2, 0))
 
         Next
-        ScalestoChordsCombo.Text = ScalestoChordsCombo.Items(0)
+        If ScalestoChordsCombo.Items.Count > 0 Then ScalestoChordsCombo.Text = ScalestoChordsCombo.Items(0)
     End Sub
 
 
