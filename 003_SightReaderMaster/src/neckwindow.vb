@@ -86,27 +86,27 @@ Partial Public Class neckwindow
     ''' Field initializers run before the rest of the constructor, so every marker image is built
     ''' from resources before InitializeComponent creates any control.
     ''' </summary>
-    Private rootnote As New Bitmap(My.Resources.root)
-    Private scalenote As New Bitmap(My.Resources.scalenote)
-    Private scaleroot As New Bitmap(My.Resources.scaleroot)
-    Private two As New Bitmap(My.Resources._2note)
-    Private three As New Bitmap(My.Resources._3note)
-    Private four As New Bitmap(My.Resources._4note)
-    Private five As New Bitmap(My.Resources._5note)
-    Private six As New Bitmap(My.Resources._6note)
-    Private seven As New Bitmap(My.Resources._7note)
-    Private nine As New Bitmap(My.Resources._9note)
-    Private thirteen As New Bitmap(My.Resources._13note)
-    Private flat3 As New Bitmap(My.Resources.b3note)
-    Private flat5 As New Bitmap(My.Resources.b5note)
-    Private flat6 As New Bitmap(My.Resources.b6note)
-    Private flat7 As New Bitmap(My.Resources.b7note)
-    Private flat9 As New Bitmap(My.Resources.b9note)
-    Private sharp4 As New Bitmap(My.Resources.S4note)
-    Private sharp5 As New Bitmap(My.Resources.S5note)
-    Private sharp9 As New Bitmap(My.Resources.S9note)
-    Private sharp11 As New Bitmap(My.Resources.S11note)
-    Private eleven As New Bitmap(My.Resources._11note)
+    Private rootnote As Bitmap = CopyNote(My.Resources.root)
+    Private scalenote As Bitmap = CopyNote(My.Resources.scalenote)
+    Private scaleroot As Bitmap = CopyNote(My.Resources.scaleroot)
+    Private two As Bitmap = CopyNote(My.Resources._2note)
+    Private three As Bitmap = CopyNote(My.Resources._3note)
+    Private four As Bitmap = CopyNote(My.Resources._4note)
+    Private five As Bitmap = CopyNote(My.Resources._5note)
+    Private six As Bitmap = CopyNote(My.Resources._6note)
+    Private seven As Bitmap = CopyNote(My.Resources._7note)
+    Private nine As Bitmap = CopyNote(My.Resources._9note)
+    Private thirteen As Bitmap = CopyNote(My.Resources._13note)
+    Private flat3 As Bitmap = CopyNote(My.Resources.b3note)
+    Private flat5 As Bitmap = CopyNote(My.Resources.b5note)
+    Private flat6 As Bitmap = CopyNote(My.Resources.b6note)
+    Private flat7 As Bitmap = CopyNote(My.Resources.b7note)
+    Private flat9 As Bitmap = CopyNote(My.Resources.b9note)
+    Private sharp4 As Bitmap = CopyNote(My.Resources.S4note)
+    Private sharp5 As Bitmap = CopyNote(My.Resources.S5note)
+    Private sharp9 As Bitmap = CopyNote(My.Resources.S9note)
+    Private sharp11 As Bitmap = CopyNote(My.Resources.S11note)
+    Private eleven As Bitmap = CopyNote(My.Resources._11note)
     ''' <summary>
     ''' As an Integer field it starts at 0 until something assigns it.
     ''' </summary>
@@ -133,7 +133,22 @@ Partial Public Class neckwindow
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing Then
+                DisposeNotes()
+            End If
         End Try
+    End Sub
+
+    Private Shared Function CopyNote(ByVal source As Bitmap) As Bitmap
+        Using source
+            Return New Bitmap(source)
+        End Using
+    End Function
+
+    Private Sub DisposeNotes()
+        For Each note As Bitmap In New Bitmap() {rootnote, scalenote, scaleroot, two, three, four, five, six, seven, nine, thirteen, flat3, flat5, flat6, flat7, flat9, sharp4, sharp5, sharp9, sharp11, eleven}
+            If note IsNot Nothing Then note.Dispose()
+        Next
     End Sub
 
 End Class
