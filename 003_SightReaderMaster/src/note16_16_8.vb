@@ -115,11 +115,11 @@ Public Class note16_16_8
             If slasher Then Top(k) = 77
 
             If slasher Then
-                g.DrawString("I", New Font("gfn2", 19), System.Drawing.Brushes.Black, x(k) + 5, Top(k) + 30)
+                drawglyph(g, "I", "gfn2", 19, x(k) + 5, Top(k) + 30)
 
             End If
 
-            If chordactive(k) = 0 And slasher = 0 Then g.DrawString("O", New Font("gfn2", 38), System.Drawing.Brushes.Black, x(k), Top(k))
+            If chordactive(k) = 0 And slasher = 0 Then drawglyph(g, "O", "gfn2", 38, x(k), Top(k))
             If chordactive(k) Then
 
 
@@ -197,22 +197,24 @@ Public Class note16_16_8
 
 
             ' A ledgermore value of 0 means no ledger lines are drawn.
-            If ledgermore(k) <> 0 And slasher <> True Then g.DrawString("=", New Font("gfn2", 36.25), System.Drawing.Brushes.Black, x(k) - 3, ledgermore(k))
+            If ledgermore(k) <> 0 And slasher <> True Then drawglyph(g, "=", "gfn2", 36.25, x(k) - 3, ledgermore(k))
 
 
-            If accidental(k) = "n" Then g.DrawString("&", New Font("gfn2", 32), System.Drawing.Brushes.Black, x(k) - 10, Top(k) + 25)
+            If accidental(k) = "n" Then drawglyph(g, "&", "gfn2", 32, x(k) - 10, Top(k) + 25)
 
-            If accidental(k) = "#" Then g.DrawString("$", New Font("gfn2", 32), System.Drawing.Brushes.Black, x(k) - 10, Top(k) + 25)
+            If accidental(k) = "#" Then drawglyph(g, "$", "gfn2", 32, x(k) - 10, Top(k) + 25)
 
-            If accidental(k) = "b" Then g.DrawString("%", New Font("gfn2", 32), System.Drawing.Brushes.Black, x(k) - 10, Top(k) + 25)
-            If accidental(k) = "^" Then g.DrawString("^", New Font("freak", 20), System.Drawing.Brushes.Black, x(k) - 13, Top(k) + 25)
-            If accidental(k) = "x" Then g.DrawString("x", New Font("gfn2", 25), System.Drawing.Brushes.Black, x(k) - 10, Top(k) + 24)
+            If accidental(k) = "b" Then drawglyph(g, "%", "gfn2", 32, x(k) - 10, Top(k) + 25)
+            If accidental(k) = "^" Then drawglyph(g, "^", "freak", 20, x(k) - 13, Top(k) + 25)
+            If accidental(k) = "x" Then drawglyph(g, "x", "gfn2", 25, x(k) - 10, Top(k) + 24)
             ' Name labels sit at fixed y 220 and are skipped for chords and rests.
             If shownames = True And chordactive(k) <> True And resting(k) <> True Then
-                g.DrawString(notenames(k), New Font("freak", 10), System.Drawing.Brushes.Black, x(k) + 5, 220)
+                drawglyph(g, notenames(k), "freak", 10, x(k) + 5, 220)
             End If
         Next
 
+        t.Dispose()
+        p.Dispose()
         p = New System.Drawing.Pen(Color.Black, 6)
 
         ' The main beam joins all three stems, and the shorter second beam below it marks the two
@@ -230,6 +232,11 @@ Public Class note16_16_8
         p.Dispose()
         g.Dispose()
 
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
     Property ledgermore(ByVal index) As Integer
         Get
