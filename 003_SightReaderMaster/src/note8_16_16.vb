@@ -146,10 +146,10 @@ Partial Public Class note8_16_16
                 Top(t) = 77
             End If
             If slasher = True Then
-                n1.DrawString("I", New Font("gfn2", 19), Brushes.Black, Xxbase(t) + 5, Top(t) + 30)
+                drawglyph(n1, "I", "gfn2", 19, Xxbase(t) + 5, Top(t) + 30)
             End If
             If chordactive(t) = False And slasher = False Then
-                n1.DrawString("O", New Font("gfn2", 38), Brushes.Black, Xxbase(t), Top(t))
+                drawglyph(n1, "O", "gfn2", 38, Xxbase(t), Top(t))
             End If
             If chordactive(t) = True Then
                 Dim ts As Object = New chorddraw
@@ -214,33 +214,34 @@ Partial Public Class note8_16_16
             End If
             ' ledgermore holds a y coordinate, and 0 means no ledger line.
             If ledgermore(t) <> 0 And slasher = False Then
-                n1.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, Xxbase(t) - 3, ledgermore(t))
+                drawglyph(n1, "=", "gfn2", 36.25, Xxbase(t) - 3, ledgermore(t))
             End If
             If accidental(t) = "n" Then
-                n1.DrawString("&", New Font("gfn2", 32), Brushes.Black, Xxbase(t) - 10, Top(t) + 25)
+                drawglyph(n1, "&", "gfn2", 32, Xxbase(t) - 10, Top(t) + 25)
             End If
             If accidental(t) = "#" Then
-                n1.DrawString("$", New Font("gfn2", 32), Brushes.Black, Xxbase(t) - 10, Top(t) + 25)
+                drawglyph(n1, "$", "gfn2", 32, Xxbase(t) - 10, Top(t) + 25)
             End If
             If accidental(t) = "b" Then
-                n1.DrawString("%", New Font("gfn2", 32), Brushes.Black, Xxbase(t) - 10, Top(t) + 25)
+                drawglyph(n1, "%", "gfn2", 32, Xxbase(t) - 10, Top(t) + 25)
             End If
             If accidental(t) = "^" Then
-                n1.DrawString("^", New Font("freak", 20), Brushes.Black, Xxbase(t) - 13, Top(t) + 25)
+                drawglyph(n1, "^", "freak", 20, Xxbase(t) - 13, Top(t) + 25)
             End If
             If accidental(t) = "x" Then
-                n1.DrawString("x", New Font("gfn2", 25), Brushes.Black, Xxbase(t) - 10, Top(t) + 24)
+                drawglyph(n1, "x", "gfn2", 25, Xxbase(t) - 10, Top(t) + 24)
             End If
             ' Names go on a fixed line at y 220. Chords and rests get no name.
             If shownames = True Then
                 If chordactive(t) = False Then
                     If resting(t) = False Then
-                        n1.DrawString(notenames(t), New Font("freak", 10), Brushes.Black, Xxbase(t) + 5, 220)
+                        drawglyph(n1, notenames(t), "freak", 10, Xxbase(t) + 5, 220)
                     End If
                 End If
             End If
         Next
         ' Beams use a 6-pixel pen. The second beam is 7 pixels inside the first, toward the heads.
+        UnTiedPen.Dispose()
         UnTiedPen = New Pen(Color.Black, 6)
         If Up = True Then
             n1.DrawLine(UnTiedPen, Xxbase(1) + 20, currenthole(1) + 5, Xxbase(3) + 20, currenthole(3) + 5)
@@ -255,6 +256,12 @@ Partial Public Class note8_16_16
             n1.DrawLine(UnTiedPen, Xxbase(2) + 8, currenthole(1) + 83, Xxbase(3) + 8, currenthole(3) + 83)
         End If
         UnTiedPen.Dispose()
+        b.Dispose()
         n1.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
