@@ -86,7 +86,7 @@ Public Class singlecrotchet
 
             If slasher = False Then
                 If chordactive(1) = False Then
-                    trg2.DrawString("O", New System.Drawing.Font("gfn2", 38), Brushes.Black, xposition, height)
+                    drawglyph(trg2, "O", "gfn2", 38, xposition, height)
                 End If
                 If chordactive(1) = True Then
                     ' Late bound, so members are resolved at run time. Index 1 is the only note
@@ -116,13 +116,13 @@ Public Class singlecrotchet
                 End If
             End If
             If slasher = True Then
-                trg2.DrawString("I", New System.Drawing.Font("gfn2", 19), Brushes.Black, xposition + 5, height + 30)
+                drawglyph(trg2, "I", "gfn2", 19, xposition + 5, height + 30)
             End If
             If dotyes = True And dotline = False Then
-                trg2.DrawString(".", New System.Drawing.Font("gfn2", 64), Brushes.Black, xposition + 8, height + 3)
+                drawglyph(trg2, ".", "gfn2", 64, xposition + 8, height + 3)
             End If
             If dotyes = True And dotline = True Then
-                trg2.DrawString(".", New System.Drawing.Font("gfn2", 64), Brushes.Black, xposition + 8, height - 2)
+                drawglyph(trg2, ".", "gfn2", 64, xposition + 8, height - 2)
             End If
             ' The tie is drawn under the note, and bartieup is set True so its continuation in the
             ' next bar also curves below.
@@ -141,40 +141,48 @@ Public Class singlecrotchet
             End If
             ' ledger is an absolute y, and 0 means no ledger lines.
             If ledger <> 0 And slasher = False Then
-                trg2.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, xposition - 3, ledger)
+                drawglyph(trg2, "=", "gfn2", 36.25, xposition - 3, ledger)
             End If
+            pen1.Dispose()
 
         End If
 
         ' Rests and their dots use fixed y values of 104 and 80, independent of height.
         If rest = True Then
-            trg2.DrawString("R", New System.Drawing.Font("gfn2", 36), Brushes.Black, xposition, 104)
+            drawglyph(trg2, "R", "gfn2", 36, xposition, 104)
             If dotyes = True Then
-                trg2.DrawString(".", New System.Drawing.Font("gfn2", 64), Brushes.Black, xposition + 8, 80)
+                drawglyph(trg2, ".", "gfn2", 64, xposition + 8, 80)
             End If
         End If
         ' Accidentals go 10 pixels left of xposition, using the same glyph mapping as
         ' tripleCrotchets.
         If accidental = "n" Then
-            trg2.DrawString("&", New System.Drawing.Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(trg2, "&", "gfn2", 32, xposition - 10, height + 25)
         End If
         If accidental = "#" Then
-            trg2.DrawString("$", New System.Drawing.Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(trg2, "$", "gfn2", 32, xposition - 10, height + 25)
         End If
         If accidental = "b" Then
-            trg2.DrawString("%", New System.Drawing.Font("gfn2", 32), Brushes.Black, xposition - 10, height + 25)
+            drawglyph(trg2, "%", "gfn2", 32, xposition - 10, height + 25)
         End If
 
         If accidental = "^" Then
-            trg2.DrawString("^", New System.Drawing.Font("freak", 20), Brushes.Black, xposition - 13, height + 25)
+            drawglyph(trg2, "^", "freak", 20, xposition - 13, height + 25)
         End If
         If accidental = "x" Then
-            trg2.DrawString("x", New System.Drawing.Font("gfn2", 25), Brushes.Black, xposition - 10, height + 24)
+            drawglyph(trg2, "x", "gfn2", 25, xposition - 10, height + 24)
         End If
         ' Names sit on a fixed line at y 220. Chords and rests get no name.
-        If shownames = True And chordactive(1) = False And rest = False Then trg2.DrawString(notenames, New System.Drawing.Font("freak", 10), Brushes.Black, xposition + 5, 220)
+        If shownames = True And chordactive(1) = False And rest = False Then drawglyph(trg2, notenames, "freak", 10, xposition + 5, 220)
 
+        pen2.Dispose()
         trg2.Dispose()
+    End Sub
+
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New System.Drawing.Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
 End Class
