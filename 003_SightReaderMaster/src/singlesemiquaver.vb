@@ -56,6 +56,7 @@ Public Class singlesemiquaver
         Dim barheight As Integer
         Dim bartie As Integer = Me.shunt
         g = nowbox.CreateGraphics
+        Try
         If bartied = True Then bartie = (440 - Me.xposition) * 6
         If Me.rest = False Then
             Dim circlepen As New Pen(Color.Black, 2)
@@ -102,10 +103,10 @@ Public Class singlesemiquaver
             If slasher = True Then Me.height = 77
             pn = New Pen(Color.Black, 1)
             If slasher = True Then
-                g.DrawString("I", New Font("gfn2", 19), Brushes.Black, Me.xposition + 5, Me.height + 30)
+                drawglyph(g, "I", "gfn2", 19, Me.xposition + 5, Me.height + 30)
             End If
             If slasher = False And Me.chordactive(1) = False Then
-                g.DrawString("O", New Font("gfn2", 38), Brushes.Black, Me.xposition, Me.height)
+                drawglyph(g, "O", "gfn2", 38, Me.xposition, Me.height)
             End If
 
             ' Unlike singlequaver, this runs for slash notes too, so a slash note with an active
@@ -141,15 +142,15 @@ Public Class singlesemiquaver
             End If
 
             If Me.dot = True And Me.dotonline = False Then
-                g.DrawString(".", New Font("gfn2", 64), Brushes.Black, Me.xposition + 8, Me.height + 3) 'draw the dot
+                drawglyph(g, ".", "gfn2", 64, Me.xposition + 8, Me.height + 3) 'draw the dot
             End If
             ' dotonline lifts the dot 5 px, to height - 2 instead of height + 3.
             If Me.dot = True And Me.dotonline = True Then
-                g.DrawString(".", New Font("gfn2", 64), Brushes.Black, Me.xposition + 8, Me.height - 2) 'draw the dot
+                drawglyph(g, ".", "gfn2", 64, Me.xposition + 8, Me.height - 2) 'draw the dot
             End If
             If Me.Up = False Then
                 g.DrawLine(pn, Me.xposition + 20, Me.height + 5, Me.xposition + 20, Me.height + 43) 'draw stem
-                g.DrawString(":", New Font("gfn2", 38), Brushes.Black, Me.xposition + 8, barheight - 12) 'draw stalk
+                drawglyph(g, ":", "gfn2", 38, Me.xposition + 8, barheight - 12) 'draw stalk
                 ' The in-bar tie is shunt - 7 wide, 5 px wider than the eighth-note tie. With
                 ' xposition 100 and shunt 60, it spans x 120 to 173.
                 If Ties = "T" And Me.chordactive(1) = False Then
@@ -163,7 +164,7 @@ Public Class singlesemiquaver
                 End If
             Else
                 g.DrawLine(pn, Me.xposition + 8, Me.height + 48, Me.xposition + 8, Me.height + 90) 'draw stem
-                g.DrawString("-", New Font("gfn2", 38), Brushes.Black, Me.xposition, barheight + 50) 'draw stalk
+                drawglyph(g, "-", "gfn2", 38, Me.xposition, barheight + 50) 'draw stalk
                 If Ties = "T" And Me.chordactive(1) = False Then
                     g.DrawArc(circlepen, Me.xposition + 20, Me.height + 28, Me.shunt - 7, 20, 180, 180)
                 End If
@@ -176,34 +177,43 @@ Public Class singlesemiquaver
             End If
             ' ledger holds the y of the ledger glyph, and 0 means none.
             If Me.ledger <> 0 And slasher = False Then
-                g.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, Me.xposition - 3, Me.ledger)
+                drawglyph(g, "=", "gfn2", 36.25, Me.xposition - 3, Me.ledger)
             End If
+            circlepen.Dispose()
         End If
         ' The rest sits at a fixed y of 113, whatever height holds.
         If Me.rest = True Then
-            g.DrawString("T", New Font("gfn2", 36), Brushes.Black, Me.xposition, 113)
+            drawglyph(g, "T", "gfn2", 36, Me.xposition, 113)
         End If
         If Me.accidental = "n" Then
-            g.DrawString("&", New Font("gfn2", 32), Brushes.Black, Me.xposition - 10, Me.height + 25) 'draw natural 
+            drawglyph(g, "&", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw natural 
         End If
         If Me.accidental = "#" Then
-            g.DrawString("$", New Font("gfn2", 32), Brushes.Black, Me.xposition - 10, Me.height + 25) 'draw sharp
+            drawglyph(g, "$", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw sharp
         End If
         If Me.accidental = "b" Then
-            g.DrawString("%", New Font("gfn2", 32), Brushes.Black, Me.xposition - 10, Me.height + 25) 'draw flat
+            drawglyph(g, "%", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw flat
         End If
         If Me.accidental = "^" Then
-            g.DrawString("^", New Font("freak", 20), Brushes.Black, Me.xposition - 13, Me.height + 25) 'draw uparrow
+            drawglyph(g, "^", "freak", 20, Me.xposition - 13, Me.height + 25) 'draw uparrow
         End If
         If Me.accidental = "x" Then
-            g.DrawString("x", New Font("gfn2", 25), Brushes.Black, Me.xposition - 10, Me.height + 24) 'draw double sharp
+            drawglyph(g, "x", "gfn2", 25, Me.xposition - 10, Me.height + 24) 'draw double sharp
         End If
         ' Labels share a fixed y of 220. Chords and rests get none.
         If shownames = True And chordactive(1) = False And Me.rest = False Then
-            g.DrawString(Me.notenames, New Font("freak", 10), Brushes.Black, Me.xposition + 5, 220)
+            drawglyph(g, Me.notenames, "freak", 10, Me.xposition + 5, 220)
         End If
-        g.Dispose()
+        Finally
+            If pn IsNot Nothing Then pn.Dispose()
+            g.Dispose()
+        End Try
 
+    End Sub
+    Private Shared Sub drawglyph(g As Graphics, s As String, family As String, size As Single, x As Single, y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 #End Region
 End Class
