@@ -87,8 +87,8 @@ Public Class sixes
         For i = 1 To 6
             If slasher = True Then Top(i) = 77
             If resting(i) = False Then 'glyph drawing and stuff
-                If slasher = True Then g.DrawString("I", New Font("gfn2", 19), Brushes.Black, xpos(i) + 5, Top(i) + 30)
-                If chordactive(i) = False And slasher = False Then g.DrawString("O", New Font("gfn2", 38), Brushes.Black, xpos(i), Top(i))
+                If slasher = True Then drawglyph(g, "I", "gfn2", 19, xpos(i) + 5, Top(i) + 30)
+                If chordactive(i) = False And slasher = False Then drawglyph(g, "O", "gfn2", 38, xpos(i), Top(i))
                 If chordactive(i) = True Then
                     Dim demochord As Object
                     demochord = New chorddraw
@@ -103,8 +103,9 @@ Public Class sixes
                     demochord.vab(6) = vab(i, 6)
                     demochord.vclnumber = chordvcl(i)
                     If i = 1 And bartotied = True Then demochord.CHbartotied = True
-                    If i = 5 And bartied = True Then demochord.chordtie = True : demochord.chtiedist = bartiedist : bartied = False
+                    If i = 6 And bartied = True Then demochord.chordtie = True : demochord.chtiedist = bartiedist : bartied = False
                     If Ties(i) = "T" Then demochord.chordtie = True : demochord.chtiedist = j
+                    If i = 6 And Ties(i) = "T" Then demochord.chtiedist = shunt - length
                     ' chorddraw draws the chord and its own ties, which is why the tie arcs below
                     ' skip chord notes.
                     demochord.drawChords(nowbox)
@@ -138,22 +139,22 @@ Public Class sixes
                 ' Zero means the note needs no ledger lines. Any other value is the y position of
                 ' the ledger glyph.
                 If ledgermore(i) <> 0 And slasher = False Then
-                    g.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, xpos(i) - 3, ledgermore(i))
+                    drawglyph(g, "=", "gfn2", 36.25, xpos(i) - 3, ledgermore(i))
                 End If
 
-                If accidental(i) = "n" Then g.DrawString("&", New Font("gfn2", 32), Brushes.Black, xpos(i) - 8, Top(i) + 25) 'natural acci
-                If accidental(i) = "#" Then g.DrawString("$", New Font("gfn2", 32), Brushes.Black, xpos(i) - 8, Top(i) + 25) 'sharp acci
-                If accidental(i) = "b" Then g.DrawString("%", New Font("gfn2", 32), Brushes.Black, xpos(i) - 8, Top(i) + 25) 'flat acci
-                If accidental(i) = "^" Then g.DrawString("^", New Font("freak", 20), Brushes.Black, xpos(i) - 13, Top(i) + 25) 'triple flat acci
-                If accidental(i) = "x" Then g.DrawString("x", New Font("gfn2", 25), Brushes.Black, xpos(i) - 10, Top(i) + 24) 'double sharp acci
+                If accidental(i) = "n" Then drawglyph(g, "&", "gfn2", 32, xpos(i) - 8, Top(i) + 25) 'natural acci
+                If accidental(i) = "#" Then drawglyph(g, "$", "gfn2", 32, xpos(i) - 8, Top(i) + 25) 'sharp acci
+                If accidental(i) = "b" Then drawglyph(g, "%", "gfn2", 32, xpos(i) - 8, Top(i) + 25) 'flat acci
+                If accidental(i) = "^" Then drawglyph(g, "^", "freak", 20, xpos(i) - 13, Top(i) + 25) 'triple flat acci
+                If accidental(i) = "x" Then drawglyph(g, "x", "gfn2", 25, xpos(i) - 10, Top(i) + 24) 'double sharp acci
 
                 ' Names are written at a fixed height under the staff, and only for single notes.
-                If shownames = True And chordactive(i) = False And resting(i) = False Then g.DrawString(notename(i), New Font("freak", 10), Brushes.Black, xpos(i) + 5, 220) 'note name if enabled
+                If shownames = True And chordactive(i) = False And resting(i) = False Then drawglyph(g, notename(i), "freak", 10, xpos(i) + 5, 220) 'note name if enabled
             Else
                 ' Rests sit at fixed heights rather than at Top. Tails 1 and 2 choose the rest
                 ' glyph.
-                If Tails = 1 Then g.DrawString("S", New Font("gfn2", 36), Brushes.Black, xpos(i), 101)
-                If Tails = 2 Then g.DrawString("T", New Font("gfn2", 36), Brushes.Black, xpos(i), 113)
+                If Tails = 1 Then drawglyph(g, "S", "gfn2", 36, xpos(i), 101)
+                If Tails = 2 Then drawglyph(g, "T", "gfn2", 36, xpos(i), 113)
             End If
         Next
         If Up = True Then
@@ -163,17 +164,18 @@ Public Class sixes
             g.DrawLine(notepen, xpos(1) + 20, toppers(1) - 5, xpos(1) + 20, toppers(1) - 1) '|
             g.DrawLine(notepen, xpos(6) + 20, toppers(6) - 5, xpos(6) + 20, toppers(6) - 1) '|
 
-            g.DrawString("6", New Font("arial", 8), Brushes.Black, xpos(4) + 8, toppers(4) - 13)
+            drawglyph(g, "6", "arial", 8, xpos(4) + 8, toppers(4) - 13)
         Else
             ' Below the notes the bracket sits 100 under the stem ends, 10 past the beam at +90.
             g.DrawLine(notepen, xpos(1) + 8, toppers(1) + 100, xpos(3) + 30, toppers(3) + 100)
             g.DrawLine(notepen, xpos(4) + 6, toppers(1) + 100, xpos(6) + 8, toppers(6) + 100)
             g.DrawLine(notepen, xpos(1) + 8, toppers(1) + 100, xpos(1) + 8, toppers(3) + 96) '|
             g.DrawLine(notepen, xpos(6) + 8, toppers(1) + 100, xpos(6) + 8, toppers(3) + 96) '|
-            g.DrawString("6", New Font("arial", 8), Brushes.Black, xpos(4) - 5, toppers(4) + 94)
+            drawglyph(g, "6", "arial", 8, xpos(4) - 5, toppers(4) + 94)
         End If
 
         ' Beams use a 6-pixel pen, while the stems and bracket use the 1-pixel one.
+        notepen.Dispose()
         notepen = New Pen(Color.Black, 6)
         Dim miscstals As String = ""
 
@@ -208,7 +210,7 @@ Public Class sixes
                 End If
                 ' With only one sounding note there is nothing to beam, so a flag glyph is drawn
                 ' instead.
-                If resting(currenti) = False And currenti = currentj Then g.DrawString(miscstals, New Font("gfn2", 38), Brushes.Black, xpos(currenti) + beamliftx, toppers(1) + beamlifty)
+                If resting(currenti) = False And currenti = currentj Then drawglyph(g, miscstals, "gfn2", 38, xpos(currenti) + beamliftx, toppers(1) + beamlifty)
 
                 g.DrawLine(notepen, xpos(currenti) + 20, toppers(1) + 5, xpos(currentj) + 20, toppers(1) + 5) 'draws main stave line
             Else
@@ -221,7 +223,7 @@ Public Class sixes
                     beamliftx = 0
                     beamlifty = 50
                 End If
-                If resting(currenti) = False And currenti = currentj Then g.DrawString(miscstals, New Font("gfn2", 38), Brushes.Black, xpos(currenti) + beamliftx, toppers(1) + beamlifty)
+                If resting(currenti) = False And currenti = currentj Then drawglyph(g, miscstals, "gfn2", 38, xpos(currenti) + beamliftx, toppers(1) + beamlifty)
                 g.DrawLine(notepen, xpos(currenti) + 8, toppers(1) + 90, xpos(currentj) + 8, toppers(6) + 90)
             End If
             ' Tails 2 adds a second beam 7 pixels nearer the noteheads than the first. It is built
@@ -254,7 +256,14 @@ Public Class sixes
             End If
         Next
         notepen.Dispose()
+        beampen.Dispose()
         g.Dispose()
+    End Sub
+
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
     ''' <summary>
