@@ -146,11 +146,15 @@ Partial Public Class three16_8_16
         For q = 1 To 3
             If slasher = True Then Top(q) = 77
             If slasher = True Then
-                g.DrawString("I", New Font("gfn2", 19), Brushes.Black, x(q) + 5, Top(q) + 30)
+                Using f As New Font("gfn2", 19)
+                    g.DrawString("I", f, Brushes.Black, x(q) + 5, Top(q) + 30)
+                End Using
             End If
 
             If chordactive(q) = False And slasher = False Then
-                g.DrawString("O", New Font("gfn2", 38), Brushes.Black, x(q), Top(q))
+                Using f As New Font("gfn2", 38)
+                    g.DrawString("O", f, Brushes.Black, x(q), Top(q))
+                End Using
             End If
             If chordactive(q) Then
                 Dim chordfings As Object = New chorddraw
@@ -210,32 +214,47 @@ Partial Public Class three16_8_16
             End If
             ' A ledgermore value of 0 means the note needs no ledger line.
             If ledgermore(q) <> 0 And slasher = False Then
-                g.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, x(q) - 3, ledgermore(q))
+                Using f As New Font("gfn2", 36.25)
+                    g.DrawString("=", f, Brushes.Black, x(q) - 3, ledgermore(q))
+                End Using
             End If
             If accidental(q) = "n" Then
-                g.DrawString("&", New Font("gfn2", 32), Brushes.Black, x(q) - 10, Top(q) + 25)
+                Using f As New Font("gfn2", 32)
+                    g.DrawString("&", f, Brushes.Black, x(q) - 10, Top(q) + 25)
+                End Using
             End If
             If accidental(q) = "#" Then
-                g.DrawString("$", New Font("gfn2", 32), Brushes.Black, x(q) - 10, Top(q) + 25)
+                Using f As New Font("gfn2", 32)
+                    g.DrawString("$", f, Brushes.Black, x(q) - 10, Top(q) + 25)
+                End Using
             End If
             If accidental(q) = "b" Then
-                g.DrawString("%", New Font("gfn2", 32), Brushes.Black, x(q) - 10, Top(q) + 25)
+                Using f As New Font("gfn2", 32)
+                    g.DrawString("%", f, Brushes.Black, x(q) - 10, Top(q) + 25)
+                End Using
             End If
             If accidental(q) = "^" Then
-                g.DrawString("^", New Font("freak", 20), Brushes.Black, x(q) - 13, Top(q) + 25)
+                Using f As New Font("freak", 20)
+                    g.DrawString("^", f, Brushes.Black, x(q) - 13, Top(q) + 25)
+                End Using
             End If
             If accidental(q) = "x" Then
-                g.DrawString("x", New Font("gfn2", 25), Brushes.Black, x(q) - 10, Top(q) + 24)
+                Using f As New Font("gfn2", 25)
+                    g.DrawString("x", f, Brushes.Black, x(q) - 10, Top(q) + 24)
+                End Using
             End If
 
 
             If shownames And chordactive(q) = False And resting(q) = False Then
                 ' Names are drawn at a fixed y of 220, below the staff, and are skipped for chords
                 ' and rests.
-                g.DrawString(notenames(q), New Font("freak", 10), Brushes.Black, x(q) + 5, 220)
+                Using f As New Font("freak", 10)
+                    g.DrawString(notenames(q), f, Brushes.Black, x(q) + 5, 220)
+                End Using
             End If
         Next q
 
+        p.Dispose()
         p = New Pen(Color.Black, 6)
         ' The main beam joins all three stems; the stubs below give the first and third notes
         ' their second sixteenth beam.
@@ -249,6 +268,7 @@ Partial Public Class three16_8_16
         If Up = False Then g.DrawLine(p, x(3) + 8 - i, z(1) + 83, x(3) + 8, z(3) + 83)
 
         p.Dispose()
+        t.Dispose()
         g.Dispose()
 
     End Sub
