@@ -167,12 +167,12 @@ Public Class tripleCrotchets
             If slasher = True Then Top(f) = 77
             If resting(f) = False Then
                 If slasher = True Then
-                    trg2.DrawString("I", New System.Drawing.Font("gfn2", 19), Brushes.Black, xpos(f) + 5, Top(f) + 30)
+                    drawglyph(trg2, "I", "gfn2", 19, xpos(f) + 5, Top(f) + 30)
 
                 End If
                 If slasher = False Then
 
-                    trg2.DrawString("O", New System.Drawing.Font("gfn2", 38), Brushes.Black, xpos(f), Top(f))
+                    If chordactive(f) = True Then drawglyph(trg2, "O", "gfn2", 38, xpos(f), Top(f))
                     If chordactive(f) = True Then
                         ' Late bound, so chorddraw's members are resolved only when this line
                         ' runs.
@@ -211,8 +211,8 @@ Public Class tripleCrotchets
 
                 End If
 
-                If chordactive(f) = False Then
-                    trg2.DrawString("O", New System.Drawing.Font("gfn2", 38), Brushes.Black, xpos(f), Top(f))
+                If chordactive(f) = False And slasher = False Then
+                    drawglyph(trg2, "O", "gfn2", 38, xpos(f), Top(f))
 
                 End If
 
@@ -258,33 +258,33 @@ Public Class tripleCrotchets
 
 
                 If ledgermore(f) <> 0 And slasher = False Then
-                    trg2.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, xpos(f) - 3, ledgermore(f))
+                    drawglyph(trg2, "=", "gfn2", 36.25, xpos(f) - 3, ledgermore(f))
                 End If
                 ' Accidental codes map to gfn2 glyphs: n to &, # to $ and b to %. The ^ code uses
                 ' the freak font, and x is drawn as itself.
                 If accidental(f) = "n" Then
-                    trg2.DrawString("&", New System.Drawing.Font("gfn2", 32), Brushes.Black, xpos(f) - 10, Top(f) + 25)
+                    drawglyph(trg2, "&", "gfn2", 32, xpos(f) - 10, Top(f) + 25)
                 End If
                 If accidental(f) = "#" Then
-                    trg2.DrawString("$", New System.Drawing.Font("gfn2", 32), Brushes.Black, xpos(f) - 10, Top(f) + 25)
+                    drawglyph(trg2, "$", "gfn2", 32, xpos(f) - 10, Top(f) + 25)
                 End If
                 If accidental(f) = "b" Then
-                    trg2.DrawString("%", New System.Drawing.Font("gfn2", 32), Brushes.Black, xpos(f) - 10, Top(f) + 25)
+                    drawglyph(trg2, "%", "gfn2", 32, xpos(f) - 10, Top(f) + 25)
                 End If
                 If accidental(f) = "^" Then
-                    trg2.DrawString("^", New System.Drawing.Font("freak", 20), Brushes.Black, xpos(f) - 13, Top(f) + 25)
+                    drawglyph(trg2, "^", "freak", 20, xpos(f) - 13, Top(f) + 25)
                 End If
                 If accidental(f) = "x" Then
-                    trg2.DrawString("x", New System.Drawing.Font("gfn2", 25), Brushes.Black, xpos(f) - 10, Top(f) + 24)
+                    drawglyph(trg2, "x", "gfn2", 25, xpos(f) - 10, Top(f) + 24)
                 End If
 
                 ' Names sit on a fixed line at y 220 whatever the note height. Chord notes get no
                 ' name.
-                If shownames = True And chordactive(f) = False And resting(f) = False Then trg2.DrawString(notenames(f), New System.Drawing.Font("freak", 10), Brushes.Black, xpos(f) + 5, 220)
+                If shownames = True And chordactive(f) = False And resting(f) = False Then drawglyph(trg2, notenames(f), "freak", 10, xpos(f) + 5, 220)
 
             Else
                 ' Rests use a fixed y of 104 and ignore Top.
-                trg2.DrawString("R", New System.Drawing.Font("gfn2", 36), Brushes.Black, xpos(f), 104)
+                drawglyph(trg2, "R", "gfn2", 36, xpos(f), 104)
 
             End If
             f += 1
@@ -298,7 +298,7 @@ Public Class tripleCrotchets
             trg2.DrawLine(pen1, xpos(2) + 27, beamq(1) - 5, xpos(3) + 20, beamq(3) - 5)
             trg2.DrawLine(pen1, xpos(1) + 20, beamq(1) - 5, xpos(1) + 20, beamq(3) - 1)
             trg2.DrawLine(pen1, xpos(3) + 20, beamq(1) - 5, xpos(3) + 20, beamq(3) - 1)
-            trg2.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, xpos(2) + 15, beamq(3) - 13)
+            drawglyph(trg2, "3", "arial", 8, xpos(2) + 15, beamq(3) - 13)
         End If
         ' Mirrored layout: the bracket sits 100 pixels below ypos, under the stems.
         If Up = True Then
@@ -306,12 +306,19 @@ Public Class tripleCrotchets
             trg2.DrawLine(pen1, xpos(2) + 17, beamq(1) + 100, xpos(3) + 8, beamq(3) + 100)
             trg2.DrawLine(pen1, xpos(1) + 8, beamq(1) + 100, xpos(1) + 8, beamq(3) + 96)
             trg2.DrawLine(pen1, xpos(3) + 8, beamq(1) + 100, xpos(3) + 8, beamq(3) + 96)
-            trg2.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, xpos(2) + 5, beamq(3) + 94)
+            drawglyph(trg2, "3", "arial", 8, xpos(2) + 5, beamq(3) + 94)
 
         End If
 
         pen1.Dispose()
+        pen2.Dispose()
         trg2.Dispose()
+    End Sub
+
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New System.Drawing.Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
 End Class
