@@ -173,11 +173,11 @@ Public Class twos
         For i = 1 To 2
 
             If slasher = True Then
-                mss.DrawString("I", New Font("gfn2", 19), Brushes.Black, combotails(i) + 5, Top(i) + 30)
+                DrawGlyph(mss, "I", "gfn2", 19, combotails(i) + 5, Top(i) + 30)
             End If
             If slasher = False Then
                 If chordactive(i) = False Then
-                    mss.DrawString("O", New Font("gfn2", 38), Brushes.Black, combotails(i), Top(i))
+                    DrawGlyph(mss, "O", "gfn2", 38, combotails(i), Top(i))
                 End If
 
                 If chordactive(i) = True Then
@@ -215,7 +215,7 @@ Public Class twos
             End If
 
             If slasher = False Then
-                mss.DrawString("O", New Font("gfn2", 38), Brushes.Black, combotails(i), Top(i))
+                DrawGlyph(mss, "O", "gfn2", 38, combotails(i), Top(i))
             End If
             If Up = True Then
 
@@ -224,7 +224,7 @@ Public Class twos
                 If Ties(1) = "T" And chordactive(1) = False Then
                     ' GDI+ sweeps angles clockwise with y pointing down, so 0 to 180 draws the
                     ' lower half: with stems up, ties curve below the note heads.
-                    mss.DrawArc(msp, combotails(1) + 16, Top(i) + 45, combotails(2) - combotails(1), 20, 0, 180)
+                    mss.DrawArc(msp, combotails(1) + 16, Top(1) + 45, combotails(2) - combotails(1), 20, 0, 180)
                 End If
 
                 If Ties(2) = "T" And chordactive(2) = False Then
@@ -243,7 +243,7 @@ Public Class twos
                 If Ties(1) = "T" And chordactive(1) = False Then
                     ' Start 180, sweep 180 draws the upper half, so with stems down, ties curve
                     ' above the heads.
-                    mss.DrawArc(msp, combotails(1) + 17, Top(2) + 27, combotails(2) - combotails(1), 20, 180, 180)
+                    mss.DrawArc(msp, combotails(1) + 17, Top(1) + 27, combotails(2) - combotails(1), 20, 180, 180)
                 End If
 
                 If Ties(2) = "T" And chordactive(2) = False Then
@@ -258,39 +258,40 @@ Public Class twos
 
             ' ledgermore holds the y position of the ledger glyph; 0 means no ledger line.
             If ledgermore(i) <> 0 And slasher = False Then
-                mss.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, combotails(i) - 3, ledgermore(i))
+                DrawGlyph(mss, "=", "gfn2", 36.25, combotails(i) - 3, ledgermore(i))
             End If
 
             ' Accidental codes are drawn as glyph characters of the gfn2 font.
             If accidental(i) = "n" Then
-                mss.DrawString("&", New Font("gfn2", 32), Brushes.Black, combotails(i) - 10, Top(i) + 25)
+                DrawGlyph(mss, "&", "gfn2", 32, combotails(i) - 10, Top(i) + 25)
             End If
 
             If accidental(i) = "#" Then
-                mss.DrawString("$", New Font("gfn2", 32), Brushes.Black, combotails(i) - 10, Top(i) + 25)
+                DrawGlyph(mss, "$", "gfn2", 32, combotails(i) - 10, Top(i) + 25)
             End If
 
             If accidental(i) = "b" Then
-                mss.DrawString("%", New Font("gfn2", 32), Brushes.Black, combotails(i) - 10, Top(i) + 25)
+                DrawGlyph(mss, "%", "gfn2", 32, combotails(i) - 10, Top(i) + 25)
             End If
 
             If accidental(i) = "^" Then
-                mss.DrawString("^", New Font("freak", 20), Brushes.Black, combotails(i) - 13, Top(i) + 25)
+                DrawGlyph(mss, "^", "freak", 20, combotails(i) - 13, Top(i) + 25)
             End If
 
 
             If accidental(i) = "x" Then
-                mss.DrawString("x", New Font("gfn2", 25), Brushes.Black, combotails(i) - 10, Top(i) + 24)
+                DrawGlyph(mss, "x", "gfn2", 25, combotails(i) - 10, Top(i) + 24)
             End If
 
             ' Names go on a fixed line at y 220 and are skipped for chords and rests.
             If shownames = True And chordactive(i) = False And resting(i) = False Then
-                mss.DrawString(notenames(i), New Font("freak", 10), Brushes.Black, combotails(i) + 5, 220)
+                DrawGlyph(mss, notenames(i), "freak", 10, combotails(i) + 5, 220)
             End If
 
         Next i
 
       
+        mss1.Dispose()
         mss1 = New Pen(Color.Black, 6)
         If Up = True Then
             mss.DrawLine(mss1, combotails(1) + 20, tails123(1) + 5, combotails(2) + 20, tails123(2) + 5)
@@ -310,7 +311,14 @@ Public Class twos
         End If
 
         mss1.Dispose()
+        msp.Dispose()
         mss.Dispose()
+    End Sub
+
+    Private Sub DrawGlyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 
 
