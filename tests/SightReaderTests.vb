@@ -51,6 +51,56 @@ Public Class SightReaderTests
         Assert.True(inked)
     End Sub
 
+    ' A tie on the first of two notes set far apart is drawn once, below that note's own head, not
+    ' again below the second note.
+    <Fact>
+    Public Sub ATieInAPairStaysAtItsOwnNote()
+        SightReader_Module.slasher = False : SightReader_Module.shownames = False
+        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
+        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
+        f.Controls.Add(pb)
+        f.Show()
+        Application.DoEvents()
+        Dim g As New twos With {.xposition = 40, .length = 100, .shunt = 215, .Tails = 1, .Up = True}
+        g.Top(1) = 40 : g.Top(2) = 120 : g.Ties(1) = "T"
+        g.drawtwos(pb)
+        Dim shot As New Bitmap(pb.Width, pb.Height)
+        Using gr As Graphics = Graphics.FromImage(shot)
+            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        End Using
+        f.Close()
+        Dim inked = Function(y1 As Integer, y2 As Integer) Enumerable.Range(95, 22).Any(Function(x) Enumerable.Range(y1, y2 - y1).Any(Function(y) shot.GetPixel(x, y).R < 128))
+        Assert.True(inked(95, 110))
+        Assert.False(inked(175, 190))
+    End Sub
+
+    ' When the last of six notes is a chord tied over the bar line, that chord draws the tie, out
+    ' to 150 pixels on, and the fifth chord draws none.
+    <Fact>
+    Public Sub TheLastChordOfASixesTiesOverTheBar()
+        SightReader_Module.get_notenames()
+        SightReader_Module.slasher = False
+        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
+        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
+        f.Controls.Add(pb)
+        f.Show()
+        Application.DoEvents()
+        SightReader_Module.VCL(0, 43) = "C1" : SightReader_Module.VCL(0, 20) = SightReader_Module.noteheight("C1")
+        Dim g As New sixes With {.xposition = 40, .length = 180, .shunt = 215, .Tails = 1, .bartied = True}
+        For i As Integer = 1 To 6
+            g.Top(i) = SightReader_Module.noteheight("E0")
+        Next
+        g.chordactive(5) = True : g.chordactive(6) = True
+        g.drawsixes(pb)
+        Dim shot As New Bitmap(pb.Width, pb.Height)
+        Using gr As Graphics = Graphics.FromImage(shot)
+            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        End Using
+        f.Close()
+        Dim h As Integer = SightReader_Module.noteheight("C1")
+        Assert.True(Enumerable.Range(345, 25).Any(Function(x) Enumerable.Range(h + 50, 16).Any(Function(y) shot.GetPixel(x, y).R < 128)))
+    End Sub
+
     ' With only grouping 17 chosen in its options, SRWindow writes a bar and draws it on its
     ' third stave, as the Play timer does.
     <Fact>
