@@ -51,6 +51,37 @@ Public Class SightReaderTests
         Assert.True(inked)
     End Sub
 
+    ' A group of five drawn with stems up still shows the sharp before its first note.
+    <Fact>
+    Public Sub AStemsUpGroupOfFiveDrawsItsAccidental()
+        SightReader_Module.get_notenames()
+        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
+        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
+        f.Controls.Add(pb)
+        f.Show()
+        Application.DoEvents()
+        Dim g As New Combination8 With {.xposition = 40, .length = 200, .shunt = 260, .Tails = 1, .Up = True}
+        For i As Integer = 1 To 5
+            g.Top(i) = SightReader_Module.noteheight("E0")
+        Next
+        g.accidental(1) = "#"
+        g.drawCombination8(pb)
+        Dim shot As New Bitmap(pb.Width, pb.Height)
+        Using gr As Graphics = Graphics.FromImage(shot)
+            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        End Using
+        f.Close()
+        ' The sharp sits 10 pixels left of the first head, where nothing else is drawn.
+        Dim inked As Boolean = False
+        For x As Integer = 30 To 39
+            For y As Integer = g.Top(1) + 25 To g.Top(1) + 75
+                If shot.GetPixel(x, y).R < 128 Then inked = True
+            Next
+        Next
+        Assert.True(inked)
+    End Sub
+
+
     ' A tie on the first of two notes set far apart is drawn once, below that note's own head, not
     ' again below the second note.
     <Fact>
