@@ -23,6 +23,19 @@ Public Class ChordScaleTests
     End Sub
 
     <Fact>
+    Public Sub AddChordUntickingSharpNineTakesItsMarksOffTheFretboard()
+        SightReader_Module.populate_scalelist()
+        Using f As New AddChord()
+            f.Show()
+            Dim marked = Function() CType(Field(f, "fretArray"), Label()).Count(Function(l) l.Image Is Field(f, "notecircle"))
+            f.Sharp9.Checked = True
+            Assert.NotEqual(0, marked())
+            f.Sharp9.Checked = False
+            Assert.Equal(0, marked())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub QuickChordsListsKeysScalesAndChords()
         SightReader_Module.populate_scalelist()
         Using f As New QuickChords()
