@@ -17,6 +17,15 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub AbilityTrainerPlayKeyBeforeAnyRecordingDoesNothing()
+        Using f As New AbilityTrainer()
+            f.Show()
+            Raise(f, "KeyDown", New KeyEventArgs(Keys.P))
+            Assert.NotEqual(WMPLib.WMPPlayState.wmppsPlaying, f.Player.playState)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WorksheetListsAnInvertorCaptureAndPutsItOnThePage()
         F.Invertor.Show()
         F.Invertor.Camerabttn.PerformClick()

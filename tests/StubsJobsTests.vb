@@ -18,4 +18,18 @@ Public Class StubsJobsTests
         Assert.True(File.Exists(folder & "GFWRecordedFile.mp3"))
         host.Close()
     End Sub
+
+    <Fact>
+    Public Sub RecordUDeviceRecordsAgainAfterAStop()
+        Dim rec As New RecordUDevice
+        Dim host As New Form
+        host.Controls.Add(rec)
+        host.Show() ' the first Load starts a recording
+        Pump(300)
+        Raise(rec.RecorderBttn, "Load") ' stops it
+        Raise(rec.RecorderBttn, "Load") ' a new press records again
+        Assert.True(rec.RecPicture.Visible)
+        Raise(rec.RecorderBttn, "Load")
+        host.Close()
+    End Sub
 End Class
