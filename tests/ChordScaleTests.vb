@@ -80,4 +80,22 @@ Public Class ChordScaleTests
             Assert.DoesNotContain("testset", f.SavedBox.Items.Cast(Of String)())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ASavedChordTestLoadedInScaleModePlaysTheChord()
+        SightReader_Module.populate_scalelist()
+        Midi.MidiOpen(0)
+        Using f As New ETScalesandChords()
+            f.Show()
+            Dim saved = CType(Field(f, "savedarray"), String(,))
+            Dim r = 0
+            While saved(r, 0) <> ""
+                r += 1
+            End While
+            saved(r, 0) = "testchordset" : saved(r, 1) = "False" : saved(r, 2) = "1" : saved(r, 3) = "Maj7"
+            f.SavedBox.Items.Add("testchordset")
+            f.SavedBox.SelectedItem = "testchordset"
+            Assert.Contains("midi 90 30 7F", MidiSent(Sub() Run(f, "play_text")))
+        End Using
+    End Sub
 End Class
