@@ -65,4 +65,21 @@ Public Class QuickChordsTests
         F.QuickChordsProg.ClearBttn.PerformClick()
         q.Stop_button.PerformClick()
     End Sub
+
+    <Fact>
+    Public Sub ChordOfAScaleSoundsAllItsCollectedNotes()
+        Midi.MidiOpen(0)
+        SightReader_Module.populate_scalelist()
+        Dim q = F.QuickChords
+        q.Show()
+        q.Keylist.Text = "C"
+        q.chordplaybttn.Text = "Major"
+        q.Button1.PerformClick()
+        Raise(q.PictureBox1, "Click")
+        Dim sent = MidiSent(Sub() q.Play_button.PerformClick())
+        ' Every collected chord note, then the first scale note, start on channel 1.
+        Assert.Equal(CInt(Field(q, "chplaycount")) + 2, sent.Count(Function(l) l.StartsWith("midi 91 ") AndAlso l.EndsWith(" 7F")))
+        q.Stop_button.PerformClick()
+        F.ChordstoScale.Close()
+    End Sub
 End Class
