@@ -87,6 +87,17 @@ Public Class FormHandlerTests
     End Sub
 
     <Fact>
+    Public Sub NeckWindowTakesAChordThatNoScaleHolds()
+        SightReader_Module.populate_scalelist()
+        F.neckwindow.Show()
+        F.neckwindow.Keylist.Text = "C"
+        F.neckwindow.Chordslistbox.Text = "7#9"
+        F.neckwindow.ScalestoChordButton.PerformClick()
+        Assert.Equal(0, F.neckwindow.ScalestoChordsCombo.Items.Count)
+        F.neckwindow.Close()
+    End Sub
+
+    <Fact>
     Public Sub QuickChordsListsTheScalesThatHoldTheChord()
         SightReader_Module.populate_scalelist()
         Using q As New QuickChords()
