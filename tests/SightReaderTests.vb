@@ -164,4 +164,64 @@ Public Class SightReaderTests
         Next
         Assert.True(changed > 50)
     End Sub
+
+    ' With only the two-quaver group chosen and its rests set to Often, the groups SRWindow lays
+    ' out fill the 16 sixteenths of each 4/4 bar, also when a rest splits the bar's last group.
+    <Fact>
+    Public Sub EveryBarOfTwoQuaverGroupsWithRestsIsFull()
+        Dim F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
+        Midi.MidiOpen(0)
+        F.SRWindow.Show()
+        F.SROptions.Show()
+        F.SROptions.CheckBox1.Checked = False
+        F.SROptions.CheckBox5.Checked = False
+        F.SROptions.CheckBox10.Checked = True
+        F.SROptions.ComboBox20.Text = "Often"
+        F.SROptions.ToolStripLabel1.PerformClick()
+        Try
+            For n As Integer = 1 To 30
+                Run(F.SRWindow, "write_bararray")
+                Dim bar(,,) As String = Field(F.SRWindow, "bar"), units As Integer = 0
+                For j As Integer = 0 To Field(F.SRWindow, "arraynumber")
+                    If bar(j, 19, 0) <> "" Then units += If(bar(j, 0, 0) = "8", 2, 4)
+                Next
+                Assert.Equal(16, units)
+            Next
+        Finally
+            F.SROptions.ComboBox20.Text = "Never"
+            F.SROptions.CheckBox10.Checked = False
+            F.SROptions.CheckBox5.Checked = True
+            F.SRWindow.Close()
+        End Try
+    End Sub
+
+    ' With the guitar tuned down a half step, the chord chart bass note SRWindow strikes on a beat
+    ' is the one it releases on the next.
+    <Fact>
+    Public Sub TheBassNoteStruckOnABeatIsReleasedOnTheNext()
+        Dim F As SightReader_Master.My.MyProject.MyForms = SightReader_Master.My.MyProject.Forms
+        Dim w = F.SRWindow, chords = F.SROptions.ChordCB.Checked
+        Midi.MidiOpen(0)
+        w.Show()
+        F.SROptions.ChordChartCB.Checked = True
+        Dim nomer1(,) As String = Field(w, "nomer1")
+        nomer1(2, 1) = "52" : nomer1(3, 1) = "55"
+        For Each v In {("beat", CObj(2)), ("starter", CObj(True)), ("bassnote", CObj(0))}
+            GetType(SRWindow).GetField(v.Item1, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(w, v.Item2)
+        Next
+        gatpitch = 1
+        Try
+            Dim bass = MidiSent(Sub()
+                                    Run(w, "Tempo_Tick", w, EventArgs.Empty)
+                                    Run(w, "Tempo_Tick", w, EventArgs.Empty)
+                                End Sub).Where(Function(l) l.StartsWith("midi 92 ")).ToArray()
+            Assert.StartsWith("midi 92 27 ", bass(0))
+            Assert.Equal("midi 92 27 00", bass(1))
+        Finally
+            gatpitch = 0
+            F.SROptions.ChordChartCB.Checked = False
+            F.SROptions.ChordCB.Checked = chords
+            w.Close()
+        End Try
+    End Sub
 End Class
