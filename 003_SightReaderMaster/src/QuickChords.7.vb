@@ -169,6 +169,7 @@ Partial Public Class QuickChords
             ' That error, like any other from the dialog, is shown as a message.
             SetupPage.PageSettings = PrintPageSettings
             SetupPage.ShowDialog()
+            pd.DefaultPageSettings = PrintPageSettings
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

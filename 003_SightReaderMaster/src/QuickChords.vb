@@ -62,9 +62,6 @@ Partial Public Class QuickChords
     ''' </summary>
     Private fretarraY(137) As Label
     Private NW(137) As String
-    ''' <summary>
-    ''' This instance is created per form and is separate from the settings of the PrintDocument pd.
-    ''' </summary>
     Private PrintPageSettings As New Printing.PageSettings
     Dim playover As Boolean = False
     Dim chrulesarray(10) As String
