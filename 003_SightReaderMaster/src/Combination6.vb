@@ -166,6 +166,7 @@ Partial Public Class Combination6
                         ' A chord tie always spans one note spacing, x(2) - x(1), whichever note
                         ' it starts on.
                         chdr.chtiedist = x(2) - x(1)
+                        If i = 4 Then chdr.chtiedist = shunt - length
                     End If
                     ' this call automatially fixes the x positions
                     chdr.drawChords(nowbox)
