@@ -171,6 +171,7 @@ Public Class Combination7
                         chorang.chordtie = True
                         ' A chord tie always spans one note spacing, which is length / 3.
                         chorang.chtiedist = xposer(2) - xposer(1)
+                        If i = 4 Then chorang.chtiedist = shunt - length
                     End If
 
                     chorang.drawChords(nowbox)
