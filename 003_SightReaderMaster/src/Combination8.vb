@@ -223,6 +223,7 @@ Public Class Combination8
                     If Me.ties(noter) = "T" Then
                         chd.chordtie = True
                         chd.chtiedist = spacing
+                        If noter = 5 Then chd.chtiedist = shunt - length - 4
                     End If
                     chd.drawChords(nowbox)
                 End If
