@@ -186,6 +186,7 @@ Public Class Combination9
                         If Me(m) = "T" Then
                             .chordtie = True
                             .CHtiedist = chordvals
+                            If m = 5 Then .CHtiedist = Me.shunt - length - 4
                         End If
                         .drawChords(nowbox)
                     End With
