@@ -213,6 +213,7 @@ Public Class Combination9
                     If Me(4) = "T" And chordactive(4) = False Then nowgraphic.DrawArc(ly, tx(4) + 17, Top(4) + 27, chordvals, 20, 180, 180)
                     If Me(5) = "T" And chordactive(5) = False Then nowgraphic.DrawArc(ly, tx(5) + 17, Top(5) + 27, Me.shunt - length - 4, 20, 180, 180)
                     If bartied = True And chordactive(5) = False Then nowgraphic.DrawArc(ly, tx(5) + 17, Top(5) + 27, stayback, 20, 180, 180) : bartieup = False
+                End If
                     ' ledgermore holds the y of the ledger glyph, and zero means none. Slashes
                     ' never get ledger lines.
                     If ledgermore(m) <> 0 And slasher = False Then nowgraphic.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, CSng(tx(m) - 3), CSng(ledgermore(m)))
@@ -223,7 +224,6 @@ Public Class Combination9
                     If accidental(m) = "x" Then nowgraphic.DrawString("x", New System.Drawing.Font("gfn2", 25), Brushes.Black, CSng(tx(m) - 10), CSng(Top(m) + 24))
                     ' Names use a fixed y of 220 whatever the pitch, so they line up in one row.
                     If shownames = True And resting(m) = False Then nowgraphic.DrawString(notenames(m), New System.Drawing.Font("freak", 10), Brushes.Black, CSng(tx(m) + 5), 220)
-                End If
             Else
                 ' Rests: Tails 1 draws "S" at y 101 and Tails 2 draws "T" at y 113. Any other
                 ' Tails value leaves the rest blank.
