@@ -156,8 +156,8 @@ Public Class Combination9
         For m = 1 To 5
             If slasher = True Then Top(m) = 77
             If resting(m) = False Then
-                If slasher = True Then nowgraphic.DrawString("I", New System.Drawing.Font("gfn2", 19), Brushes.Black, CSng(tx(m) + 5), CSng(Top(m) + 30))
-                If chordactive(m) = False And slasher = False Then nowgraphic.DrawString("O", New System.Drawing.Font("gfn2", 38), Brushes.Black, CSng(tx(m)), CSng(Top(m)))
+                If slasher = True Then drawglyph(nowgraphic, "I", "gfn2", 19, CSng(tx(m) + 5), CSng(Top(m) + 30))
+                If chordactive(m) = False And slasher = False Then drawglyph(nowgraphic, "O", "gfn2", 38, CSng(tx(m)), CSng(Top(m)))
                 If chordactive(m) = True Then
                     newdraw = New chorddraw
                     With newdraw
@@ -216,22 +216,23 @@ Public Class Combination9
                 End If
                     ' ledgermore holds the y of the ledger glyph, and zero means none. Slashes
                     ' never get ledger lines.
-                    If ledgermore(m) <> 0 And slasher = False Then nowgraphic.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, CSng(tx(m) - 3), CSng(ledgermore(m)))
-                    If accidental(m) = "n" Then nowgraphic.DrawString("&", New System.Drawing.Font("gfn2", 32), Brushes.Black, CSng(tx(m) - 10), CSng(Top(m) + 25))
-                    If accidental(m) = "#" Then nowgraphic.DrawString("$", New System.Drawing.Font("gfn2", 32), Brushes.Black, CSng(tx(m) - 10), CSng(Top(m) + 25))
-                    If accidental(m) = "b" Then nowgraphic.DrawString("%", New System.Drawing.Font("gfn2", 32), Brushes.Black, CSng(tx(m) - 10), CSng(Top(m) + 25))
-                    If accidental(m) = "^" Then nowgraphic.DrawString("^", New System.Drawing.Font("freak", 20), Brushes.Black, CSng(tx(m) - 13), CSng(Top(m) + 25))
-                    If accidental(m) = "x" Then nowgraphic.DrawString("x", New System.Drawing.Font("gfn2", 25), Brushes.Black, CSng(tx(m) - 10), CSng(Top(m) + 24))
+                    If ledgermore(m) <> 0 And slasher = False Then drawglyph(nowgraphic, "=", "gfn2", 36.25, CSng(tx(m) - 3), CSng(ledgermore(m)))
+                    If accidental(m) = "n" Then drawglyph(nowgraphic, "&", "gfn2", 32, CSng(tx(m) - 10), CSng(Top(m) + 25))
+                    If accidental(m) = "#" Then drawglyph(nowgraphic, "$", "gfn2", 32, CSng(tx(m) - 10), CSng(Top(m) + 25))
+                    If accidental(m) = "b" Then drawglyph(nowgraphic, "%", "gfn2", 32, CSng(tx(m) - 10), CSng(Top(m) + 25))
+                    If accidental(m) = "^" Then drawglyph(nowgraphic, "^", "freak", 20, CSng(tx(m) - 13), CSng(Top(m) + 25))
+                    If accidental(m) = "x" Then drawglyph(nowgraphic, "x", "gfn2", 25, CSng(tx(m) - 10), CSng(Top(m) + 24))
                     ' Names use a fixed y of 220 whatever the pitch, so they line up in one row.
-                    If shownames = True And resting(m) = False Then nowgraphic.DrawString(notenames(m), New System.Drawing.Font("freak", 10), Brushes.Black, CSng(tx(m) + 5), 220)
+                    If shownames = True And resting(m) = False Then drawglyph(nowgraphic, notenames(m), "freak", 10, CSng(tx(m) + 5), 220)
             Else
                 ' Rests: Tails 1 draws "S" at y 101 and Tails 2 draws "T" at y 113. Any other
                 ' Tails value leaves the rest blank.
-                If Tails = 1 Then nowgraphic.DrawString("S", New System.Drawing.Font("gfn2", 36), Brushes.Black, CSng(tx(m)), 101)
-                If Tails = 2 Then nowgraphic.DrawString("T", New System.Drawing.Font("gfn2", 36), Brushes.Black, CSng(tx(m)), 113)
+                If Tails = 1 Then drawglyph(nowgraphic, "S", "gfn2", 36, CSng(tx(m)), 101)
+                If Tails = 2 Then drawglyph(nowgraphic, "T", "gfn2", 36, CSng(tx(m)), 113)
             End If
         Next m
         '}}}}}}}}}}}}}}}}end making{{{{{{{{{{{{{{{{}}}}}}}}}}}}}}
+        pengras.Dispose()
         pengras = New Pen(System.Drawing.Color.Black, 1)
         If Up = True Then
             ' Triplet bracket over notes 1 to 3, with a gap from tx(2)+13 to tx(2)+27 where the
@@ -240,15 +241,16 @@ Public Class Combination9
             nowgraphic.DrawLine(pengras, tx(2) + 27, tp(1) - 5, tx(3) + 20, tp(3) - 5)
             nowgraphic.DrawLine(pengras, tx(1) + 20, tp(1) - 5, tx(1) + 20, tp(3) - 1)
             nowgraphic.DrawLine(pengras, tx(3) + 20, tp(1) - 5, tx(3) + 20, tp(3) - 1)
-            nowgraphic.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(tx(2) + 15), CSng(tp(4) - 13))
+            drawglyph(nowgraphic, "3", "arial", 8, CSng(tx(2) + 15), CSng(tp(4) - 13))
         Else
             ' Below the notes the bracket lies 10 pixels past the stem ends (tp + 90).
             nowgraphic.DrawLine(pengras, tx(1) + 8, tp(1) + 100, tx(2) + 3, tp(3) + 100)
             nowgraphic.DrawLine(pengras, tx(2) + 13, tp(1) + 100, tx(3) + 8, tp(3) + 100)
             nowgraphic.DrawLine(pengras, tx(1) + 8, tp(1) + 100, tx(1) + 8, tp(3) + 96)
             nowgraphic.DrawLine(pengras, tx(3) + 8, tp(1) + 100, tx(3) + 8, tp(3) + 96)
-            nowgraphic.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(tx(2) + 5), CSng(tp(4) + 94))
+            drawglyph(nowgraphic, "3", "arial", 8, CSng(tx(2) + 5), CSng(tp(4) + 94))
         End If
+        pengras.Dispose()
         pengras = New Pen(System.Drawing.Color.Black, 6)
         ' The primary beam spans all five notes. The second beam, 7 pixels further in, spans only
         ' notes 1 to 3.
@@ -257,7 +259,13 @@ Public Class Combination9
         If Up = True Then nowgraphic.DrawLine(pengras, tx(1) + 20, tp(1) + 12, tx(3) + 20, tp(5) + 12)
         If Up = False Then nowgraphic.DrawLine(pengras, tx(1) + 8, tp(1) + 83, tx(3) + 8, tp(5) + 83)
         pengras.Dispose()
+        ly.Dispose()
         nowgraphic.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
 
@@ -338,13 +346,13 @@ Friend Class groupings
                 nowgraphic.DrawLine(linedr, xpos(2) + 27, gheight - 5, xpos(3) + 20, gheight - 5)
                 nowgraphic.DrawLine(linedr, xpos(1) + 20, gheight - 5, xpos(1) + 20, gheight - 1)
                 nowgraphic.DrawLine(linedr, xpos(3) + 20, gheight - 5, xpos(3) + 20, gheight - 1)
-                nowgraphic.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(2) + 15), CSng(gheight - 13))
+                drawglyph(nowgraphic, "3", "arial", 8, CSng(xpos(2) + 15), CSng(gheight - 13))
             Else
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(2) + 3, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(2) + 17, gheight + 100, xpos(3) + 8, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(1) + 8, gheight + 96)
                 nowgraphic.DrawLine(linedr, xpos(3) + 8, gheight + 100, xpos(3) + 8, gheight + 96)
-                nowgraphic.DrawString("3", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(2) + 5), CSng(gheight + 94))
+                drawglyph(nowgraphic, "3", "arial", 8, CSng(xpos(2) + 5), CSng(gheight + 94))
             End If
         End If
         If grouping = 5 Then
@@ -353,13 +361,13 @@ Friend Class groupings
                 nowgraphic.DrawLine(linedr, xpos(3) + 27, gheight - 5, xpos(5) + 20, gheight - 5)
                 nowgraphic.DrawLine(linedr, xpos(1) + 20, gheight - 5, xpos(1) + 20, gheight - 1)
                 nowgraphic.DrawLine(linedr, xpos(5) + 20, gheight - 5, xpos(5) + 20, gheight - 1)
-                nowgraphic.DrawString("5", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(3) + 15), CSng(gheight - 13))
+                drawglyph(nowgraphic, "5", "arial", 8, CSng(xpos(3) + 15), CSng(gheight - 13))
             Else
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(3) + 3, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(3) + 17, gheight + 100, xpos(5) + 8, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(1) + 8, gheight + 96)
                 nowgraphic.DrawLine(linedr, xpos(5) + 8, gheight + 100, xpos(5) + 8, gheight + 96)
-                nowgraphic.DrawString("5", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(3) + 5), CSng(gheight + 94))
+                drawglyph(nowgraphic, "5", "arial", 8, CSng(xpos(3) + 5), CSng(gheight + 94))
             End If
         End If
         If grouping = 6 Then
@@ -368,15 +376,21 @@ Friend Class groupings
                 nowgraphic.DrawLine(linedr, xpos(4) + 18, gheight - 5, xpos(6) + 20, gheight - 5)
                 nowgraphic.DrawLine(linedr, xpos(1) + 20, gheight - 5, xpos(1) + 20, gheight - 1)
                 nowgraphic.DrawLine(linedr, xpos(6) + 20, gheight - 5, xpos(6) + 20, gheight - 1)
-                nowgraphic.DrawString("6", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(4) + 8), CSng(gheight - 13))
+                drawglyph(nowgraphic, "6", "arial", 8, CSng(xpos(4) + 8), CSng(gheight - 13))
             Else
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(3) + 11, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(4) + 6, gheight + 100, xpos(6) + 8, gheight + 100)
                 nowgraphic.DrawLine(linedr, xpos(1) + 8, gheight + 100, xpos(1) + 8, gheight + 96)
                 nowgraphic.DrawLine(linedr, xpos(6) + 8, gheight + 100, xpos(6) + 8, gheight + 96)
-                nowgraphic.DrawString("6", New System.Drawing.Font("arial", 8), Brushes.Black, CSng(xpos(4) - 5), CSng(gheight + 94))
+                drawglyph(nowgraphic, "6", "arial", 8, CSng(xpos(4) - 5), CSng(gheight + 94))
             End If
         End If
+        linedr.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
 
@@ -482,12 +496,12 @@ Friend Class chorddraw
         For k = 1 To 6
             If VCL(VCLnumber, 42 + k) <> "" Then
                 h = Val(VCL(VCLnumber, 19 + k))
-                g.DrawString(notetype, New System.Drawing.Font("gfn2", 38), Brushes.Black, chordxpos1, h)
-                If noteledger(VCL(VCLnumber, 42 + k)) <> 0 Then g.DrawString("=", New System.Drawing.Font("gfn2", 36.25), Brushes.Black, chordxpos1 - 3, noteledger(VCL(VCLnumber, 42 + k)))
+                drawglyph(g, notetype, "gfn2", 38, chordxpos1, h)
+                If noteledger(VCL(VCLnumber, 42 + k)) <> 0 Then drawglyph(g, "=", "gfn2", 36.25, chordxpos1 - 3, noteledger(VCL(VCLnumber, 42 + k)))
                 a = 0
                 If VAB(k) <> "" Then a = InStr("n#b^x", VAB(k))
-                If a > 0 Then g.DrawString(Mid("&$%^x", a, 1), New System.Drawing.Font(CStr(Choose(a, "gfn2", "gfn2", "gfn2", "freak", "gfn2")), CSng(Choose(a, 32, 32, 32, 20, 25))), Brushes.Black, chordxpos1 - IIf(a = 4, 13, 10), h + IIf(a = 5, 24, 25))
-                If dotyes1 = True Then g.DrawString(".", New System.Drawing.Font("gfn2", 64), Brushes.Black, chordxpos1 + 8, h + IIf(VCL(VCLnumber, 27 + k) = "True", -2, 3))
+                If a > 0 Then drawglyph(g, Mid("&$%^x", a, 1), CStr(Choose(a, "gfn2", "gfn2", "gfn2", "freak", "gfn2")), CSng(Choose(a, 32, 32, 32, 20, 25)), chordxpos1 - IIf(a = 4, 13, 10), h + IIf(a = 5, 24, 25))
+                If dotyes1 = True Then drawglyph(g, ".", "gfn2", 64, chordxpos1 + 8, h + IIf(VCL(VCLnumber, 27 + k) = "True", -2, 3))
                 If chordtie = True And up = True Then g.DrawArc(p, chordxpos1 + 20, h + 28, CHtiedist - 15, 20, 180, 180)
                 If chordtie = True And up = False Then g.DrawArc(p, chordxpos1 + 20, h + 45, CHtiedist - 15, 20, 0, 180)
                 If CHbartotied = True Then g.DrawArc(p, -50, h + IIf(up, 28, 45), chordxpos1 + 60, 20, IIf(up, 180, 0), 180)
@@ -495,5 +509,10 @@ Friend Class chorddraw
         Next
         p.Dispose()
         g.Dispose()
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
     End Sub
 End Class
