@@ -121,27 +121,27 @@ Friend Class chordstackeddraw
                         ' and stays put, while a head at 45 is shifted.
                         If chordstemp2 > drawheighttop + 9 Then
                             If red(chordstemp) = False Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Black, chordxpos1, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Black, chordxpos1, chordstemp2)
                             End If
                             If red(chordstemp) = True Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Red, chordxpos1, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Red, chordxpos1, chordstemp2)
                             End If
                             If VAB(chordstemp) = "n" Then
                                 ' Accidentals go 10 pixels left of the head and 25 lower. The "x"
                                 ' goes 24 lower, and the "^" goes 13 left and uses the freak font.
-                                whichseconddraw.DrawString("&", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "&", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "#" Then
-                                whichseconddraw.DrawString("$", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "$", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "b" Then
-                                whichseconddraw.DrawString("%", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "%", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "^" Then
-                                whichseconddraw.DrawString("^", New Font("freak", 20), Brushes.Black, chordxpos1 - 13, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "^", "freak", 20, Brushes.Black, chordxpos1 - 13, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "x" Then
-                                whichseconddraw.DrawString("x", New Font("gfn2", 25), Brushes.Black, chordxpos1 - 10, chordstemp2 + 24)
+                                drawglyph(whichseconddraw, "x", "gfn2", 25, Brushes.Black, chordxpos1 - 10, chordstemp2 + 24)
                             End If
 
                         End If
@@ -149,25 +149,25 @@ Friend Class chordstackeddraw
                         ' do not overlap. Their accidentals move out to 19 left.
                         If chordstemp2 < drawheighttop + 9 Then
                             If red(chordstemp) = False Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Black, chordxpos1 + 12, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Black, chordxpos1 + 12, chordstemp2)
                             End If
                             If red(chordstemp) = True Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Red, chordxpos1 + 12, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Red, chordxpos1 + 12, chordstemp2)
                             End If
                             If VAB(chordstemp) = "n" Then
-                                whichseconddraw.DrawString("&", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "&", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "#" Then
-                                whichseconddraw.DrawString("$", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "$", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "b" Then
-                                whichseconddraw.DrawString("%", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "%", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "^" Then
-                                whichseconddraw.DrawString("^", New Font("freak", 20), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "^", "freak", 20, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "x" Then
-                                whichseconddraw.DrawString("x", New Font("gfn2", 25), Brushes.Black, chordxpos1 - 19, chordstemp2 + 24)
+                                drawglyph(whichseconddraw, "x", "gfn2", 25, Brushes.Black, chordxpos1 - 19, chordstemp2 + 24)
                             End If
                         End If
                     End If
@@ -189,49 +189,49 @@ Friend Class chordstackeddraw
                         If drawheighttop2 = 0 Then drawheighttop2 = 1000
                         If chordstemp2 < drawheighttop2 - 9 Then
                             If red(chordstemp) = False Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Black, chordxpos1, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Black, chordxpos1, chordstemp2)
                             End If
                             If red(chordstemp) = True Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Red, chordxpos1, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Red, chordxpos1, chordstemp2)
                             End If
                             If VAB(chordstemp) = "n" Then
-                                whichseconddraw.DrawString("&", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "&", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "#" Then
-                                whichseconddraw.DrawString("$", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "$", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "b" Then
-                                whichseconddraw.DrawString("%", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "%", "gfn2", 32, Brushes.Black, chordxpos1 - 10, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "^" Then
-                                whichseconddraw.DrawString("^", New Font("freak", 20), Brushes.Black, chordxpos1 - 13, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "^", "freak", 20, Brushes.Black, chordxpos1 - 13, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "x" Then
-                                whichseconddraw.DrawString("x", New Font("gfn2", 25), Brushes.Black, chordxpos1 - 10, chordstemp2 + 24)
+                                drawglyph(whichseconddraw, "x", "gfn2", 25, Brushes.Black, chordxpos1 - 10, chordstemp2 + 24)
                             End If
                         End If
                         ' In this direction, a crowded head moves 12 to the left instead of right.
                         If chordstemp2 > drawheighttop2 - 9 Then
                             If red(chordstemp) = False Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Black, chordxpos1 - 12, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Black, chordxpos1 - 12, chordstemp2)
                             End If
                             If red(chordstemp) = True Then
-                                whichseconddraw.DrawString("O", New Font("gfn2", 38), Brushes.Red, chordxpos1 - 12, chordstemp2)
+                                drawglyph(whichseconddraw, "O", "gfn2", 38, Brushes.Red, chordxpos1 - 12, chordstemp2)
                             End If
                             If VAB(chordstemp) = "n" Then
-                                whichseconddraw.DrawString("&", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "&", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "#" Then
-                                whichseconddraw.DrawString("$", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "$", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "b" Then
-                                whichseconddraw.DrawString("%", New Font("gfn2", 32), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "%", "gfn2", 32, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "^" Then
-                                whichseconddraw.DrawString("^", New Font("freak", 20), Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
+                                drawglyph(whichseconddraw, "^", "freak", 20, Brushes.Black, chordxpos1 - 19, chordstemp2 + 25)
                             End If
                             If VAB(chordstemp) = "x" Then
-                                whichseconddraw.DrawString("x", New Font("gfn2", 25), Brushes.Black, chordxpos1 - 19, chordstemp2 + 24)
+                                drawglyph(whichseconddraw, "x", "gfn2", 25, Brushes.Black, chordxpos1 - 19, chordstemp2 + 24)
                             End If
 
                         End If
@@ -240,8 +240,8 @@ Friend Class chordstackeddraw
             Next
 
         End If
-        If stackedledger(0) <> 0 Then whichseconddraw.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, chordxpos1 - 3, stackedledger(0))
-        If stackedledger(1) <> 0 Then whichseconddraw.DrawString("=", New Font("gfn2", 36.25), Brushes.Black, chordxpos1 - 3, stackedledger(1))
+        If stackedledger(0) <> 0 Then drawglyph(whichseconddraw, "=", "gfn2", 36.25, Brushes.Black, chordxpos1 - 3, stackedledger(0))
+        If stackedledger(1) <> 0 Then drawglyph(whichseconddraw, "=", "gfn2", 36.25, Brushes.Black, chordxpos1 - 3, stackedledger(1))
 
 
         ' The stem runs from slot 1's head to staffnote(1). For example, with up True, chordxpos1
@@ -256,7 +256,14 @@ Friend Class chordstackeddraw
             ' 48.
             whichseconddraw.DrawLine(boldditypen, chordxpos1 + 8, chordstemp5 + 48, chordxpos1 + 8, chordstemp6 + 48)
         End If
+        boldditypen.Dispose()
+        stemchordpen.Dispose()
 
+    End Sub
+    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal b As Brush, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, b, x, y)
+        End Using
     End Sub
 
 End Class
