@@ -184,7 +184,7 @@ Public Class dot16_8
 
             Else
                 g.DrawLine(p, (xloc(i)) + 8, Top(i) + 48, (xloc(i)) + 8, q(i) + 90) 'steam
-                If Ties(1) = "T" And chordactive(1) = False Then g.DrawArc(ppp, xloc(1) + 17, Top(2) + 27, linewidth, 20, 180, 180)
+                If Ties(1) = "T" And chordactive(1) = False Then g.DrawArc(ppp, xloc(1) + 17, Top(1) + 27, linewidth, 20, 180, 180)
                 If Ties(2) = "T" And chordactive(2) = False Then g.DrawArc(ppp, xloc(2) + 17, Top(2) + 27, spacing - length - 7, 20, 180, 180)
                 If bartied = True And chordactive(2) = False Then g.DrawArc(ppp, xloc(2) + 17, Top(2) + 27, (((440 - xposition) * 2) - length) - 7, 20, 180, 180) : bartieup = False
             End If
