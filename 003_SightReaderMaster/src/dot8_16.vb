@@ -176,7 +176,7 @@ Public Class dot8_16
                 If bartied = True And chordactive(2) = False Then dbg.DrawArc(p6, CInt(xleft(2) + 15) + 1, Top(2) + 45, (440 - xposition) * 2 - MyBase.length - 5, 20, 0, 180) : bartieup = True
             Else
                 dbg.DrawLine(p4, xleft(loop1) + 9 - 1, Top(loop1) + 48, xleft(loop1) + 9 - 1, xpos(loop1) + 90)
-                If Ties(1) = "T" And chordactive(1) = False Then dbg.DrawArc(p6, CInt(xleft(1) + 15) + 2, Top(2) + 27, length, 20, 180, 180)
+                If Ties(1) = "T" And chordactive(1) = False Then dbg.DrawArc(p6, CInt(xleft(1) + 15) + 2, Top(1) + 27, length, 20, 180, 180)
                 If Ties(2) = "T" And chordactive(2) = False Then dbg.DrawArc(p6, CInt(xleft(2) + 15) + 2, Top(2) + 27, CInt(shunt - MyBase.length) - 7, 20, 180, 180)
                 If bartied = True And chordactive(2) = False Then dbg.DrawArc(p6, CInt(xleft(2) + 15) + 2, Top(2) + 27, (440 - xposition) * 2 - MyBase.length - 7, 20, 180, 180) : bartieup = False
             End If
