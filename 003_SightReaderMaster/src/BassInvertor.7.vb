@@ -52,6 +52,7 @@ Partial Public Class BassInvertor
         Dim backgroundBrush As New System.Drawing.Drawing2D.LinearGradientBrush(startPoint1, endPoint, Color.White, Color.LimeGreen)
         ' Horizontal gradient from white at the left edge to lime green at the form's width.
         g.FillRectangle(backgroundBrush, Me.ClientRectangle)
+        backgroundBrush.Dispose()
     End Sub
     Public Sub ToolTiper(ByVal sender As Object, ByVal e As EventArgs)
         Dim sendname As String
