@@ -350,7 +350,7 @@ Public Class Metronome
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        tempo_trackbar.Value = tempo_trackbar.Value - 1
+        tempo_trackbar.Value = Math.Max(tempo_trackbar.Minimum, tempo_trackbar.Value - 1)
         Tempolable.Text = tempo_trackbar.Value & " bpm"
     End Sub
 
@@ -360,7 +360,7 @@ Public Class Metronome
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        tempo_trackbar.Value = tempo_trackbar.Value + 1
+        tempo_trackbar.Value = Math.Min(tempo_trackbar.Maximum, tempo_trackbar.Value + 1)
         Tempolable.Text = tempo_trackbar.Value & " bpm"
     End Sub
 
