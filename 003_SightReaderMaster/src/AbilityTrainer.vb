@@ -106,6 +106,15 @@ Public Class AbilityTrainer
         Me.Select()
 
     End Sub
+    Private Sub AbilityTrainer_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If waveInStream IsNot Nothing Then
+            waveInStream.StopRecording()
+            waveInStream.Dispose()
+            waveInStream = Nothing
+            writer.Close()
+            writer = Nothing
+        End If
+    End Sub
 
     ''' <summary>
     ''' speedrate is stored with every rate change because the player event handlers re-apply
