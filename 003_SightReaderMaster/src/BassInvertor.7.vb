@@ -57,11 +57,10 @@ Partial Public Class BassInvertor
     Public Sub ToolTiper(ByVal sender As Object, ByVal e As EventArgs)
         Dim sendname As String
         Dim ctrl As Control
-        Dim tpr As ToolTip
+        Static tpr As New ToolTip
         ' Late-bound, so sender must have a Name. The tooltip goes to the fretboard control with
         ' that name and is skipped when its text is empty.
         sendname = sender.Name
-        tpr = New ToolTip
         For Each ctrl In Fretboard.Controls
             If ctrl.Name = sendname Then
                 If ctrl.Text <> "" Then tpr.SetToolTip(ctrl, Deduce_degree(Keylist.Text, ctrl.Text))
@@ -115,10 +114,10 @@ Partial Public Class BassInvertor
                 ' CopyFromScreen takes whatever is shown on screen. The rubber band is still drawn
                 ' at this point, and anything covering the fretboard is captured too.
                 g.CopyFromScreen(Fretboard.PointToScreen(New Point(StartPoint.X + 2, StartPoint.Y + 2)), New Point(0, 0), b.Size)
+                g.Dispose()
                 ' The counter is raised before the store, so snapshots fill slots from worksheetnu
                 ' + 1 upward.
                 worksheetnu += 1
-                WS(worksheetnu) = New Bitmap(b.Width, b.Height)
 
                 WS(worksheetnu) = b
                 WSdim(worksheetnu, 0) = b.Width
@@ -129,9 +128,9 @@ Partial Public Class BassInvertor
             If EndPoint.X < StartPoint.X - 4 And EndPoint.Y < StartPoint.Y - 4 Then
                 Dim b As New Bitmap(StartPoint.X - 4 - EndPoint.X, StartPoint.Y - 4 - EndPoint.Y)
                 Dim g As Graphics = Graphics.FromImage(b)
-                g.CopyFromScreen(Fretboard.PointToScreen(New Point(EndPoint.X, EndPoint.Y)), New Point(0, 0), b.Size)
+                g.CopyFromScreen(Fretboard.PointToScreen(New Point(EndPoint.X + 2, EndPoint.Y + 2)), New Point(0, 0), b.Size)
+                g.Dispose()
                 worksheetnu += 1
-                WS(worksheetnu) = New Bitmap(b.Width, b.Height)
                 WS(worksheetnu) = b
                 WSdim(worksheetnu, 0) = b.Width
                 WSdim(worksheetnu, 1) = b.Height
@@ -154,6 +153,7 @@ Partial Public Class BassInvertor
             ' are in Fretboard client coordinates.
             Dim pnts() As Point = {StartPoint, New Point(EndPoint.X, StartPoint.Y), EndPoint, New Point(StartPoint.X, EndPoint.Y), StartPoint}
             e.Graphics.DrawLines(p, pnts)
+            p.Dispose()
         End If
 
     End Sub
