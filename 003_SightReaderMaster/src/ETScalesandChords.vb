@@ -185,13 +185,9 @@ Partial Public Class ETScalesandChords
             MsgBox("You have to select a pattern from the list on the left to delete it")
         Else
 
-            ' MsgBox returns a MsgBoxResult. Stored in a String it becomes its number as text,
-            ' which is why it is compared with CStr(vbYes); No and Cancel both leave the list
-            ' untouched. This local answer hides the field holding the current test answer.
-            Dim answer As String = MsgBox("Are you really sure you want to delete this " _
-                    & SavedBox.SelectedItem & " Test?", MsgBoxStyle.YesNoCancel)
-
-            If answer <> CStr(vbYes) Then
+            ' No and Cancel both leave the list untouched.
+            If MsgBox("Are you really sure you want to delete this " _
+                    & SavedBox.SelectedItem & " Test?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then
                 Exit Sub
             End If
 

@@ -417,11 +417,8 @@ Partial Public Class SROptions
         If GroupingPresetList.SelectedIndex = -1 Then
             MsgBox("You have to select a Grouping Setup from the list on the left to delete it")
         Else
-            Dim ans As String
-            ans = MsgBox("Are you really sure you want to delete this " & GroupingPresetList.SelectedItem & " Grouping Setup?", MsgBoxStyle.YesNoCancel)
-            ' Assigning MsgBoxResult to a String gives its number, and Yes is 6. No and Cancel
-            ' both leave the preset in place.
-            If Not ans = "6" Then
+            ' No and Cancel both leave the preset in place.
+            If MsgBox("Are you really sure you want to delete this " & GroupingPresetList.SelectedItem & " Grouping Setup?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then
                 Exit Sub
             End If
             ' All rows with this name are dropped from the file.

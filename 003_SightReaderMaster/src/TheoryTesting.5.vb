@@ -360,14 +360,11 @@ Partial Public Class TheoryTesting
     End Sub
 
     Private Sub deletebttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deletebttn.Click
-        Dim myval As String
         If SavedBox.SelectedIndex = -1 Then
             MsgBox("You have to select a pattern from the list on the left to delete it")
         Else
-            myval = MsgBox("Are you really sure you want to delete this " & SavedBox.SelectedItem & " Test?", MsgBoxStyle.YesNoCancel)
-            ' MsgBox returns a MsgBoxResult, and its string form is the number. Only Yes,
-            ' which is 6, goes on to delete; No and Cancel leave the test in place.
-            If myval <> "6" Then
+            ' Only Yes goes on to delete; No and Cancel leave the test in place.
+            If MsgBox("Are you really sure you want to delete this " & SavedBox.SelectedItem & " Test?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then
                 Exit Sub
             End If
             delete_savebox(SavedBox.SelectedItem)

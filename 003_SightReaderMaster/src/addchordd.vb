@@ -6,19 +6,14 @@ Partial Public Class AddChord
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim result1 As String
-
         ' SelectedIndex is -1 when no chord is selected. Stopping here keeps an empty SelectedItem
         ' out of the confirmation text and out of deletescale.
         If Chordslistbox.SelectedIndex = -1 Then
             MsgBox("You have to select a chord from the list on the left to delete it")
             Exit Sub
         End If
-        result1 = MsgBox("Are you really sure you want to delete this " & Chordslistbox.SelectedItem & " Chord?", MsgBoxStyle.YesNoCancel)
-
-        ' MsgBox returns a MsgBoxResult and result1 is a String, so Yes (6) arrives as "6". No and
-        ' Cancel both leave without deleting.
-        If result1 <> "6" Then Exit Sub
+        ' No and Cancel both leave without deleting.
+        If MsgBox("Are you really sure you want to delete this " & Chordslistbox.SelectedItem & " Chord?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
         deletescale()
     End Sub
 
