@@ -12,11 +12,11 @@ Public Class ChordScaleTests
             f.NameText.Text = "testchord"
             f.Flat7.Checked = True
             f.nine.Checked = True
-            Run(f, "makescale")
+            Run(f, "makechord")
             Assert.Equal("testchord", f.Chordslistbox.Items(1))
             Assert.Equal({"3", "1", "b7", "9"}, {chords(2, 1), chords(2, 2), chords(2, 3), chords(2, 4)})
             f.Chordslistbox.SelectedIndex = 1
-            Run(f, "deletescale")
+            Run(f, "deletechord")
             Assert.DoesNotContain("testchord", f.Chordslistbox.Items.Cast(Of String)())
         End Using
         Assert.Equal(before, IO.File.ReadAllText(file.Replace("\", "/")))

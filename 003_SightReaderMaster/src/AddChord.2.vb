@@ -498,7 +498,7 @@ Partial Public Class AddChord
         End If
 
 
-        makescale()
+        makechord()
     End Sub
 
     Private Sub loadscale()
@@ -605,7 +605,7 @@ Partial Public Class AddChord
         DescriptionText.Text = chords(scale5, chordindex3 + 1)
         ' defaultpopulate is set to the current list size before the scale list is rebuilt.
         defaultpopulate = Chordslistbox.Items.Count  'resetting flag that has to be forced back to default
-        populate_scalelist() 'rebuilds big list for database searches
+        populate_chordlist() 'rebuilds big list for database searches
     End Sub
 
     Private Sub LoadBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LoadBtn.Click

@@ -5,7 +5,7 @@ Partial Public Class AddChord
     ''' Reloads the key, scale and chord tables from the data files and lists the chords, so list
     ''' position n is chords row n + 1.
     ''' </summary>
-    Private Sub populate_scalelist()
+    Private Sub populate_chordlist()
         SightReader_Module.populate_scalelist()
         listnames(Chordslistbox.Items, chords)
     End Sub
@@ -14,7 +14,7 @@ Partial Public Class AddChord
     ''' Saves the chord named in NameText under the chosen chord: the root, then each ticked
     ''' degree, then the description.
     ''' </summary>
-    Private Sub makescale()
+    Private Sub makechord()
         Dim boxes() As RadioButton = {twobox, FlatThree, Three, Four, Flat5, Five, Sharp5, Flat6, Six, Flat7, Seven, Flat9, nine, Sharp9, eleven, Sharp11, Thirteen}
         Dim row As New List(Of Object) From {NameText.Text, "", "1"}
         For i = 0 To 16
@@ -26,7 +26,7 @@ Partial Public Class AddChord
     End Sub
 
     ''' <summary>Removes the chosen chord from the saved chords.</summary>
-    Private Sub deletescale()
+    Private Sub deletechord()
         savechords(Chordslistbox.SelectedIndex + 1, 0, Nothing)
     End Sub
 
@@ -39,6 +39,6 @@ Partial Public Class AddChord
         FileOpen(f, Fappdata & "\data\chord.txt", OpenMode.Output)
         writetable(f, chords, 1, skip, after, newrow)
         FileClose(f)
-        populate_scalelist()
+        populate_chordlist()
     End Sub
 End Class

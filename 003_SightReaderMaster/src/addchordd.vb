@@ -7,14 +7,14 @@ Partial Public Class AddChord
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' SelectedIndex is -1 when no chord is selected. Stopping here keeps an empty SelectedItem
-        ' out of the confirmation text and out of deletescale.
+        ' out of the confirmation text and out of deletechord.
         If Chordslistbox.SelectedIndex = -1 Then
             MsgBox("You have to select a chord from the list on the left to delete it")
             Exit Sub
         End If
         ' No and Cancel both leave without deleting.
         If MsgBox("Are you really sure you want to delete this " & Chordslistbox.SelectedItem & " Chord?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
-        deletescale()
+        deletechord()
     End Sub
 
     ''' <summary>
@@ -134,7 +134,7 @@ Partial Public Class AddChord
         notecircle = My.Resources.note_circle
         passingnote = My.Resources.passingnote_circle
         rootnote_change()
-        populate_scalelist()
+        populate_chordlist()
 
 
     End Sub
