@@ -14,7 +14,7 @@ Public Class FormHandlerTests
     Public Sub InvertorFretClickMarksTheFret()
         F.Invertor.Show()
         Assert.Equal("B", F.Invertor.B5.Text)
-        Raise(F.Invertor.B5, "Click", EventArgs.Empty)
+        Raise(F.Invertor.B5, "Click")
         Assert.NotNull(F.Invertor.B5.Image)
     End Sub
 
@@ -23,7 +23,7 @@ Public Class FormHandlerTests
         F.BassInvertor.Show()
         Assert.Equal("E", F.BassInvertor.E1.Text)
         Assert.Null(F.BassInvertor.E1.Image)
-        Raise(F.BassInvertor.E1, "Click", EventArgs.Empty)
+        Raise(F.BassInvertor.E1, "Click")
         Assert.NotNull(F.BassInvertor.E1.Image)
     End Sub
 

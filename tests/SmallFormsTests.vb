@@ -96,10 +96,7 @@ Public Class SmallFormsTests
         F.Speedo.StepTempo.Value = 10
         F.Speedo.TopTempo.Value = 340
         F.Speedo.Startbttn.PerformClick()
-        Dim until = DateTime.Now.AddSeconds(10)
-        While F.Speedo.Speedlabel.Text <> "310 bpm" AndAlso DateTime.Now < until
-            Application.DoEvents()
-        End While
+        Pump(10000, Function() F.Speedo.Speedlabel.Text = "310 bpm")
         F.Speedo.Startbttn.PerformClick()
         Assert.Equal("310 bpm", F.Speedo.Speedlabel.Text)
     End Sub

@@ -7,7 +7,7 @@ Public Class StubsJobsTests
         host.Controls.Add(rec)
         host.Show() ' RecorderBttn loads and its Load handler starts recording; its second Load stops it
         Dim watch = Diagnostics.Stopwatch.StartNew()
-        While watch.ElapsedMilliseconds < 1500 : Application.DoEvents() : End While
+        Pump(1500)
         Raise(rec.RecorderBttn, "Load")
         ' The player learns the take's duration once it has opened it, back in the message loop.
         Pump(2000, Function() rec.WMplayer.currentMedia.duration <> 0)
