@@ -8,80 +8,61 @@ Partial Public Class BassInvertor
 
     Private Sub repopulate_vfretboard()
         Dim variable0 As Integer
-        Dim test2 As Boolean
         variable0 = 0
         Do
-            test2 = Not (fretArray(variable0).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0).Text <> "" Then ' must test to not set to value of ""
                 ' Empty labels keep their stored text. State 1 clears the play mark, state 2 sets
                 ' it, and any other state leaves FA2 as it was.
                 Vfretboard111xy(1, variable0, 1) = fretArray(variable0).Text
-                test2 = (Vfretboard111xy(1, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(1, variable0, 2) = 1 Then
                     FA2(variable0, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(1, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(1, variable0, 2) = 2 Then
                     FA2(variable0, 1) = 1
                 End If
             End If
-            test2 = Not (fretArray(variable0 + 23).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0 + 23).Text <> "" Then ' must test to not set to value of ""
                 Vfretboard111xy(2, variable0, 1) = fretArray(variable0 + 23).Text
-                test2 = (Vfretboard111xy(2, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(2, variable0, 2) = 1 Then
                     FA2(variable0 + 23, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(2, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(2, variable0, 2) = 2 Then
                     FA2(variable0 + 23, 1) = 1
                 End If
             End If
-            test2 = Not (fretArray(variable0 + 46).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0 + 46).Text <> "" Then ' must test to not set to value of ""
                 Vfretboard111xy(3, variable0, 1) = fretArray(variable0 + 46).Text
-                test2 = (Vfretboard111xy(3, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(3, variable0, 2) = 1 Then
                     FA2(variable0 + 46, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(3, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(3, variable0, 2) = 2 Then
                     FA2(variable0 + 46, 1) = 1
                 End If
             End If
-            test2 = Not (fretArray(variable0 + 69).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0 + 69).Text <> "" Then ' must test to not set to value of ""
                 Vfretboard111xy(4, variable0, 1) = fretArray(variable0 + 69).Text
-                test2 = (Vfretboard111xy(4, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(4, variable0, 2) = 1 Then
                     FA2(variable0 + 69, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(4, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(4, variable0, 2) = 2 Then
                     FA2(variable0 + 69, 1) = 1
                 End If
             End If
-            test2 = Not (fretArray(variable0 + 92).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0 + 92).Text <> "" Then ' must test to not set to value of ""
                 Vfretboard111xy(5, variable0, 1) = fretArray(variable0 + 92).Text
-                test2 = (Vfretboard111xy(5, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(5, variable0, 2) = 1 Then
                     FA2(variable0 + 92, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(5, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(5, variable0, 2) = 2 Then
                     FA2(variable0 + 92, 1) = 1
                 End If
             End If
-            test2 = Not (fretArray(variable0 + 115).Text = "") ' must test to not set to value of ""
-            If test2 Then
+            If fretArray(variable0 + 115).Text <> "" Then ' must test to not set to value of ""
                 Vfretboard111xy(6, variable0, 1) = fretArray(variable0 + 115).Text
-                test2 = (Vfretboard111xy(6, variable0, 2) = 1)
-                If test2 Then
+                If Vfretboard111xy(6, variable0, 2) = 1 Then
                     FA2(variable0 + 115, 1) = 0
                 End If
-                test2 = (Vfretboard111xy(6, variable0, 2) = 2)
-                If test2 Then
+                If Vfretboard111xy(6, variable0, 2) = 2 Then
                     FA2(variable0 + 115, 1) = 1
                 End If
             End If
@@ -129,9 +110,6 @@ Partial Public Class BassInvertor
         Dim variable2 As Integer
         Dim variable3 As Integer
         Dim variable4 As Integer
-        Dim testvariable1 As Boolean
-        Dim testvariable2 As Boolean
-        Dim testvariable3 As Boolean
         Dim Select_text As String
 
         variable4 = 2
@@ -140,8 +118,7 @@ Partial Public Class BassInvertor
         Do
             ' All 201 rows are scanned without stopping, so with duplicate names the last match
             ' wins; if no name matches, row 0 is loaded.
-            testvariable1 = (saved_scale(variable0, 0) = Select_text)
-            If testvariable1 Then
+            If saved_scale(variable0, 0) = Select_text Then
                 variable1 = variable0
             End If
 
@@ -156,8 +133,7 @@ Partial Public Class BassInvertor
         ' Cells showing the key note keep their text; every other cell and both FA2 columns are
         ' reset so no mark survives from the previous pattern.
         Do
-            testvariable1 = Not (fretArray(variable0).Text = Keylist.Text)
-            If testvariable1 Then
+            If fretArray(variable0).Text <> Keylist.Text Then
                 fretArray(variable0).Text = ""
             End If
             FA2(variable0, 0) = 0
@@ -173,10 +149,8 @@ Partial Public Class BassInvertor
             Do
                 ' Root-note cells keep their own label; other cells take the saved text only when
                 ' marked 1 or 2.
-                testvariable1 = Not (fretArray(variable2).Text = Keylist.Text)
-                If testvariable1 Then
-                    testvariable2 = (saved_scale(variable1, variable4 + 1) = "2") Or (saved_scale(variable1, variable4 + 1) = "1")
-                    If testvariable2 Then
+                If fretArray(variable2).Text <> Keylist.Text Then
+                    If saved_scale(variable1, variable4 + 1) = "2" Or saved_scale(variable1, variable4 + 1) = "1" Then
                         fretArray(variable2).Text = saved_scale(variable1, variable4)
                     End If
                 End If
@@ -184,34 +158,27 @@ Partial Public Class BassInvertor
                 Vfretboard111xy(variable0, variable3, 2) = saved_scale(variable1, variable4 + 1)
                 ' A blank state is stored as "0" so every cell has a number for the comparisons
                 ' below.
-                testvariable2 = (Vfretboard111xy(variable0, variable3, 2) = "")
-                If testvariable2 Then
+                If Vfretboard111xy(variable0, variable3, 2) = "" Then
                     Vfretboard111xy(variable0, variable3, 2) = "0"
                 End If
                 ' Text with state 0 can only be a kept root note, which is raised to 1 so it
                 ' counts as shown.
-                testvariable2 = (Vfretboard111xy(variable0, variable3, 2) = "0") And Not (fretArray(variable2).Text = "")
-                If testvariable2 Then
+                If Vfretboard111xy(variable0, variable3, 2) = "0" And fretArray(variable2).Text <> "" Then
                     Vfretboard111xy(variable0, variable3, 2) = "1"
                 End If
-                testvariable2 = (saved_scale(variable1, variable4 + 1) = "2")
-                If testvariable2 Then
+                If saved_scale(variable1, variable4 + 1) = "2" Then
 
                     fretArray(variable2).Image = notecircle
                 End If
-                testvariable2 = (fretArray(variable2).Text = Keylist.Text)
                 ' A circled root gets the root image in black when CircleCheckBox1 is ticked;
                 ' otherwise it keeps the plain circle with red text.
-                If testvariable2 Then
-                    testvariable3 = (saved_scale(variable1, variable4 + 1) = "2")
-                    If testvariable3 Then
-                        testvariable3 = (CircleCheckBox1.Checked)
-                        If testvariable3 Then
+                If fretArray(variable2).Text = Keylist.Text Then
+                    If saved_scale(variable1, variable4 + 1) = "2" Then
+                        If CircleCheckBox1.Checked Then
                             fretArray(variable2).Image = (circleroot)
                             fretArray(variable2).ForeColor = (Color.Black)
                         End If
-                        testvariable3 = (CircleCheckBox1.Checked = False)
-                        If testvariable3 Then
+                        If CircleCheckBox1.Checked = False Then
                             fretArray(variable2).ForeColor = (Color.Red)
                         End If
 
@@ -229,70 +196,52 @@ Partial Public Class BassInvertor
         ' mark.
         variable0 = 0
         Do
-            testvariable3 = Not (fretArray(variable0).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(1, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0).Text <> "" Then
+                If Vfretboard111xy(1, variable0, 2) = 1 Then
                     FA2(variable0, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(1, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(1, variable0, 2) = 2 Then
                     FA2(variable0, 1) = 1
                 End If
             End If
-            testvariable3 = Not (fretArray(variable0 + 23).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(2, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0 + 23).Text <> "" Then
+                If Vfretboard111xy(2, variable0, 2) = 1 Then
                     FA2(variable0 + 23, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(2, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(2, variable0, 2) = 2 Then
                     FA2(variable0 + 23, 1) = 1
                 End If
             End If
-            testvariable3 = Not (fretArray(variable0 + 46).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(3, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0 + 46).Text <> "" Then
+                If Vfretboard111xy(3, variable0, 2) = 1 Then
                     FA2(variable0 + 46, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(3, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(3, variable0, 2) = 2 Then
                     FA2(variable0 + 46, 1) = 1
                 End If
             End If
 
-            testvariable3 = Not (fretArray(variable0 + 69).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(4, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0 + 69).Text <> "" Then
+                If Vfretboard111xy(4, variable0, 2) = 1 Then
                     FA2(variable0 + 69, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(4, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(4, variable0, 2) = 2 Then
                     FA2(variable0 + 69, 1) = 1
                 End If
             End If
-            testvariable3 = Not (fretArray(variable0 + 92).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(5, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0 + 92).Text <> "" Then
+                If Vfretboard111xy(5, variable0, 2) = 1 Then
                     FA2(variable0 + 92, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(5, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(5, variable0, 2) = 2 Then
                     FA2(variable0 + 92, 1) = 1
                 End If
             End If
-            testvariable3 = Not (fretArray(variable0 + 115).Text = "")
-            If testvariable3 Then
-                testvariable2 = (Vfretboard111xy(6, variable0, 2) = 1)
-                If testvariable2 Then
+            If fretArray(variable0 + 115).Text <> "" Then
+                If Vfretboard111xy(6, variable0, 2) = 1 Then
                     FA2(variable0 + 115, 1) = 0
                 End If
-                testvariable3 = (Vfretboard111xy(6, variable0, 2) = 2)
-                If testvariable3 Then
+                If Vfretboard111xy(6, variable0, 2) = 2 Then
                     FA2(variable0 + 115, 1) = 1
                 End If
             End If
@@ -320,17 +269,14 @@ Partial Public Class BassInvertor
 
     Private Sub Delete_button_Click(ByVal sender As System.Object, _
                 ByVal e As System.EventArgs)
-        Dim testvalue3 As Boolean
         Dim title2 As String
-        testvalue3 = (Saved_listbox.SelectedIndex = -1)
-        If testvalue3 Then
+        If Saved_listbox.SelectedIndex = -1 Then
             MsgBox("You have to select a pattern from the list on the left to delete it")
         Else
             ' The MsgBoxResult is stored as text and Yes is 6, so No and Cancel both leave without
             ' deleting.
             title2 = MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel)
-            testvalue3 = Not (title2 = "6")
-            If testvalue3 Then Exit Sub
+            If title2 <> "6" Then Exit Sub
             deletescale(Saved_listbox.SelectedItem)
         End If ' if box def has no index
     End Sub

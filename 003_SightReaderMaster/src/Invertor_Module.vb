@@ -34,15 +34,11 @@ Module Invertor_Module
         Dim variable2 As Integer
         Dim variable3 As Integer
         Dim variable1 As Integer
-        Dim testvalue2 As Boolean
-        Dim temp_x_value As String
-        Dim temp_y_value As String
         variable0 = 0
 continue_search:
         ' The new pattern takes the first row with an empty name. Names are not checked for
         ' duplicates, so saving an existing name adds a second row.
-        testvalue2 = Not (saved_scale(variable0, 0) = "")
-        If testvalue2 Then
+        If saved_scale(variable0, 0) <> "" Then
             variable0 += 1
             GoTo continue_search
         End If
@@ -58,10 +54,8 @@ continue_search:
             Do
                 ' Board cell k goes to columns 2+2k and 3+2k, with the fret loop innermost to
                 ' match the load order.
-                temp_x_value = Vfretboard111xy(variable2, variable3, 1)
-                temp_y_value = Vfretboard111xy(variable2, variable3, 2)
-                saved_scale(variable0, variable1) = temp_x_value
-                saved_scale(variable0, variable1 + 1) = temp_y_value
+                saved_scale(variable0, variable1) = Vfretboard111xy(variable2, variable3, 1)
+                saved_scale(variable0, variable1 + 1) = Vfretboard111xy(variable2, variable3, 2)
                 variable1 = variable1
                 variable1 += 2
                 variable3 += 1
@@ -74,8 +68,7 @@ continue_search:
         variable1 = 0
         ' Rows with an empty name are skipped, so gaps in the table are not written.
         Do
-            testvalue2 = Not (saved_scale(variable1, 0) = "")
-            If testvalue2 Then
+            If saved_scale(variable1, 0) <> "" Then
                 variable0 = 0
                 Do
                     Write(1, saved_scale(variable1, variable0))
@@ -352,23 +345,17 @@ continue_search:
 
     Public Sub playpattern(ByVal Timer1 As Timer, ByVal PL1 As RadioButton, ByVal PL2 As RadioButton, ByVal PL3 As RadioButton, ByVal PL4 As RadioButton, ByVal PL5 As RadioButton, ByVal note_player() As Integer, ByVal Number_note As Integer, ByRef playing As Integer, ByRef upperscale As Boolean, ByVal notespeed As Integer, ByVal tempo As Integer, ByVal instrum As Integer, ByRef transpose As Integer, ByVal channel As Integer)
 
-        Dim testvariable1 As Boolean
-
         ' A real entry is at least 40, so 0 here means no cell is marked.
-        testvariable1 = Not (note_player(0) = 0)
-        If testvariable1 Then
+        If note_player(0) <> 0 Then
             player1(Timer1, PL1, PL2, PL3, PL4, PL5, note_player, Number_note, playing, upperscale, notespeed, tempo, instrum, transpose, channel)
         End If
-        testvariable1 = instrum = 4
-        If testvariable1 Then
+        If instrum = 4 Then
             transpose = -12
         End If
-        testvariable1 = instrum = 5
-        If testvariable1 Then
+        If instrum = 5 Then
             transpose = -17
         End If
-        testvariable1 = instrum = 6
-        If testvariable1 Then
+        If instrum = 6 Then
             transpose = -17
         End If
 
@@ -377,8 +364,6 @@ continue_search:
 
     Public Sub player1(ByVal Timer1 As Timer, ByVal PL1 As RadioButton, ByVal PL2 As RadioButton, ByVal PL3 As RadioButton, ByVal PL4 As RadioButton, ByVal PL5 As RadioButton, ByVal note_player() As Integer, ByVal Number_note As Integer, ByRef playing As Integer, ByRef upperscale As Boolean, ByVal notespeed As Integer, ByVal tempo As Integer, ByVal instrum As Integer, ByRef transpose As Integer, ByVal channel As Integer)
         Dim variable0 As Integer
-        Dim testvariable10 As Boolean
-        Dim testvariable11 As Boolean
 
 
         ' update alarm interval
@@ -393,21 +378,17 @@ continue_search:
 
         ' transpose is -12 for 4 strings and -17 for 5 or 6, and must be set before any Note_On
         ' below.
-        testvariable10 = instrum = 4
-        If testvariable10 Then
+        If instrum = 4 Then
             transpose = -12
         End If
-        testvariable10 = instrum = 5
-        If testvariable10 Then
+        If instrum = 5 Then
             transpose = -17
         End If
-        testvariable10 = instrum = 6
-        If testvariable10 Then
+        If instrum = 6 Then
             transpose = -17
         End If
 
-        testvariable10 = PL1.Checked
-        If testvariable10 Then
+        If PL1.Checked Then
             ' All marked notes start at once; a Number_note of -1 skips the loop.
             For variable0 = 0 To Number_note
                 ' The sent pitch is the table value plus transpose less gatpitch; on a 4-string,
@@ -419,8 +400,7 @@ continue_search:
             Timer1.Enabled = True
         End If
 
-        testvariable10 = PL2.Checked
-        If testvariable10 Then
+        If PL2.Checked Then
 
             playing = 0
 
@@ -431,8 +411,7 @@ continue_search:
             Timer1.Enabled = True
         End If
 
-        testvariable10 = PL3.Checked
-        If testvariable10 Then
+        If PL3.Checked Then
             playing = Number_note
 
             Midi.Note_On(channel, note_player(playing) + transpose - gatpitch, 127)
@@ -440,8 +419,7 @@ continue_search:
             Timer1.Enabled = True
         End If
 
-        testvariable10 = PL4.Checked
-        If testvariable10 Then
+        If PL4.Checked Then
             playing = 0
 
             Midi.Note_On(channel, note_player(playing) + transpose - gatpitch, 127)
@@ -449,8 +427,7 @@ continue_search:
             Timer1.Enabled = True
         End If
 
-        testvariable11 = PL5.Checked
-        If testvariable11 Then
+        If PL5.Checked Then
             playing = Number_note
 
             Midi.Note_On(channel, note_player(playing) + transpose - gatpitch, 127)
@@ -562,21 +539,16 @@ continue_search:
     ''' Each step halves the note length; any other item leaves notespeed unchanged.
     ''' </summary>
     Public Sub setnotespeed(ByVal Notespeed_list As ListBox, ByRef notespeed As Integer)
-        Dim testvalue2 As Boolean
-        testvalue2 = Notespeed_list.Text = "1/4 notes"
-        If testvalue2 Then
+        If Notespeed_list.Text = "1/4 notes" Then
             notespeed = 60000 ' milliseconds for basenote 60bpm
         End If
-        testvalue2 = Notespeed_list.Text = "1/8 notes"
-        If testvalue2 Then
+        If Notespeed_list.Text = "1/8 notes" Then
             notespeed = 30000
         End If
-        testvalue2 = Notespeed_list.Text = "1/16 notes"
-        If testvalue2 Then
+        If Notespeed_list.Text = "1/16 notes" Then
             notespeed = 15000
         End If
-        testvalue2 = Notespeed_list.Text = "1/32 notes"
-        If testvalue2 Then
+        If Notespeed_list.Text = "1/32 notes" Then
             notespeed = 7500
         End If
     End Sub
