@@ -105,14 +105,12 @@ Partial Public Class BassInvertor
     Private Sub Saved_listbox_SelectedIndexChanged(ByVal sender As System.Object, _
         ByVal e As System.EventArgs)
         Dim variable0 As Integer
-        variable0 = 1
         Dim variable1 As Integer
         Dim variable2 As Integer
         Dim variable3 As Integer
         Dim variable4 As Integer
         Dim Select_text As String
 
-        variable4 = 2
         Select_text = Saved_listbox.Text
         variable0 = 0
         Do

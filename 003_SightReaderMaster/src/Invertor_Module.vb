@@ -29,7 +29,6 @@ Module Invertor_Module
     End Sub
 
     Public Sub makescale(ByVal saved_scale(,) As String, ByVal Saved_textbox As TextBox, ByVal Keylist As ComboBox, ByVal Vfretboard111xy(,,) As String, ByVal Saved_listbox As ListBox, ByVal savedfile As String)
-        Dim counter As Integer
         Dim variable0 As Integer
         Dim variable2 As Integer
         Dim variable3 As Integer
@@ -56,7 +55,6 @@ continue_search:
                 ' match the load order.
                 saved_scale(variable0, variable1) = Vfretboard111xy(variable2, variable3, 1)
                 saved_scale(variable0, variable1 + 1) = Vfretboard111xy(variable2, variable3, 2)
-                variable1 = variable1
                 variable1 += 2
                 variable3 += 1
             Loop While variable3 <= 22
@@ -86,13 +84,8 @@ continue_search:
     End Sub
 
     Public Sub deletescale(ByVal b As String, ByVal saved_scale(,) As String, ByVal Saved_listbox As ListBox, ByVal savedfile As String)
-        Dim counter As Integer
         Dim variable0 As Integer
-        Dim variable2 As Integer
         Dim variable1 As Integer
-        counter = 1
-        variable2 = 2
-        counter -= 1
         ' Rewrites the file with every named row except those named b, so all rows sharing that
         ' name go at once.
         FileOpen(1, Fappdata + "\data\" & savedfile, OpenMode.Output)
