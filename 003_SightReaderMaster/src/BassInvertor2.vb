@@ -267,14 +267,11 @@ Partial Public Class BassInvertor
 
     Private Sub Delete_button_Click(ByVal sender As System.Object, _
                 ByVal e As System.EventArgs)
-        Dim title2 As String
         If Saved_listbox.SelectedIndex = -1 Then
             MsgBox("You have to select a pattern from the list on the left to delete it")
         Else
-            ' The MsgBoxResult is stored as text and Yes is 6, so No and Cancel both leave without
-            ' deleting.
-            title2 = MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel)
-            If title2 <> "6" Then Exit Sub
+            ' No and Cancel both leave without deleting.
+            If MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
             deletescale(Saved_listbox.SelectedItem)
         End If ' if box def has no index
     End Sub

@@ -132,10 +132,8 @@ continue_search:
             Exit Sub
         End If
 
-        Dim that As String = MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel)
-        ' Storing the MsgBoxResult in a String gives its number, and only Yes is 6. No and Cancel
-        ' both leave the pattern untouched.
-        If that <> "6" Then Exit Sub
+        ' No and Cancel both leave the pattern untouched.
+        If MsgBox("Are you really sure you want to delete this " & Saved_listbox.SelectedItem & " Pattern?", MsgBoxStyle.YesNoCancel) <> MsgBoxResult.Yes Then Exit Sub
 
         deletescale(Saved_listbox.SelectedItem, saved_scale, Saved_listbox, savedfile)
 
