@@ -7,68 +7,68 @@ Partial Public Class BassInvertor
     Inherits System.Windows.Forms.Form
 
     Private Sub repopulate_vfretboard()
-        Dim variable0 As Integer
-        variable0 = 0
+        Dim fret As Integer
+        fret = 0
         Do
-            If fretArray(variable0).Text <> "" Then ' must test to not set to value of ""
+            If fretArray(fret).Text <> "" Then ' must test to not set to value of ""
                 ' Empty labels keep their stored text. State 1 clears the play mark, state 2 sets
                 ' it, and any other state leaves FA2 as it was.
-                Vfretboard111xy(1, variable0, 1) = fretArray(variable0).Text
-                If Vfretboard111xy(1, variable0, 2) = 1 Then
-                    FA2(variable0, 1) = 0
+                Vfretboard111xy(1, fret, 1) = fretArray(fret).Text
+                If Vfretboard111xy(1, fret, 2) = 1 Then
+                    FA2(fret, 1) = 0
                 End If
-                If Vfretboard111xy(1, variable0, 2) = 2 Then
-                    FA2(variable0, 1) = 1
-                End If
-            End If
-            If fretArray(variable0 + 23).Text <> "" Then ' must test to not set to value of ""
-                Vfretboard111xy(2, variable0, 1) = fretArray(variable0 + 23).Text
-                If Vfretboard111xy(2, variable0, 2) = 1 Then
-                    FA2(variable0 + 23, 1) = 0
-                End If
-                If Vfretboard111xy(2, variable0, 2) = 2 Then
-                    FA2(variable0 + 23, 1) = 1
+                If Vfretboard111xy(1, fret, 2) = 2 Then
+                    FA2(fret, 1) = 1
                 End If
             End If
-            If fretArray(variable0 + 46).Text <> "" Then ' must test to not set to value of ""
-                Vfretboard111xy(3, variable0, 1) = fretArray(variable0 + 46).Text
-                If Vfretboard111xy(3, variable0, 2) = 1 Then
-                    FA2(variable0 + 46, 1) = 0
+            If fretArray(fret + 23).Text <> "" Then ' must test to not set to value of ""
+                Vfretboard111xy(2, fret, 1) = fretArray(fret + 23).Text
+                If Vfretboard111xy(2, fret, 2) = 1 Then
+                    FA2(fret + 23, 1) = 0
                 End If
-                If Vfretboard111xy(3, variable0, 2) = 2 Then
-                    FA2(variable0 + 46, 1) = 1
-                End If
-            End If
-            If fretArray(variable0 + 69).Text <> "" Then ' must test to not set to value of ""
-                Vfretboard111xy(4, variable0, 1) = fretArray(variable0 + 69).Text
-                If Vfretboard111xy(4, variable0, 2) = 1 Then
-                    FA2(variable0 + 69, 1) = 0
-                End If
-                If Vfretboard111xy(4, variable0, 2) = 2 Then
-                    FA2(variable0 + 69, 1) = 1
+                If Vfretboard111xy(2, fret, 2) = 2 Then
+                    FA2(fret + 23, 1) = 1
                 End If
             End If
-            If fretArray(variable0 + 92).Text <> "" Then ' must test to not set to value of ""
-                Vfretboard111xy(5, variable0, 1) = fretArray(variable0 + 92).Text
-                If Vfretboard111xy(5, variable0, 2) = 1 Then
-                    FA2(variable0 + 92, 1) = 0
+            If fretArray(fret + 46).Text <> "" Then ' must test to not set to value of ""
+                Vfretboard111xy(3, fret, 1) = fretArray(fret + 46).Text
+                If Vfretboard111xy(3, fret, 2) = 1 Then
+                    FA2(fret + 46, 1) = 0
                 End If
-                If Vfretboard111xy(5, variable0, 2) = 2 Then
-                    FA2(variable0 + 92, 1) = 1
+                If Vfretboard111xy(3, fret, 2) = 2 Then
+                    FA2(fret + 46, 1) = 1
                 End If
             End If
-            If fretArray(variable0 + 115).Text <> "" Then ' must test to not set to value of ""
-                Vfretboard111xy(6, variable0, 1) = fretArray(variable0 + 115).Text
-                If Vfretboard111xy(6, variable0, 2) = 1 Then
-                    FA2(variable0 + 115, 1) = 0
+            If fretArray(fret + 69).Text <> "" Then ' must test to not set to value of ""
+                Vfretboard111xy(4, fret, 1) = fretArray(fret + 69).Text
+                If Vfretboard111xy(4, fret, 2) = 1 Then
+                    FA2(fret + 69, 1) = 0
                 End If
-                If Vfretboard111xy(6, variable0, 2) = 2 Then
-                    FA2(variable0 + 115, 1) = 1
+                If Vfretboard111xy(4, fret, 2) = 2 Then
+                    FA2(fret + 69, 1) = 1
+                End If
+            End If
+            If fretArray(fret + 92).Text <> "" Then ' must test to not set to value of ""
+                Vfretboard111xy(5, fret, 1) = fretArray(fret + 92).Text
+                If Vfretboard111xy(5, fret, 2) = 1 Then
+                    FA2(fret + 92, 1) = 0
+                End If
+                If Vfretboard111xy(5, fret, 2) = 2 Then
+                    FA2(fret + 92, 1) = 1
+                End If
+            End If
+            If fretArray(fret + 115).Text <> "" Then ' must test to not set to value of ""
+                Vfretboard111xy(6, fret, 1) = fretArray(fret + 115).Text
+                If Vfretboard111xy(6, fret, 2) = 1 Then
+                    FA2(fret + 115, 1) = 0
+                End If
+                If Vfretboard111xy(6, fret, 2) = 2 Then
+                    FA2(fret + 115, 1) = 1
                 End If
             End If
 
-            variable0 += 1
-        Loop While variable0 <= 22
+            fret += 1
+        Loop While fret <= 22
 
 
         ' The play list must be rebuilt after marks change.
@@ -104,147 +104,147 @@ Partial Public Class BassInvertor
 
     Private Sub Saved_listbox_SelectedIndexChanged(ByVal sender As System.Object, _
         ByVal e As System.EventArgs)
-        Dim variable0 As Integer
-        Dim variable1 As Integer
-        Dim variable2 As Integer
-        Dim variable3 As Integer
-        Dim variable4 As Integer
+        Dim i As Integer
+        Dim row As Integer
+        Dim cell As Integer
+        Dim fret As Integer
+        Dim column As Integer
         Dim Select_text As String
 
         Select_text = Saved_listbox.Text
-        variable0 = 0
+        i = 0
         Do
             ' All 201 rows are scanned without stopping, so with duplicate names the last match
             ' wins; if no name matches, row 0 is loaded.
-            If saved_scale(variable0, 0) = Select_text Then
-                variable1 = variable0
+            If saved_scale(i, 0) = Select_text Then
+                row = i
             End If
 
-            variable0 = variable0 + 1
-        Loop While variable0 <= 200
+            i = i + 1
+        Loop While i <= 200
 
-        Keylist.Text = saved_scale(variable1, 1)
+        Keylist.Text = saved_scale(row, 1)
         rootnote_change()
 
         ' must empty all rows first
-        variable0 = 0
+        i = 0
         ' Cells showing the key note keep their text; every other cell and both FA2 columns are
         ' reset so no mark survives from the previous pattern.
         Do
-            If fretArray(variable0).Text <> Keylist.Text Then
-                fretArray(variable0).Text = ""
+            If fretArray(i).Text <> Keylist.Text Then
+                fretArray(i).Text = ""
             End If
-            FA2(variable0, 0) = 0
-            FA2(variable0, 1) = 0
-            variable0 += 1
-        Loop While variable0 <= 137
+            FA2(i, 0) = 0
+            FA2(i, 1) = 0
+            i += 1
+        Loop While i <= 137
 
-        variable2 = 0
-        variable4 = 2
-        variable0 = 1
+        cell = 0
+        column = 2
+        i = 1
         Do
-            variable3 = 0
+            fret = 0
             Do
                 ' Root-note cells keep their own label; other cells take the saved text only when
                 ' marked 1 or 2.
-                If fretArray(variable2).Text <> Keylist.Text Then
-                    If saved_scale(variable1, variable4 + 1) = "2" Or saved_scale(variable1, variable4 + 1) = "1" Then
-                        fretArray(variable2).Text = saved_scale(variable1, variable4)
+                If fretArray(cell).Text <> Keylist.Text Then
+                    If saved_scale(row, column + 1) = "2" Or saved_scale(row, column + 1) = "1" Then
+                        fretArray(cell).Text = saved_scale(row, column)
                     End If
                 End If
-                Vfretboard111xy(variable0, variable3, 1) = fretArray(variable2).Text
-                Vfretboard111xy(variable0, variable3, 2) = saved_scale(variable1, variable4 + 1)
+                Vfretboard111xy(i, fret, 1) = fretArray(cell).Text
+                Vfretboard111xy(i, fret, 2) = saved_scale(row, column + 1)
                 ' A blank state is stored as "0" so every cell has a number for the comparisons
                 ' below.
-                If Vfretboard111xy(variable0, variable3, 2) = "" Then
-                    Vfretboard111xy(variable0, variable3, 2) = "0"
+                If Vfretboard111xy(i, fret, 2) = "" Then
+                    Vfretboard111xy(i, fret, 2) = "0"
                 End If
                 ' Text with state 0 can only be a kept root note, which is raised to 1 so it
                 ' counts as shown.
-                If Vfretboard111xy(variable0, variable3, 2) = "0" And fretArray(variable2).Text <> "" Then
-                    Vfretboard111xy(variable0, variable3, 2) = "1"
+                If Vfretboard111xy(i, fret, 2) = "0" And fretArray(cell).Text <> "" Then
+                    Vfretboard111xy(i, fret, 2) = "1"
                 End If
-                If saved_scale(variable1, variable4 + 1) = "2" Then
+                If saved_scale(row, column + 1) = "2" Then
 
-                    fretArray(variable2).Image = notecircle
+                    fretArray(cell).Image = notecircle
                 End If
                 ' A circled root gets the root image in black when CircleCheckBox1 is ticked;
                 ' otherwise it keeps the plain circle with red text.
-                If fretArray(variable2).Text = Keylist.Text Then
-                    If saved_scale(variable1, variable4 + 1) = "2" Then
+                If fretArray(cell).Text = Keylist.Text Then
+                    If saved_scale(row, column + 1) = "2" Then
                         If CircleCheckBox1.Checked Then
-                            fretArray(variable2).Image = (circleroot)
-                            fretArray(variable2).ForeColor = (Color.Black)
+                            fretArray(cell).Image = (circleroot)
+                            fretArray(cell).ForeColor = (Color.Black)
                         End If
                         If CircleCheckBox1.Checked = False Then
-                            fretArray(variable2).ForeColor = (Color.Red)
+                            fretArray(cell).ForeColor = (Color.Red)
                         End If
 
                     End If
                 End If
-                variable4 += 2
-                variable2 += 1
+                column += 2
+                cell += 1
 
-                variable3 += 1
-            Loop While variable3 <= 22
-            variable0 += 1
-        Loop While variable0 <= 6
+                fret += 1
+            Loop While fret <= 22
+            i += 1
+        Loop While i <= 6
 
         ' Same rule as repopulate_vfretboard: state 2 marks a cell to play, state 1 clears the
         ' mark.
-        variable0 = 0
+        i = 0
         Do
-            If fretArray(variable0).Text <> "" Then
-                If Vfretboard111xy(1, variable0, 2) = 1 Then
-                    FA2(variable0, 1) = 0
+            If fretArray(i).Text <> "" Then
+                If Vfretboard111xy(1, i, 2) = 1 Then
+                    FA2(i, 1) = 0
                 End If
-                If Vfretboard111xy(1, variable0, 2) = 2 Then
-                    FA2(variable0, 1) = 1
-                End If
-            End If
-            If fretArray(variable0 + 23).Text <> "" Then
-                If Vfretboard111xy(2, variable0, 2) = 1 Then
-                    FA2(variable0 + 23, 1) = 0
-                End If
-                If Vfretboard111xy(2, variable0, 2) = 2 Then
-                    FA2(variable0 + 23, 1) = 1
+                If Vfretboard111xy(1, i, 2) = 2 Then
+                    FA2(i, 1) = 1
                 End If
             End If
-            If fretArray(variable0 + 46).Text <> "" Then
-                If Vfretboard111xy(3, variable0, 2) = 1 Then
-                    FA2(variable0 + 46, 1) = 0
+            If fretArray(i + 23).Text <> "" Then
+                If Vfretboard111xy(2, i, 2) = 1 Then
+                    FA2(i + 23, 1) = 0
                 End If
-                If Vfretboard111xy(3, variable0, 2) = 2 Then
-                    FA2(variable0 + 46, 1) = 1
+                If Vfretboard111xy(2, i, 2) = 2 Then
+                    FA2(i + 23, 1) = 1
+                End If
+            End If
+            If fretArray(i + 46).Text <> "" Then
+                If Vfretboard111xy(3, i, 2) = 1 Then
+                    FA2(i + 46, 1) = 0
+                End If
+                If Vfretboard111xy(3, i, 2) = 2 Then
+                    FA2(i + 46, 1) = 1
                 End If
             End If
 
-            If fretArray(variable0 + 69).Text <> "" Then
-                If Vfretboard111xy(4, variable0, 2) = 1 Then
-                    FA2(variable0 + 69, 1) = 0
+            If fretArray(i + 69).Text <> "" Then
+                If Vfretboard111xy(4, i, 2) = 1 Then
+                    FA2(i + 69, 1) = 0
                 End If
-                If Vfretboard111xy(4, variable0, 2) = 2 Then
-                    FA2(variable0 + 69, 1) = 1
-                End If
-            End If
-            If fretArray(variable0 + 92).Text <> "" Then
-                If Vfretboard111xy(5, variable0, 2) = 1 Then
-                    FA2(variable0 + 92, 1) = 0
-                End If
-                If Vfretboard111xy(5, variable0, 2) = 2 Then
-                    FA2(variable0 + 92, 1) = 1
+                If Vfretboard111xy(4, i, 2) = 2 Then
+                    FA2(i + 69, 1) = 1
                 End If
             End If
-            If fretArray(variable0 + 115).Text <> "" Then
-                If Vfretboard111xy(6, variable0, 2) = 1 Then
-                    FA2(variable0 + 115, 1) = 0
+            If fretArray(i + 92).Text <> "" Then
+                If Vfretboard111xy(5, i, 2) = 1 Then
+                    FA2(i + 92, 1) = 0
                 End If
-                If Vfretboard111xy(6, variable0, 2) = 2 Then
-                    FA2(variable0 + 115, 1) = 1
+                If Vfretboard111xy(5, i, 2) = 2 Then
+                    FA2(i + 92, 1) = 1
                 End If
             End If
-            variable0 += 1
-        Loop While variable0 <= 22
+            If fretArray(i + 115).Text <> "" Then
+                If Vfretboard111xy(6, i, 2) = 1 Then
+                    FA2(i + 115, 1) = 0
+                End If
+                If Vfretboard111xy(6, i, 2) = 2 Then
+                    FA2(i + 115, 1) = 1
+                End If
+            End If
+            i += 1
+        Loop While i <= 22
 
 
         getsounds()

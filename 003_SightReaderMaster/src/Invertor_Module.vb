@@ -29,53 +29,53 @@ Module Invertor_Module
     End Sub
 
     Public Sub makescale(ByVal saved_scale(,) As String, ByVal Saved_textbox As TextBox, ByVal Keylist As ComboBox, ByVal Vfretboard111xy(,,) As String, ByVal Saved_listbox As ListBox, ByVal savedfile As String)
-        Dim variable0 As Integer
-        Dim variable2 As Integer
-        Dim variable3 As Integer
-        Dim variable1 As Integer
-        variable0 = 0
+        Dim row As Integer
+        Dim stringnum As Integer
+        Dim fret As Integer
+        Dim column As Integer
+        row = 0
 continue_search:
         ' The new pattern takes the first row with an empty name. Names are not checked for
         ' duplicates, so saving an existing name adds a second row.
-        If saved_scale(variable0, 0) <> "" Then
-            variable0 += 1
+        If saved_scale(row, 0) <> "" Then
+            row += 1
             GoTo continue_search
         End If
 
-        saved_scale(variable0, 0) = Saved_textbox.Text
-        saved_scale(variable0, 1) = Keylist.Text
+        saved_scale(row, 0) = Saved_textbox.Text
+        saved_scale(row, 1) = Keylist.Text
 
-        variable1 = 2
-        variable2 = 1
+        column = 2
+        stringnum = 1
         Do
 
-            variable3 = 0
+            fret = 0
             Do
                 ' Board cell k goes to columns 2+2k and 3+2k, with the fret loop innermost to
                 ' match the load order.
-                saved_scale(variable0, variable1) = Vfretboard111xy(variable2, variable3, 1)
-                saved_scale(variable0, variable1 + 1) = Vfretboard111xy(variable2, variable3, 2)
-                variable1 += 2
-                variable3 += 1
-            Loop While variable3 <= 22
-            variable2 += 1
-        Loop While variable2 <= 6
+                saved_scale(row, column) = Vfretboard111xy(stringnum, fret, 1)
+                saved_scale(row, column + 1) = Vfretboard111xy(stringnum, fret, 2)
+                column += 2
+                fret += 1
+            Loop While fret <= 22
+            stringnum += 1
+        Loop While stringnum <= 6
 
         ' Output mode truncates the file, so every named row is written out again.
         FileOpen(1, Fappdata + "\data\" & savedfile, OpenMode.Output)
-        variable1 = 0
+        row = 0
         ' Rows with an empty name are skipped, so gaps in the table are not written.
         Do
-            If saved_scale(variable1, 0) <> "" Then
-                variable0 = 0
+            If saved_scale(row, 0) <> "" Then
+                column = 0
                 Do
-                    Write(1, saved_scale(variable1, variable0))
-                    variable0 += 1
-                Loop While variable0 <= 276
+                    Write(1, saved_scale(row, column))
+                    column += 1
+                Loop While column <= 276
             End If
 
-            variable1 += 1
-        Loop While variable1 <= 200
+            row += 1
+        Loop While row <= 200
 
         FileClose(1)
         Saved_textbox.Text = "" ' clear the text box
@@ -84,29 +84,29 @@ continue_search:
     End Sub
 
     Public Sub deletescale(ByVal b As String, ByVal saved_scale(,) As String, ByVal Saved_listbox As ListBox, ByVal savedfile As String)
-        Dim variable0 As Integer
-        Dim variable1 As Integer
+        Dim row As Integer
+        Dim column As Integer
         ' Rewrites the file with every named row except those named b, so all rows sharing that
         ' name go at once.
         FileOpen(1, Fappdata + "\data\" & savedfile, OpenMode.Output)
 
-        variable0 = 0
+        row = 0
 
         Do
 
-            If (Not (saved_scale(variable0, 0) = "")) Then
-                If (Not (saved_scale(variable0, 0) = b)) Then
+            If (Not (saved_scale(row, 0) = "")) Then
+                If (Not (saved_scale(row, 0) = b)) Then
 
-                    variable1 = 0
+                    column = 0
                     Do
-                        Write(1, saved_scale(variable0, variable1))
-                        variable1 += 1
-                    Loop While variable1 <= 276
+                        Write(1, saved_scale(row, column))
+                        column += 1
+                    Loop While column <= 276
                 End If
             End If
 
-            variable0 += 1
-        Loop While variable0 <= 200
+            row += 1
+        Loop While row <= 200
 
         FileClose(1)
 
@@ -354,18 +354,18 @@ continue_search:
     End Sub
 
     Public Sub player1(ByVal Timer1 As Timer, ByVal PL1 As RadioButton, ByVal PL2 As RadioButton, ByVal PL3 As RadioButton, ByVal PL4 As RadioButton, ByVal PL5 As RadioButton, ByVal note_player() As Integer, ByVal Number_note As Integer, ByRef playing As Integer, ByRef upperscale As Boolean, ByVal notespeed As Integer, ByVal tempo As Integer, ByVal instrum As Integer, ByRef transpose As Integer, ByVal channel As Integer)
-        Dim variable0 As Integer
+        Dim note As Integer
 
 
         ' update alarm interval
         Timer1.Interval = (notespeed / tempo) ' this value times 60 makes associated bpm
-        variable0 = 0
+        note = 0
         ' Silences every key on channels 0 and 1 so notes from a previous run do not hang.
         Do
-            Midi.Note_Off(1, variable0)
-            Midi.Note_Off(0, variable0)
-            variable0 += 1
-        Loop While variable0 <= 127
+            Midi.Note_Off(1, note)
+            Midi.Note_Off(0, note)
+            note += 1
+        Loop While note <= 127
 
         ' transpose is -12 for 4 strings and -17 for 5 or 6, and must be set before any Note_On
         ' below.
@@ -381,10 +381,10 @@ continue_search:
 
         If PL1.Checked Then
             ' All marked notes start at once; a Number_note of -1 skips the loop.
-            For variable0 = 0 To Number_note
+            For note = 0 To Number_note
                 ' The sent pitch is the table value plus transpose less gatpitch; on a 4-string,
                 ' index 0 gives 40 - 12 = 28 before gatpitch.
-                Midi.Note_On(channel, note_player(variable0) + transpose - gatpitch, 127)
+                Midi.Note_On(channel, note_player(note) + transpose - gatpitch, 127)
             Next
             ' This overrides the tempo interval set above.
             Timer1.Interval = 2000 ' play for 2 seconds
@@ -515,14 +515,14 @@ continue_search:
 
     Public Sub stopnotes(ByVal Timer1 As Timer, ByVal channel As Integer)
 
-        Dim variable0 As Integer
+        Dim note As Integer
 
-        variable0 = 0
+        note = 0
         Do
             ' Only channel, the channel player1 plays on, is silenced here.
-            Midi.Note_Off(channel, variable0)
-            variable0 += 1
-        Loop While variable0 <= 127
+            Midi.Note_Off(channel, note)
+            note += 1
+        Loop While note <= 127
         Timer1.Enabled = False
     End Sub
 
