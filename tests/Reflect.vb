@@ -38,6 +38,28 @@ Module Reflect
         Return lines
     End Function
 
+    ' Shows a white picture box at the screen's top left, lets draw draw on it and returns what the
+    ' screen then shows of it.
+    Function Drawn(ByVal draw As Action(Of PictureBox)) As Bitmap
+        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
+        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
+        f.Controls.Add(pb)
+        f.Show()
+        Application.DoEvents()
+        draw(pb)
+        Dim shot As New Bitmap(pb.Width, pb.Height)
+        Using gr As Graphics = Graphics.FromImage(shot)
+            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
+        End Using
+        f.Close()
+        Return shot
+    End Function
+
+    ' Whether any pixel of shot within area is dark.
+    Function Inked(ByVal shot As Bitmap, ByVal area As Rectangle) As Boolean
+        Return Enumerable.Range(area.X, area.Width).Any(Function(x) Enumerable.Range(area.Y, area.Height).Any(Function(y) shot.GetPixel(x, y).R < 128))
+    End Function
+
     ' Runs the message loop for ms milliseconds, or until done says so.
     Sub Pump(ByVal ms As Integer, Optional ByVal done As Func(Of Boolean) = Nothing)
         Dim watch = Diagnostics.Stopwatch.StartNew()

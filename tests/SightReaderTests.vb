@@ -22,11 +22,6 @@ Public Class SightReaderTests
     <Fact>
     Public Sub ANoteGroupDrawsItsNotesAndChordOnTheStave()
         SightReader_Module.get_notenames()
-        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
-        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
-        f.Controls.Add(pb)
-        f.Show()
-        Application.DoEvents()
         SightReader_Module.VCL(0, 43) = "C1" : SightReader_Module.VCL(0, 20) = SightReader_Module.noteheight("C1")
         SightReader_Module.VCL(0, 44) = "E1" : SightReader_Module.VCL(0, 21) = SightReader_Module.noteheight("E1")
         Dim g As New fours With {.xposition = 40, .length = 155, .shunt = 215, .Tails = 1}
@@ -35,74 +30,35 @@ Public Class SightReaderTests
         Next
         g.chordactive(4) = True
         g.chordvcl(4) = 0
-        g.drawfours(pb)
-        Dim shot As New Bitmap(pb.Width, pb.Height)
-        Using gr As Graphics = Graphics.FromImage(shot)
-            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
-        End Using
-        f.Close()
+        Dim shot = Drawn(Sub(pb) g.drawfours(pb))
         ' The notes sit low, so only the chord of the fourth note inks the stave at C1 there.
-        Dim inked As Boolean = False
-        For x As Integer = 40 + 155 To 40 + 155 + 20
-            For y As Integer = SightReader_Module.noteheight("C1") + 30 To SightReader_Module.noteheight("C1") + 50
-                If shot.GetPixel(x, y).R < 128 Then inked = True
-            Next
-        Next
-        Assert.True(inked)
+        Assert.True(Inked(shot, New Rectangle(40 + 155, SightReader_Module.noteheight("C1") + 30, 21, 21)))
     End Sub
 
     ' A group of five drawn with stems up still shows the sharp before its first note.
     <Fact>
     Public Sub AStemsUpGroupOfFiveDrawsItsAccidental()
         SightReader_Module.get_notenames()
-        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
-        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
-        f.Controls.Add(pb)
-        f.Show()
-        Application.DoEvents()
         Dim g As New Combination8 With {.xposition = 40, .length = 200, .shunt = 260, .Tails = 1, .Up = True}
         For i As Integer = 1 To 5
             g.Top(i) = SightReader_Module.noteheight("E0")
         Next
         g.accidental(1) = "#"
-        g.drawCombination8(pb)
-        Dim shot As New Bitmap(pb.Width, pb.Height)
-        Using gr As Graphics = Graphics.FromImage(shot)
-            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
-        End Using
-        f.Close()
+        Dim shot = Drawn(Sub(pb) g.drawCombination8(pb))
         ' The sharp sits 10 pixels left of the first head, where nothing else is drawn.
-        Dim inked As Boolean = False
-        For x As Integer = 30 To 39
-            For y As Integer = g.Top(1) + 25 To g.Top(1) + 75
-                If shot.GetPixel(x, y).R < 128 Then inked = True
-            Next
-        Next
-        Assert.True(inked)
+        Assert.True(Inked(shot, New Rectangle(30, g.Top(1) + 25, 10, 51)))
     End Sub
-
 
     ' A tie on the first of two notes set far apart is drawn once, below that note's own head, not
     ' again below the second note.
     <Fact>
     Public Sub ATieInAPairStaysAtItsOwnNote()
         SightReader_Module.slasher = False : SightReader_Module.shownames = False
-        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
-        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
-        f.Controls.Add(pb)
-        f.Show()
-        Application.DoEvents()
         Dim g As New twos With {.xposition = 40, .length = 100, .shunt = 215, .Tails = 1, .Up = True}
         g.Top(1) = 40 : g.Top(2) = 120 : g.Ties(1) = "T"
-        g.drawtwos(pb)
-        Dim shot As New Bitmap(pb.Width, pb.Height)
-        Using gr As Graphics = Graphics.FromImage(shot)
-            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
-        End Using
-        f.Close()
-        Dim inked = Function(y1 As Integer, y2 As Integer) Enumerable.Range(95, 22).Any(Function(x) Enumerable.Range(y1, y2 - y1).Any(Function(y) shot.GetPixel(x, y).R < 128))
-        Assert.True(inked(95, 110))
-        Assert.False(inked(175, 190))
+        Dim shot = Drawn(Sub(pb) g.drawtwos(pb))
+        Assert.True(Inked(shot, New Rectangle(95, 95, 22, 15)))
+        Assert.False(Inked(shot, New Rectangle(95, 175, 22, 15)))
     End Sub
 
     ' When the last of six notes is a chord tied over the bar line, that chord draws the tie, out
@@ -111,25 +67,15 @@ Public Class SightReaderTests
     Public Sub TheLastChordOfASixesTiesOverTheBar()
         SightReader_Module.get_notenames()
         SightReader_Module.slasher = False
-        Dim f As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(0, 0), .Size = New Size(500, 300)}
-        Dim pb As New PictureBox With {.Size = New Size(476, 235), .BackColor = Color.White}
-        f.Controls.Add(pb)
-        f.Show()
-        Application.DoEvents()
         SightReader_Module.VCL(0, 43) = "C1" : SightReader_Module.VCL(0, 20) = SightReader_Module.noteheight("C1")
         Dim g As New sixes With {.xposition = 40, .length = 180, .shunt = 215, .Tails = 1, .bartied = True}
         For i As Integer = 1 To 6
             g.Top(i) = SightReader_Module.noteheight("E0")
         Next
         g.chordactive(5) = True : g.chordactive(6) = True
-        g.drawsixes(pb)
-        Dim shot As New Bitmap(pb.Width, pb.Height)
-        Using gr As Graphics = Graphics.FromImage(shot)
-            gr.CopyFromScreen(pb.PointToScreen(Point.Empty), Point.Empty, pb.Size)
-        End Using
-        f.Close()
+        Dim shot = Drawn(Sub(pb) g.drawsixes(pb))
         Dim h As Integer = SightReader_Module.noteheight("C1")
-        Assert.True(Enumerable.Range(345, 25).Any(Function(x) Enumerable.Range(h + 50, 16).Any(Function(y) shot.GetPixel(x, y).R < 128)))
+        Assert.True(Inked(shot, New Rectangle(345, h + 50, 25, 16)))
     End Sub
 
     ' With only grouping 17 chosen in its options, SRWindow writes a bar and draws it on its
