@@ -3,8 +3,8 @@
 # shipped data folder as its Fappdata (ApplicationData\GFW\ = $XDG_CONFIG_HOME/GFW/ under Mono).
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 003_SightReaderMaster/src/SightReaderMaster.vbproj -nologo -v:q
+dotnet build SightReader_Master/src/SightReaderMaster.vbproj -nologo -v:q
 data=$(mktemp -d)
-cp -r 003_SightReaderMaster/appdata/. "$data"/
-cd 003_SightReaderMaster/src/bin/Debug/net48
+cp -r SightReader_Master/appdata/. "$data"/
+cd SightReader_Master/src/bin/Debug/net48
 MONO_IOMAP=all XDG_CONFIG_HOME="$data" exec xvfb-run -a -s "-screen 0 1920x1200x24" mono SightReaderMaster.exe "$@"

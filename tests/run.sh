@@ -5,7 +5,7 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/Tests.vbproj -nologo -v:q
 data=$(mktemp -d)
-cp -r 003_SightReaderMaster/appdata/. "$data"/
+cp -r SightReader_Master/appdata/. "$data"/
 export XDG_CONFIG_HOME="$data" MONO_IOMAP=all LD_LIBRARY_PATH="$PWD/tests/bin/Debug/net48"
 results="$data/results.xml"
 # Xvfb picks a free display itself and is used only once a client has been answered on it: a test
