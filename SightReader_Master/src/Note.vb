@@ -409,12 +409,6 @@ Public Class singlewholenote
         graph.Dispose()
 
     End Sub
-
-    Private Sub drawglyph(ByVal graph As Graphics, ByVal glyph As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using glyphfont As New Font(family, size)
-            graph.DrawString(glyph, glyphfont, Brushes.Black, x, y)
-        End Using
-    End Sub
 End Class
 'single minim class
 Public Class singleminim
@@ -624,12 +618,6 @@ Public Class singleminim
             drawglyph(graph, notenames, "freak", 10, xposition + 5, 220)
         End If
         graph.Dispose()
-    End Sub
-
-    Private Sub drawglyph(ByVal graph As Graphics, ByVal glyph As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using glyphfont As New Font(family, size)
-            graph.DrawString(glyph, glyphfont, Brushes.Black, x, y)
-        End Using
     End Sub
 End Class
 

@@ -150,4 +150,10 @@ Partial Module SightReader_Module
         Return a
     End Function
 
+    ''' <summary>Draws one music-font glyph in black and releases its font at once.</summary>
+    Public Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
+        Using f As New Font(family, size)
+            g.DrawString(s, f, Brushes.Black, x, y)
+        End Using
+    End Sub
 End Module

@@ -262,11 +262,6 @@ Public Class Combination9
         ly.Dispose()
         nowgraphic.Dispose()
     End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
 End Class
 
 ''' <summary>
@@ -387,11 +382,6 @@ Friend Class groupings
         End If
         linedr.Dispose()
     End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
 End Class
 
 ''' <summary>
@@ -509,10 +499,5 @@ Friend Class chorddraw
         Next
         p.Dispose()
         g.Dispose()
-    End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
     End Sub
 End Class

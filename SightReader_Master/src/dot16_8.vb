@@ -142,9 +142,9 @@ Public Class dot16_8
             If slasher = True Then Top(i) = 77
 
             If slasher = True Then
-                drawGlyph(g, "I", New Font("gfn2", 19), xloc(i) + 5, Top(i) + 30)
+                drawglyph(g, "I", "gfn2", 19, xloc(i) + 5, Top(i) + 30)
             End If
-            If chordactive(i) = False And slasher = False Then drawGlyph(g, "O", New Font("gfn2", 38), xloc(i), Top(i))
+            If chordactive(i) = False And slasher = False Then drawglyph(g, "O", "gfn2", 38, xloc(i), Top(i))
             'notehead
             If chordactive(i) = True Then
                 Dim store As Object = New chorddraw
@@ -190,24 +190,24 @@ Public Class dot16_8
             End If
 
             ' ledgermore holds the y of the ledger glyph; 0 means no ledger line.
-            If ledgermore(i) <> 0 And slasher = False Then drawGlyph(g, "=", New Font("gfn2", 36.25), CInt(xloc(i) - 3), CInt(ledgermore(i)))
+            If ledgermore(i) <> 0 And slasher = False Then drawglyph(g, "=", "gfn2", 36.25, CInt(xloc(i) - 3), CInt(ledgermore(i)))
             Select Case accidental(i)
-                Case "n" : drawGlyph(g, "&", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "#" : drawGlyph(g, "$", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "b" : drawGlyph(g, "%", New Font("gfn2", 32), CInt(xloc(i) - 10), CInt(Top(i) + 25))
-                Case "^" : drawGlyph(g, "^", New Font("freak", 20), CInt(xloc(i) - 13), CInt(Top(i) + 25))
-                Case "x" : drawGlyph(g, "x", New Font("gfn2", 25), CInt(xloc(i) - 10), CInt(Top(i) + 24))
+                Case "n" : drawglyph(g, "&", "gfn2", 32, CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "#" : drawglyph(g, "$", "gfn2", 32, CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "b" : drawglyph(g, "%", "gfn2", 32, CInt(xloc(i) - 10), CInt(Top(i) + 25))
+                Case "^" : drawglyph(g, "^", "freak", 20, CInt(xloc(i) - 13), CInt(Top(i) + 25))
+                Case "x" : drawglyph(g, "x", "gfn2", 25, CInt(xloc(i) - 10), CInt(Top(i) + 24))
             End Select
 
             ' Names print at a fixed y of 220 beneath the staff, never for chords or rests.
-            If shownames = True And chordactive(i) = False And resting(i) = False Then drawGlyph(g, notenames(i), New Font("freak", 10), CInt(xloc(i) + 5), CInt(220))
+            If shownames = True And chordactive(i) = False And resting(i) = False Then drawglyph(g, notenames(i), "freak", 10, CInt(xloc(i) + 5), CInt(220))
         Next
         ' dotline raises the dot by 5 pixels.
         If dotline = False Then
-            drawGlyph(g, ".", New Font("gfn2", 64), CInt(xloc(2) + 8), CInt(Top(2) + 3))
+            drawglyph(g, ".", "gfn2", 64, CInt(xloc(2) + 8), CInt(Top(2) + 3))
         End If
         If dotline = True Then
-            drawGlyph(g, ".", New Font("gfn2", 64), CInt(xloc(2) + 8), CInt(Top(2) - 2))
+            drawglyph(g, ".", "gfn2", 64, CInt(xloc(2) + 8), CInt(Top(2) - 2))
         End If
         p.Dispose()
         p = New Pen(Color.Black, 6)
@@ -227,9 +227,5 @@ Public Class dot16_8
         p.Dispose()
         ppp.Dispose()
         g.Dispose()
-    End Sub
-    Private Sub drawGlyph(ByVal g As Graphics, ByVal s As String, ByVal f As Font, ByVal x As Single, ByVal y As Single)
-        g.DrawString(s, f, Brushes.Black, x, y)
-        f.Dispose()
     End Sub
 End Class

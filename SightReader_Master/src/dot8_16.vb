@@ -212,9 +212,4 @@ Public Class dot8_16
         p6.Dispose()
         dbg.Dispose()
     End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal face As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(face, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
 End Class

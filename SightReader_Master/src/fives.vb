@@ -442,10 +442,4 @@ Public Class fives
 
     End Sub
 
-    Private Sub drawglyph(ByVal g As System.Drawing.Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New System.Drawing.Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
-
 End Class

@@ -320,9 +320,4 @@ Public Class fours
         imagepen.Dispose()
         nowg.Dispose()
     End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
 End Class

@@ -233,11 +233,6 @@ Public Class note16_16_8
         g.Dispose()
 
     End Sub
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
     Property ledgermore(ByVal index) As Integer
         Get
             Return l(index)

@@ -100,7 +100,7 @@ Public Class singlequaver
             ' well.
             If bartied = True Then Ties = ""
             If slasher = True Then
-                drawglyph(g, "I", New Font("gfn2", 19), Me.xposition + 5, Me.height + 30)
+                drawglyph(g, "I", "gfn2", 19, Me.xposition + 5, Me.height + 30)
                 ' These are forced after barheight was already chosen from the old Up, so a slash
                 ' note always gets the up-stem layout at y 77.
                 Me.Up = True
@@ -108,7 +108,7 @@ Public Class singlequaver
                 barheight = 77
             End If
             If slasher = False And Me.chordactive(1) = False Then
-                drawglyph(g, "O", New Font("gfn2", 38), Me.xposition, Me.height)
+                drawglyph(g, "O", "gfn2", 38, Me.xposition, Me.height)
             End If
 
             If Me.chordactive(1) = True And slasher = False Then
@@ -143,15 +143,15 @@ Public Class singlequaver
             End If
 
             If Me.dot = True And Me.dotonline = False Then
-                drawglyph(g, ".", New Font("gfn2", 64), Me.xposition + 8, Me.height + 3) 'draw the dot
+                drawglyph(g, ".", "gfn2", 64, Me.xposition + 8, Me.height + 3) 'draw the dot
             End If
             ' dotonline lifts the dot 5 px, to height - 2 instead of height + 3.
             If Me.dot = True And Me.dotonline = True Then
-                drawglyph(g, ".", New Font("gfn2", 64), Me.xposition + 8, Me.height - 2) 'draw the dot
+                drawglyph(g, ".", "gfn2", 64, Me.xposition + 8, Me.height - 2) 'draw the dot
             End If
             If Me.Up = False Then
                 g.DrawLine(pn, Me.xposition + 20, Me.height + 5, Me.xposition + 20, Me.height + 43) 'draw stem
-                drawglyph(g, "8", New Font("gfn2", 38), Me.xposition + 12, barheight - 8) 'draw stalk
+                drawglyph(g, "8", "gfn2", 38, Me.xposition + 12, barheight - 8) 'draw stalk
                 ' The in-bar tie starts at xposition + 20 and is shunt - 12 wide. With xposition
                 ' 100 and shunt 60, it spans x 120 to 168.
                 If Ties = "T" And Me.chordactive(1) = False Then
@@ -165,7 +165,7 @@ Public Class singlequaver
                 End If
             Else
                 g.DrawLine(pn, Me.xposition + 8, Me.height + 48, Me.xposition + 8, Me.height + 90) 'draw stem
-                drawglyph(g, ",", New Font("gfn2", 38), Me.xposition, barheight + 50) 'draw stalk
+                drawglyph(g, ",", "gfn2", 38, Me.xposition, barheight + 50) 'draw stalk
                 If Ties = "T" And Me.chordactive(1) = False Then
                     g.DrawArc(circlePen, Me.xposition + 20, Me.height + 28, Me.shunt - 12, 20, 180, 180)
                 End If
@@ -176,43 +176,37 @@ Public Class singlequaver
             End If
             ' ledger holds the y of the ledger glyph, and 0 means none. Slash notes never get one.
             If Me.ledger <> 0 And slasher = False Then
-                drawglyph(g, "=", New Font("gfn2", 36.25), Me.xposition - 3, Me.ledger)
+                drawglyph(g, "=", "gfn2", 36.25, Me.xposition - 3, Me.ledger)
             End If
             pn.Dispose()
             circlePen.Dispose()
         End If
         ' Rests use fixed y positions and ignore height.
         If Me.rest = True Then
-            drawglyph(g, "S", New Font("gfn2", 36), Me.xposition, 101)
-            If dot = True Then drawglyph(g, ".", New Font("gfn2", 64), Me.xposition + 8, 80) 'draw the dot
+            drawglyph(g, "S", "gfn2", 36, Me.xposition, 101)
+            If dot = True Then drawglyph(g, ".", "gfn2", 64, Me.xposition + 8, 80) 'draw the dot
         End If
         If Me.accidental = "n" Then
-            drawglyph(g, "&", New Font("gfn2", 32), Me.xposition - 10, Me.height + 25) 'draw natural 
+            drawglyph(g, "&", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw natural 
         End If
         If Me.accidental = "#" Then
-            drawglyph(g, "$", New Font("gfn2", 32), Me.xposition - 10, Me.height + 25) 'draw sharp
+            drawglyph(g, "$", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw sharp
         End If
         If Me.accidental = "b" Then
-            drawglyph(g, "%", New Font("gfn2", 32), Me.xposition - 10, Me.height + 25) 'draw flat
+            drawglyph(g, "%", "gfn2", 32, Me.xposition - 10, Me.height + 25) 'draw flat
         End If
         If Me.accidental = "^" Then
-            drawglyph(g, "^", New Font("freak", 20), Me.xposition - 13, Me.height + 25) 'draw uparrow
+            drawglyph(g, "^", "freak", 20, Me.xposition - 13, Me.height + 25) 'draw uparrow
         End If
         If Me.accidental = "x" Then
-            drawglyph(g, "x", New Font("gfn2", 25), Me.xposition - 10, Me.height + 24) 'draw double sharp
+            drawglyph(g, "x", "gfn2", 25, Me.xposition - 10, Me.height + 24) 'draw double sharp
         End If
         ' Labels sit at a fixed y of 220 so they line up in one row. Chords and rests get none.
         If shownames = True And chordactive(1) = False And Me.rest = False Then
-            drawglyph(g, Me.notenames, New Font("freak", 10), Me.xposition + 5, 220)
+            drawglyph(g, Me.notenames, "freak", 10, Me.xposition + 5, 220)
         End If
         g.Dispose()
 
-    End Sub
-
-    Private Sub drawglyph(g As Graphics, s As String, f As Font, x As Single, y As Single)
-        Using f
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
     End Sub
 #End Region
 End Class

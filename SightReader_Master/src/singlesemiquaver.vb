@@ -210,10 +210,5 @@ Public Class singlesemiquaver
         End Try
 
     End Sub
-    Private Shared Sub drawglyph(g As Graphics, s As String, family As String, size As Single, x As Single, y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
 #End Region
 End Class

@@ -260,12 +260,6 @@ Public Class sixes
         g.Dispose()
     End Sub
 
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
-
     ''' <summary>
     ''' The arrays hold indexes 0 to 6, but the drawing uses only 1 to 6.
     ''' </summary>

@@ -315,10 +315,4 @@ Public Class tripleCrotchets
         trg2.Dispose()
     End Sub
 
-    Private Sub drawglyph(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New System.Drawing.Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
-    End Sub
-
 End Class

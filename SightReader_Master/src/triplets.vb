@@ -175,10 +175,10 @@ Public Class triplets
         Dim sec As Integer
         For sec = 1 To 3
             If resting(sec) = False Then
-                If slasher = True Then drawglyphtext(gratis, "I", "gfn2", 19, xpos(sec) + 5, Top(sec) + 30)
+                If slasher = True Then drawglyph(gratis, "I", "gfn2", 19, xpos(sec) + 5, Top(sec) + 30)
                 If slasher = False Then
                     If chordactive(sec) = False Then
-                        drawglyphtext(gratis, "O", "gfn2", 38, xpos(sec), Top(sec))
+                        drawglyph(gratis, "O", "gfn2", 38, xpos(sec), Top(sec))
                     End If
 
                     If chordactive(sec) = True Then
@@ -239,20 +239,20 @@ Public Class triplets
                 End If
 
                 ' ledgermore holds the y of the ledger glyph. 0 means no ledger line.
-                If ledgermore(sec) <> 0 And slasher = False Then drawglyphtext(gratis, "=", "gfn2", 36.25F, xpos(sec) - 3, ledgermore(sec))
+                If ledgermore(sec) <> 0 And slasher = False Then drawglyph(gratis, "=", "gfn2", 36.25F, xpos(sec) - 3, ledgermore(sec))
 
                 ' Accidental codes other than these five draw nothing.
-                If accidental(sec) = "n" Then drawglyphtext(gratis, "&", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
-                If accidental(sec) = "#" Then drawglyphtext(gratis, "$", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
-                If accidental(sec) = "b" Then drawglyphtext(gratis, "%", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
-                If accidental(sec) = "^" Then drawglyphtext(gratis, "^", "freak", 20, xpos(sec) - 13, Top(sec) + 25)
-                If accidental(sec) = "x" Then drawglyphtext(gratis, "x", "gfn2", 25, xpos(sec) - 10, Top(sec) + 24)
+                If accidental(sec) = "n" Then drawglyph(gratis, "&", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
+                If accidental(sec) = "#" Then drawglyph(gratis, "$", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
+                If accidental(sec) = "b" Then drawglyph(gratis, "%", "gfn2", 32, xpos(sec) - 10, Top(sec) + 25)
+                If accidental(sec) = "^" Then drawglyph(gratis, "^", "freak", 20, xpos(sec) - 13, Top(sec) + 25)
+                If accidental(sec) = "x" Then drawglyph(gratis, "x", "gfn2", 25, xpos(sec) - 10, Top(sec) + 24)
                 ' Names go on a fixed row at y 220, and only for single notes.
-                If shownames And chordactive(sec) = False And resting(sec) = False Then drawglyphtext(gratis, notenames(sec), "freak", 10, xpos(sec) + 5, 220)
+                If shownames And chordactive(sec) = False And resting(sec) = False Then drawglyph(gratis, notenames(sec), "freak", 10, xpos(sec) + 5, 220)
             Else
                 ' Rest height is fixed per Tails. Any other Tails value draws no rest.
-                If Tails = 1 Then drawglyphtext(gratis, "S", "gfn2", 36, xpos(sec), 101)
-                If Tails = 2 Then drawglyphtext(gratis, "T", "gfn2", 36, xpos(sec), 113)
+                If Tails = 1 Then drawglyph(gratis, "S", "gfn2", 36, xpos(sec), 101)
+                If Tails = 2 Then drawglyph(gratis, "T", "gfn2", 36, xpos(sec), 113)
             End If
 
         Next
@@ -264,13 +264,13 @@ Public Class triplets
                 gratis.DrawLine(x64, xpos(2) + 27, z(1) - 5, xpos(3) + 20, z(3) - 5)
                 gratis.DrawLine(x64, xpos(1) + 20, z(1) - 5, xpos(1) + 20, z(3) - 1)
                 gratis.DrawLine(x64, xpos(3) + 20, z(1) - 5, xpos(3) + 20, z(3) - 1)
-                drawglyphtext(gratis, "3", "arial", 8, xpos(2) + 15, z(3) - 13)
+                drawglyph(gratis, "3", "arial", 8, xpos(2) + 15, z(3) - 13)
             Else
                 gratis.DrawLine(x64, xpos(1) + 8, z(1) + 100, xpos(2) + 3, z(3) + 100)
                 gratis.DrawLine(x64, xpos(2) + 17, z(1) + 100, xpos(3) + 8, z(3) + 100)
                 gratis.DrawLine(x64, xpos(1) + 8, z(1) + 100, xpos(1) + 8, z(3) + 96)
                 gratis.DrawLine(x64, xpos(3) + 8, z(1) + 100, xpos(3) + 8, z(3) + 96)
-                drawglyphtext(gratis, "3", "arial", 8, xpos(2) + 5, z(3) + 94)
+                drawglyph(gratis, "3", "arial", 8, xpos(2) + 5, z(3) + 94)
             End If
         End If
 
@@ -311,7 +311,7 @@ Public Class triplets
                 If Tails = 2 Then onto = ":" : dx = 8 : dy = -12
                 ' With a single sounding note, a flag glyph replaces the beam, and the beam line
                 ' below has zero length.
-                If resting(high) = False And high = low Then drawglyphtext(gratis, onto, "gfn2", 38, xpos(high) + dx, z(1) + dy)
+                If resting(high) = False And high = low Then drawglyph(gratis, onto, "gfn2", 38, xpos(high) + dx, z(1) + dy)
 
                 gratis.DrawLine(x64, xpos(high) + 20, z(1) + 5, xpos(low) + 20, z(1) + 5)
 
@@ -319,7 +319,7 @@ Public Class triplets
             Else
                 If Tails = 1 Then onto = "," : dx = 0 : dy = 50
                 If Tails = 2 Then onto = "-" : dx = 0 : dy = 50
-                If resting(high) = False And high = low Then drawglyphtext(gratis, onto, "gfn2", 38, xpos(high) + dx, z(1) + dy)
+                If resting(high) = False And high = low Then drawglyph(gratis, onto, "gfn2", 38, xpos(high) + dx, z(1) + dy)
                 gratis.DrawLine(x64, xpos(high) + 8, z(1) + 90, xpos(low) + 8, z(1) + 90)
 
             End If
@@ -350,11 +350,5 @@ Public Class triplets
         x68.Dispose()
         gratis.Dispose()
 
-    End Sub
-
-    Private Sub drawglyphtext(ByVal g As Graphics, ByVal s As String, ByVal family As String, ByVal size As Single, ByVal x As Single, ByVal y As Single)
-        Using f As New Font(family, size)
-            g.DrawString(s, f, Brushes.Black, x, y)
-        End Using
     End Sub
 End Class
