@@ -36,6 +36,18 @@ Public Class ChordScaleTests
     End Sub
 
     <Fact>
+    Public Sub AddChordClickingAFlatTwoFretTwiceTicksAndUnticksFlatNine()
+        SightReader_Module.populate_scalelist()
+        Using f As New AddChord()
+            f.Show()
+            Raise(f.Db1, "Click")
+            Assert.True(f.Flat9.Checked)
+            Raise(f.Db1, "Click")
+            Assert.False(f.Flat9.Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub QuickChordsListsKeysScalesAndChords()
         SightReader_Module.populate_scalelist()
         Using f As New QuickChords()

@@ -344,6 +344,10 @@ Partial Public Class AddChord
                     Me.Flat9.Checked = False
                     Exit Sub
                 End If
+                If triadname = "b2" Then
+                    Me.Flat9.Checked = False
+                    Exit Sub
+                End If
                 If triadname = "2" Then
                     Me.twobox.Checked = False
                     Exit Sub
