@@ -48,6 +48,17 @@ Public Class ChordScaleTests
     End Sub
 
     <Fact>
+    Public Sub AddChordSavingTheKeysKeepsTheSavedScales()
+        SightReader_Module.populate_scalelist()
+        Dim before = scales.Clone()
+        Using f As New AddChord()
+            Run(f, "save_scale")
+        End Using
+        SightReader_Module.populate_scalelist()
+        Assert.Equal(before, scales)
+    End Sub
+
+    <Fact>
     Public Sub QuickChordsListsKeysScalesAndChords()
         SightReader_Module.populate_scalelist()
         Using f As New QuickChords()

@@ -471,9 +471,9 @@ Partial Public Class AddChord
     'saving custom scale to flat file
     Private Sub save_scale()
         Dim i, I1 As Integer
-        ' Append mode adds rows after the existing content and never rewrites what is already
-        ' there. File number 1 must not be open elsewhere while this runs.
-        FileOpen(1, Fappdata & "\data\scale.txt", OpenMode.Append)
+        ' Output mode rewrites the file: the 20 key rows, then the saved scales. File number 1
+        ' must not be open elsewhere while this runs.
+        FileOpen(1, Fappdata & "\data\scale.txt", OpenMode.Output)
 
         ' Writes rows 1-20 of keys, seven fields each. Write quotes the strings and separates them
         ' with commas.
@@ -486,7 +486,7 @@ Partial Public Class AddChord
             ' written.
             keynames(i) = keys(i, 1) 'added that line here due to the 23rd row import on a custom type and not built in
         Next
-
+        writetable(1, scales, 2, 0, 0, Nothing)
 
         FileClose(1)
     End Sub
