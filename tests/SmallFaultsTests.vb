@@ -49,6 +49,19 @@ Public Class SmallFaultsTests
     End Sub
 
     <Fact>
+    Public Sub TranscriberBookmarkPastTheFinishKeepsItsStart()
+        Using t As New Transcriber()
+            t.Show()
+            t.FinishBar.Value = 40
+            Dim marks As String(,) = Field(t, "transcriptionmarker")
+            marks(0, 0) = "Solo" : marks(0, 1) = "20" : marks(0, 2) = "30"
+            t.ListBox1.Items.Add("Solo")
+            t.ListBox1.SelectedIndex = 0
+            Assert.Equal({80, 120}, {t.Startbar.Value, t.FinishBar.Value})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChordLibraryLoadWithNoGroupChosenSaysSo()
         Using c As New ChordLib1()
             c.Show()

@@ -559,6 +559,8 @@ Public Class Transcriber
         Player.Ctlcontrols.stop()
         startlabel.Text = transcriptionmarker(pos, 1)
         FinishLabel.Text = transcriptionmarker(pos, 2)
+        ' The finish is let go first so the old finish cannot clamp the new start.
+        FinishBar.Value = FinishBar.Maximum
         Startbar.Value = Val(transcriptionmarker(pos, 1)) * 4
         Player.Ctlcontrols.currentPosition = Val(transcriptionmarker(pos, 1))
         FinishBar.Value = Val(transcriptionmarker(pos, 2)) * 4
