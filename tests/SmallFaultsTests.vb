@@ -62,6 +62,19 @@ Public Class SmallFaultsTests
     End Sub
 
     <Fact>
+    Public Sub TranscriberSpeedStepsStopAtTheEnds()
+        Using t As New Transcriber()
+            t.Show()
+            t.Button9.PerformClick()
+            t.plusbuttn.PerformClick()
+            Assert.Equal(2.5, t.Player.settings.rate)
+            t.Button2.PerformClick()
+            t.minusbttn.PerformClick()
+            Assert.Equal(0.5, t.Player.settings.rate)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChordLibraryLoadWithNoGroupChosenSaysSo()
         Using c As New ChordLib1()
             c.Show()

@@ -613,14 +613,15 @@ Public Class Transcriber
         MoveRate(-5)
     End Sub
     ''' <summary>
-    ''' j is a step in percent points. speedBar accepts only 50 to 250, which the key handler checks
-    ''' before calling.
+    ''' j is a step in percent points. speedBar accepts only 50 to 250, so a step past either end
+    ''' does nothing.
     ''' </summary>
     Private Sub MoveRate(ByVal j As Integer)
 
 
         Dim rate As Integer = Player.settings.rate * 100
         rate = rate + j
+        If rate < 50 Or rate > 250 Then Exit Sub
         Label10.Text = "Playing at " & rate & " % of speed"
         speedBar.Value = rate
 
