@@ -75,6 +75,28 @@ Public Class SmallFaultsTests
     End Sub
 
     <Fact>
+    Public Sub TranscriberOpenDialogListsFlacFiles()
+        Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "flacs")).FullName
+        For Each song In {"Song.MP3", "Song.FLAC"}
+            File.WriteAllBytes(Path.Combine(folder, song), {})
+        Next
+        Dim inner = Function(t As Transcriber, n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(t.OpenFileDialog1)
+        Dim listed As New List(Of String)
+        Using t As New Transcriber(), tick As New Timer With {.Interval = 300, .Enabled = True}
+            t.Show()
+            t.OpenFileDialog1.InitialDirectory = folder
+            AddHandler tick.Tick, Sub()
+                                      Dim view As ListView = inner(t, "mwfFileView")
+                                      If view.Items.Count = 0 Then Return
+                                      listed.AddRange(view.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
+                                      CType(inner(t, "cancelButton"), Button).PerformClick()
+                                  End Sub
+            t.OpenToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Contains("Song.FLAC", listed)
+    End Sub
+
+    <Fact>
     Public Sub ChordLibraryLoadWithNoGroupChosenSaysSo()
         Using c As New ChordLib1()
             c.Show()

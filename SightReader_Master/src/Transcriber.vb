@@ -411,7 +411,7 @@ Public Class Transcriber
 
         With OpenFileDialog1
 
-            .Filter = "Music Files (*.MP3;*.WMA;*.FLAC) |*.MP3;*.WMA;*FLAC)"
+            .Filter = "Music Files (*.MP3;*.WMA;*.FLAC) |*.MP3;*.WMA;*.FLAC"
 
             .FilterIndex = 1
             .Multiselect = False
