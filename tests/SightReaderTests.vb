@@ -170,4 +170,22 @@ Public Class SightReaderTests
             w.Close()
         End Try
     End Sub
+
+    ' Groups of three to six whose notes all rest, as random rests can make them, draw their rests
+    ' and no beam.
+    <Fact>
+    Public Sub AGroupOfOnlyRestsDrawsItsRests()
+        SightReader_Module.slasher = False
+        Dim groups() As Note = {New triplets, New fours, New fives, New sixes}
+        For n As Integer = 3 To 6
+            Dim g As Object = groups(n - 3)
+            g.xposition = 40 : g.length = 200 : g.shunt = 260 : g.Tails = 1 : g.Up = True
+            For i As Integer = 1 To n
+                g.resting(i) = True : g.Top(i) = 90
+            Next
+            Dim shot = Drawn(Sub(pb) CallByName(g, "draw" & g.GetType().Name, CallType.Method, pb))
+            Assert.True(Inked(shot, New Rectangle(240, 101, 25, 60)))
+            Assert.False(Inked(shot, New Rectangle(70, 92, 160, 8)))
+        Next
+    End Sub
 End Class

@@ -341,13 +341,13 @@ Public Class fives
         c = 1
         i = 5
 
-        ' At least one of the five must not be a rest, or c runs past index 5 and the array access
-        ' throws. c becomes the first sounding note and i the last.
-        While resting(c) = True
+        ' c becomes the first sounding note and i the last. If all five rest, both stop at 5 on a
+        ' rest, so no flag or second beam is drawn and the main beam has no length.
+        While c < 5 And resting(c) = True
             c += 1
 
         End While
-        While resting(i) = True
+        While i > c And resting(i) = True
             i -= 1
 
         End While

@@ -268,13 +268,12 @@ Public Class fours
         xl = ""
         tel = 1
         tsusedrst = 4
-        ' At least one of the four must be playing. If all four rest, these loops walk past the
-        ' ends of the arrays and the access throws. tel ends on the first playing note and
-        ' tsusedrst on the last one.
-        Do While resting(tel) = True
+        ' tel ends on the first playing note and tsusedrst on the last one. If all four rest, both
+        ' stop at 4 on a rest, so no flag or second beam is drawn and the main beam has no length.
+        Do While tel < 4 And resting(tel) = True
             tel = tel + 1
         Loop
-        Do While resting(tsusedrst) = True
+        Do While tsusedrst > tel And resting(tsusedrst) = True
             tsusedrst = tsusedrst - 1
         Loop
         ' This is half the note spacing plus one. With length 90 the spacing is 30, so the stub is

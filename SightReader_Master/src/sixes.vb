@@ -184,13 +184,12 @@ Public Class sixes
         currentj = 6
         Dim newstalk As Integer
         Dim beamliftx, beamlifty As Integer
-        ' At least one of the six notes must not be a rest. If all six are rests, currenti runs
-        ' past 6 and reading rest(7) throws. Beams run only from the first to the last sounding
-        ' note.
-        While resting(currenti) = True 'checking if 1 of the notes is a rest, or not
+        ' Beams run only from the first to the last sounding note. If all six are rests, both stop
+        ' at 6 on a rest, so no flag or second beam is drawn and the main beam has no length.
+        While currenti < 6 And resting(currenti) = True 'checking if 1 of the notes is a rest, or not
             currenti += 1
         End While
-        While resting(currentj) = True
+        While currentj > currenti And resting(currentj) = True
             currentj -= 1
         End While
         ' Sixteenth-beam stubs reach half a note gap plus one from each stem, so neighbouring

@@ -288,13 +288,13 @@ Public Class triplets
         high = 1
         low = 3
 
-        ' At least one of the three must be a note: if all three rest, high passes 3 and reading
-        ' resting(4) throws IndexOutOfRangeException.
-        While resting(high) = True
+        ' If all three rest, high and low both stop at 3 on a rest, so no flag or second beam is
+        ' drawn and the main beam has no length.
+        While high < 3 And resting(high) = True
             high = high + 1
         End While
 
-        While resting(low) = True
+        While low > high And resting(low) = True
             low = low - 1
         End While
 
