@@ -188,4 +188,13 @@ Public Class SightReaderTests
             Assert.False(Inked(shot, New Rectangle(70, 92, 160, 8)))
         Next
     End Sub
+
+    ' A tuplet bracket sits over the notes it is given, not at the left edge.
+    <Fact>
+    Public Sub ATupletBracketSitsOverItsNotes()
+        Dim g As New groupings With {.grouping = 3, .up = True, .gheight = 100}
+        g(1) = 100 : g(2) = 150 : g(3) = 200
+        Dim shot = Drawn(Sub(pb) g.drawgroupings(pb))
+        Assert.True(Inked(shot, New Rectangle(130, 93, 20, 5)))
+    End Sub
 End Class

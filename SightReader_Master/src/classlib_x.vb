@@ -270,7 +270,7 @@ End Class
 ''' </summary>
 Friend Class groupings
 
-    Private i1(6) As Boolean
+    Private i1(6) As Integer
     Private rr As Boolean
     Private tl As Integer
     Private l As Integer
@@ -283,11 +283,11 @@ Friend Class groupings
             l = value
         End Set
     End Property
-    Default Public Property xpos(ByVal index) As Boolean
+    Default Public Property xpos(ByVal index) As Integer
         Get
             Return i1(index)
         End Get
-        Set(ByVal value As Boolean)
+        Set(ByVal value As Integer)
             i1(index) = value
         End Set
     End Property
