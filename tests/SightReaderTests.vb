@@ -197,4 +197,14 @@ Public Class SightReaderTests
         Dim shot = Drawn(Sub(pb) g.drawgroupings(pb))
         Assert.True(Inked(shot, New Rectangle(130, 93, 20, 5)))
     End Sub
+
+    ' In a stems-down stack a head a second above the one before moves 12 pixels left.
+    <Fact>
+    Public Sub AStemsDownStackMovesACrowdedHeadAside()
+        SightReader_Module.get_notenames()
+        Dim g As New chordstackeddraw With {.chordxpos1 = 100, .up = False}
+        g.stackednotes(1) = "C1" : g.stackednotes(2) = "D1"
+        Dim shot = Drawn(Sub(pb) g.drawstackedchords(pb))
+        Assert.True(Inked(shot, New Rectangle(88, SightReader_Module.noteheight("D1") + 30, 10, 21)))
+    End Sub
 End Class

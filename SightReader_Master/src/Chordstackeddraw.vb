@@ -180,7 +180,7 @@ Friend Class chordstackeddraw
                 If stackednotes(chordstemp) <> "" Then
 
                     chordstemp2 = Val(noteheight(stackednotes(chordstemp)))
-                    If chordstemp > 20 And stackednotes(chordstemp - 1) <> "" Then drawheighttop2 = Val(noteheight(stackednotes(chordstemp - 1)))
+                    If chordstemp > 1 And stackednotes(chordstemp - 1) <> "" Then drawheighttop2 = Val(noteheight(stackednotes(chordstemp - 1)))
 
 
                     If chordstemp2 <> 0 Then
