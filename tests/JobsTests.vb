@@ -17,6 +17,20 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub AbilityTrainerSaysSoWhenItsTakeCannotBeEncoded()
+        Using f As New AbilityTrainer()
+            f.Show()
+            Assert.True(EncoderFailureTold(Sub()
+                                               Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                               Pump(300)
+                                               Raise(f.Panel1, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                                               Pump(1500)
+                                           End Sub))
+            Assert.Null(f.Player.currentMedia)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AbilityTrainerPlayKeyBeforeAnyRecordingDoesNothing()
         Using f As New AbilityTrainer()
             f.Show()

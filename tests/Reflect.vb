@@ -84,6 +84,20 @@ Module Reflect
         End Using
         Return done
     End Function
+    ' Runs act while LAME cannot write the take's MP3 (a folder stands in its way) and says whether a
+    ' message box told the user. Should act wait for the MP3, a file put there after 5 s ends the wait.
+    Function EncoderFailureTold(ByVal act As Action) As Boolean
+        Dim mp3 = Module1.Fappdata & "\data\Wave folders\GFWRecordedFile.mp3"
+        File.Delete(mp3)
+        Directory.CreateDirectory(mp3)
+        Dim watchdog As New Threading.Timer(Sub() If Directory.Exists(mp3) Then Directory.Delete(mp3) : File.WriteAllBytes(mp3, {}), Nothing, 5000, -1)
+        Try
+            Return Answered("OK", act)
+        Finally
+            watchdog.Dispose()
+            If Directory.Exists(mp3) Then Directory.Delete(mp3)
+        End Try
+    End Function
     ' Answers a file dialog as a user would, typing the name into its box and pressing Open or Save, then closes
     ' the message boxes that follow; disposing the timer ends it.
     Function Answer(ByVal dialog As FileDialog, ByVal name As String) As Timer

@@ -29,6 +29,20 @@ Public Class SmallFaultsTests
     End Sub
 
     <Fact>
+    Public Sub MetronomeSaysSoWhenItsTakeCannotBeEncoded()
+        Midi.MidiOpen(0)
+        Using m As New Metronome()
+            m.Show()
+            m.Button10.PerformClick()
+            m.Play_button.PerformClick()
+            Pump(300)
+            Assert.True(EncoderFailureTold(Sub() m.Stop_button.PerformClick()))
+            Assert.Null(m.WMPlayer.currentMedia)
+            Assert.False(m.Label2.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TranscriberRecentFilesHoldOnlyTheOpenedSongs()
         File.Delete(Module1.Fappdata & "\data\RecentTranscription.swc")
         Using t As New Transcriber()

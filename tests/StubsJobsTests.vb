@@ -20,6 +20,18 @@ Public Class StubsJobsTests
     End Sub
 
     <Fact>
+    Public Sub RecordUDeviceSaysSoWhenItsTakeCannotBeEncoded()
+        Dim rec As New RecordUDevice
+        Dim host As New Form
+        host.Controls.Add(rec)
+        host.Show() ' the first Load starts a recording
+        Pump(300)
+        Assert.True(EncoderFailureTold(Sub() Raise(rec.RecorderBttn, "Load")))
+        Assert.Null(rec.WMplayer.currentMedia)
+        host.Close()
+    End Sub
+
+    <Fact>
     Public Sub RecordUDeviceRecordsAgainAfterAStop()
         Dim rec As New RecordUDevice
         Dim host As New Form

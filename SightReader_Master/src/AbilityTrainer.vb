@@ -334,10 +334,13 @@ Public Class AbilityTrainer
 
         WAVtoMP3()
 
-        ' This waits on the UI thread until the MP3 exists. The old MP3 was deleted above so that
-        ' a stale file cannot end the wait at once.
-        While System.IO.File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3") = False
-        End While
+        ' WAVtoMP3 returns once LAME has finished, so a missing MP3 means the encoding failed. The
+        ' old MP3 was deleted above so that a stale file cannot pass for this take.
+        If System.IO.File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3") = False Then
+            Panel1.BackgroundImage = My.Resources.Recordnormal
+            MsgBox("The recording could not be converted to MP3, so there is no take to play.")
+            Exit Sub
+        End If
 
         checkuptimer.Interval = 10
         checkuptimer.Enabled = False

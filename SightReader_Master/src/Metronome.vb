@@ -621,9 +621,12 @@ Public Class Metronome
            IO.File.Delete(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3")
         Call WAVtoMP3()
 
-        'Wait whilst LAME creates the mp3 file.
-        Do While Not IO.File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3")
-        Loop
+        'WAVtoMP3 returns once LAME has finished, so a missing mp3 file means the conversion failed.
+        If Not IO.File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3") Then
+            Label2.Visible = False
+            MsgBox("The recording could not be converted to MP3, so there is no take to play.")
+            Exit Sub
+        End If
 
         'Initialize media player after twiddling wav to mp3 output.
         checkuptimer.Interval = 10

@@ -98,15 +98,16 @@ Public Class RecordUDevice
         ' the file.
         writer.Close()
         writer = Nothing
-        ' The old MP3 is deleted first, otherwise the wait below would find the previous file and
-        ' return at once.
+        ' The old MP3 is deleted first, otherwise the check below would find the previous file.
         If File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3") Then
             File.Delete(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3")
         End If
         WAVtoMP3()
-        ' Blocks the UI thread until the MP3 exists, with no time limit.
-        While Not File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3")
-        End While
+        ' WAVtoMP3 returns once LAME has finished, so a missing MP3 means the encoding failed.
+        If Not File.Exists(Fappdata & "\data\Wave folders\GFWRecordedFile.mp3") Then
+            MsgBox("The recording could not be converted to MP3, so there is no take to play.")
+            Exit Sub
+        End If
         checkuptimer.Interval = 10
         checkuptimer.Enabled = False
         WMplayer.URL = Nothing
