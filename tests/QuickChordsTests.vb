@@ -26,6 +26,10 @@ Public Class QuickChordsTests
             Raise(f.PictureBox1, "Click")
             f.Play_button.PerformClick()
             Assert.Equal("Bb D G", Names(Played(f, "chplaynotes", "chplaycount")))
+            f.Keylist.Text = "C"
+            Raise(f.PictureBox1, "Click")
+            f.Play_button.PerformClick()
+            Assert.Equal("C Eb G", Names(Played(f, "chplaynotes", "chplaycount")))
             f.Stop_button.PerformClick()
         End Using
     End Sub

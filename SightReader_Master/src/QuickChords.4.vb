@@ -379,8 +379,8 @@ Partial Public Class QuickChords
 
     Private Sub Keylist_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Keylist.SelectedIndexChanged
         Dim temp As String
-        ' The "C" key leaves the diagrams as they are.
-        If Keylist.Text = "C" Then
+        ' Load sets the key before the lists are filled and draws the diagrams itself.
+        If Chordslistbox.Items.Count = 0 Then
         Else
             populate_necks(Keylist.Text)
             If Chordslistbox.Text <> "" Then

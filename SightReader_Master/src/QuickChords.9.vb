@@ -48,8 +48,8 @@ Partial Public Class QuickChords
 
     ''' <summary>
     ''' Shows one step of QuickChordsProg: the chord is drawn for the key even when neither name
-    ''' changes (setting an unchanged name raises nothing, and the key "C" leaves the diagrams as
-    ''' they are), and Fretter takes the fret of the enlarged diagram in this key.
+    ''' changes (setting an unchanged name raises nothing), and Fretter takes the fret of the
+    ''' enlarged diagram in this key.
     ''' </summary>
     Friend Sub progchord(ByVal key As String, ByVal chord As String)
         Keylist.Text = key
