@@ -30,6 +30,11 @@ Public Class QuickChordsTests
             Raise(f.PictureBox1, "Click")
             f.Play_button.PerformClick()
             Assert.Equal("C Eb G", Names(Played(f, "chplaynotes", "chplaycount")))
+            ' Degrees the diagrams spell otherwise, such as "bb7" (their "6"), sound too.
+            f.Chordslistbox.Text = "dim7"
+            Raise(f.PictureBox1, "Click")
+            f.Play_button.PerformClick()
+            Assert.Equal("A C Eb F#", Names(Played(f, "chplaynotes", "chplaycount")))
             f.Stop_button.PerformClick()
         End Using
     End Sub

@@ -205,12 +205,12 @@ Partial Public Class QuickChords
             For t = 1 To 6
                 For r = 1 To 6
                     For p = 2 To CInt(chords(nk, 1) + 1)
-                        ' This is an exact label match, unlike the enharmonic pitch test in the
-                        ' scale view, so "#5" and "b6" are treated as different.
-                        If chordblock(q, t, r) = chords(nk, p) Then
-                            ' The degree label is kept so that the marker bitmap can be chosen per
-                            ' degree below.
-                            CHchordblock(q, t, r) = chordblock(q, t, r)
+                        ' Pitches are compared enharmonically, as in the scale view, so a chord's
+                        ' "11", "#9" or "bb7" finds the cells labelled "4", "b3" or "6".
+                        If enharmonic(Chord_degree("C", chordblock(q, t, r), "N"), Chord_degree("C", chords(nk, p), "N")) = "True" Then
+                            ' The chord's own degree label is kept so that the marker bitmap can be
+                            ' chosen per degree below.
+                            CHchordblock(q, t, r) = chords(nk, p)
                             chordtone(q, t, r) = "x"
                         End If
 
@@ -301,8 +301,8 @@ Partial Public Class QuickChords
                         Y2 = 99
                     End If
 
-                    ' npic and first are not reset for each cell. A label not listed below, such
-                    ' as "bb7", reuses the marker and flag of the previously drawn cell.
+                    ' npic and first are not reset for each cell. A label not listed below
+                    ' reuses the marker and flag of the previously drawn cell.
                     If CHchordblock(q, t, r) <> "-" Then
 
 
@@ -317,8 +317,8 @@ Partial Public Class QuickChords
                         End If
 
 
-                        ' Only 3, 7, b3 and b7 set first = True, so with RadioButton1 checked only
-                        ' thirds and sevenths are drawn.
+                        ' Only 3, 7, b3, b7 and bb7 set first = True, so with RadioButton1 checked
+                        ' only thirds and sevenths are drawn.
                         If CHchordblock(q, t, r) = "3" Then
                             npic = three
                             first = True
@@ -385,6 +385,11 @@ Partial Public Class QuickChords
 
                         If CHchordblock(q, t, r) = "b7" Then
                             npic = flat7
+                            first = True
+                        End If
+                        ' There is no "bb7" marker, so the diminished seventh shows its pitch's "6".
+                        If CHchordblock(q, t, r) = "bb7" Then
+                            npic = six
                             first = True
                         End If
 

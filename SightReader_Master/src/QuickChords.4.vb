@@ -196,11 +196,11 @@ Partial Public Class QuickChords
             For xx As Integer = 1 To 6
                 For yy As Integer = 1 To 6
                     For j As Integer = 2 To chords(i, 1) + 1
-                        ' Chord tones use exact text matching between chordblock and the chord
-                        ' row, with no enharmonic step. The cell keeps the interval name, and that
-                        ' name picks the label image below.
-                        If chordblock(f, xx, yy) = chords(i, j) Then
-                            CHchordblock(f, xx, yy) = chordblock(f, xx, yy)
+                        ' Chord tones are matched to chordblock by pitch, like the scale notes
+                        ' above. The cell keeps the chord's interval name, and that name picks the
+                        ' label image below.
+                        If enharmonic(Chord_degree("C", chordblock(f, xx, yy), "N"), Chord_degree("C", chords(i, j), "N")) = "True" Then
+                            CHchordblock(f, xx, yy) = chords(i, j)
                             chordtone(f, xx, yy) = "x"
 
                         End If
@@ -334,6 +334,10 @@ Partial Public Class QuickChords
                             newchestlter = flat7
                             draw = True
                         End If
+                        If CHchordblock(j, xx, yy) = "bb7" Then
+                            newchestlter = six
+                            draw = True
+                        End If
                         If CHchordblock(j, xx, yy) = "b9" Then
                             newchestlter = flat9
                             draw = False
@@ -354,8 +358,8 @@ Partial Public Class QuickChords
                             newchestlter = sharp11
                             draw = False
                         End If
-                        ' With RadioButton1 checked, only 3, b3, 7 and b7 get labels. Unchecked,
-                        ' every matched interval is labelled.
+                        ' With RadioButton1 checked, only 3, b3, 7, b7 and bb7 get labels.
+                        ' Unchecked, every matched interval is labelled.
                         If RadioButton1.Checked = False Then draw = True
 
                         Chordpicture = New Bitmap(picbox.Width, picbox.Height)

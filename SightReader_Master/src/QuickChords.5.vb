@@ -230,9 +230,9 @@ Loop5:
                     ' 257.
                     For s = 2 To Val(chords(x, 1)) + 1
 
-                        If chordblock(col, tor, notecolor) = chords(x, s) Then
+                        If enharmonic(Chord_degree("C", chordblock(col, tor, notecolor), "N"), Chord_degree("C", chords(x, s), "N")) = "True" Then
 
-                            CHchordblock(col, tor, notecolor) = chordblock(col, tor, notecolor)
+                            CHchordblock(col, tor, notecolor) = chords(x, s)
 
                             chordtone(col, tor, notecolor) = "x"
 
@@ -306,6 +306,7 @@ Loop5:
                         If CHchordblock(ar, col, tor) = "b5" Then noteimage = flat5
                         If CHchordblock(ar, col, tor) = "b6" Then noteimage = flat6
                         If CHchordblock(ar, col, tor) = "b7" Then noteimage = flat7
+                        If CHchordblock(ar, col, tor) = "bb7" Then noteimage = six
                         If CHchordblock(ar, col, tor) = "b9" Then noteimage = flat9
 
                         If CHchordblock(ar, col, tor) = "#4" Then noteimage = sharp4
