@@ -121,4 +121,30 @@ Public Class ChordScaleTests
             Assert.Contains("midi 90 30 7F", MidiSent(Sub() Run(f, "play_text")))
         End Using
     End Sub
+
+    ' Without double sharps or flats (the default) the chord and scale displays spell a root Fb as E.
+    <Fact>
+    Public Sub TheoryTestingWithoutDoublesDrawsFbAsE()
+        SightReader_Module.populate_scalelist()
+        Using f As New TheoryTesting With {.StartPosition = FormStartPosition.Manual, .Location = Point.Empty, .TopMost = True}
+            f.Show()
+            f.PlaynoteCB.Checked = False
+            Dim drawn = Function(root As String, type As Integer, name As String)
+                            f.GetType().GetField("testtype", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, type)
+                            For i = 0 To f.CheckedListBox1.Items.Count - 1
+                                f.CheckedListBox1.SetItemChecked(i, f.CheckedListBox1.Items(i) = root)
+                            Next
+                            f.Choicelistbox.Items.Clear()
+                            f.Choicelistbox.Items.Add(name)
+                            If type = 1 Then Run(f, "displaychord") Else Run(f, "displayscale", "")
+                            Dim shot As New Bitmap(f.Intervalstaff.Width, f.Intervalstaff.Height)
+                            Using g = Graphics.FromImage(shot)
+                                g.CopyFromScreen(f.Intervalstaff.PointToScreen(Point.Empty), Point.Empty, shot.Size)
+                            End Using
+                            Return Enumerable.Range(0, shot.Width * shot.Height).Select(Function(n) shot.GetPixel(n Mod shot.Width, n \ shot.Width).ToArgb()).ToArray()
+                        End Function
+            Assert.Equal(drawn("E", 1, "Minor"), drawn("Fb", 1, "Minor"))
+            Assert.Equal(drawn("E", 2, "Natural Minor"), drawn("Fb", 2, "Natural Minor"))
+        End Using
+    End Sub
 End Class

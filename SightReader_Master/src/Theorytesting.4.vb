@@ -86,7 +86,7 @@ Partial Public Class TheoryTesting
         ' triad (count 3) reads columns 2 to 4 and fills slots 1 to 3, leaving slot 0 empty.
         For counter1 = 2 To Val(chords(counter, 1)) + 1
 
-            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked = False Then
+            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked = True Then
                 fnote = Chord_degree(roottype, chords(counter, counter1), "N")
                 If fnote <> "" Then
                     note = "nothing"
@@ -258,12 +258,11 @@ Partial Public Class TheoryTesting
         ' degrees must resolve to notes in file order.
         For counter1 = 2 To Val(scales(counter, 1)) + 1
 
-            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked = False Then
+            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked = True Then
                 dd = Chord_degree(roottype, scales(counter, counter1), "N")
             Else
                 dd = Chord_degree(roottype, scales(counter, counter1), "Y")
             End If
-            dd = Chord_degree(roottype, scales(counter, counter1), "Y")
             If dd <> "" Then
                 'find that note
                 note = "nothing"
