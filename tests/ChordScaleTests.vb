@@ -147,4 +147,26 @@ Public Class ChordScaleTests
             Assert.Equal(drawn("E", 2, "Natural Minor"), drawn("Fb", 2, "Natural Minor"))
         End Using
     End Sub
+
+    ' Degrees do not change with the spelling option, so the degree tests take them with doubles included too.
+    <Fact>
+    Public Sub TheoryTestingDegreeTestsAcceptTheDegreesWithDoublesIncluded()
+        SightReader_Module.populate_scalelist()
+        Midi.MidiOpen(0)
+        Using f As New TheoryTesting()
+            f.Show()
+            f.IncludeDoubeSharpsAndDoubleFlatsToolStripMenuItem.PerformClick()
+            f.Choicelistbox.Items.Add("Major")
+            For Each t In {"4 degreesinscale 1 2 3 4 5 6 7", "5 degreesinchord 1 3 5"}
+                Dim w = Split(t)
+                f.GetType().GetField("testtype", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, CInt(w(0)))
+                Run(f, w(1))
+                For i = 2 To w.Length - 1
+                    CType(Field(f, "FLanswer"), Label())(i - 1).Text = w(i)
+                Next
+                f.submitbttn.PerformClick()
+                Assert.Equal("Correct!!!", f.testlabel.Text)
+            Next
+        End Using
+    End Sub
 End Class

@@ -110,9 +110,7 @@ Partial Public Class TheoryTesting
             buildanswer(o) = ""
         Next
         For o = 2 To Val(scales(y, 1)) + 1
-            ' buildanswer is only filled while NoDoubleSharpsOrFlatsToolStripMenuItem is
-            ' checked.
-            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked Then buildanswer(o - 1) = scales(y, o)
+            buildanswer(o - 1) = scales(y, o)
         Next
         testlabel.Text = "Give me the correct degrees in order for a " & answer & " scale"
     End Sub
@@ -161,7 +159,7 @@ Partial Public Class TheoryTesting
             buildanswer(o) = ""
         Next
         For o = 2 To Val(chords(y, 1)) + 1
-            If NoDoubleSharpsOrFlatsToolStripMenuItem.Checked Then buildanswer(o - 1) = chords(y, o)
+            buildanswer(o - 1) = chords(y, o)
         Next
         testlabel.Text = "Give me the correct degrees in order for a " & answer & " chord"
     End Sub
