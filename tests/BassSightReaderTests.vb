@@ -38,4 +38,22 @@ Public Class BassSightReaderTests
         o.Keyshow.Text = "C"
         F.SRWindow.Close()
     End Sub
+
+    ' On the whole neck a bass's notes are still marked in the table SRWindow reads its range from.
+    <Fact>
+    Public Sub ABassOnTheWholeNeckMarksItsNotes()
+        Dim o = F.SROptions, shown = o.Visible, pos = o.Fretposition.SelectedIndex
+        o.Show()
+        For Each cb As CheckBox In {o.EstringCB, o.AstringCB, o.DstringCB, o.GstringCB, o.BstringCB, o.HEstringCB}
+            cb.Checked = True
+        Next
+        o.ToolStripMenuItem5.PerformClick()
+        o.Fretposition.SelectedIndex = 11
+        Dim marked = Enumerable.Range(0, 96).Where(Function(i) vfrets(i, 1) = "X").Select(Function(i) vfrets(i, 0)).ToArray()
+        Assert.NotEmpty(marked)
+        Assert.Equal(availsel.Take(avsel + 1), marked)
+        o.Fretposition.SelectedIndex = pos
+        o.ToolStripMenuItem2.PerformClick()
+        o.Visible = shown
+    End Sub
 End Class

@@ -421,6 +421,7 @@ Partial Public Class SROptions
                     End If
                     If col > 3 And fretboardclick = False Then fretarray(i1).Image = Nothing
                 Next
+            End If
                 foundtop = False
                 t1 = -1
                 For i1 = 0 To 95
@@ -503,10 +504,8 @@ Partial Public Class SROptions
                 Next
 
                 newrange = True
-            End If
         End If
-        ' The bass list is built even at position 11, where the marks in vfrets and vboard above
-        ' were not set. Only cells inside the instrument's range are listed.
+        ' Only cells inside the bass's range are listed.
         If Bassguitar.Checked = True Then
             col = 0
             If instrumentname = "5 String Bass" Then tmax = 79
