@@ -20,56 +20,56 @@ Partial Public Class SRWindow
         ' not listed leaves both key images unchanged.
         Select Case keybox.Text
             Case "C"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "C#"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "D"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "D#"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "E"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "F#"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "G"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "G#"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "A"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "B"
-                topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
+                topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
             Case "F"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Gb"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Ab"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Bb"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Cb"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Db"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
             Case "Eb"
-                topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+                topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
         End Select
     End Sub
 

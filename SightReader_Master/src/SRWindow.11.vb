@@ -82,61 +82,61 @@ Partial Public Class SRWindow
 
 
         ' If a Gat item and Bassguitar are both checked, this block runs after the one above and
-        ' sets the same images again. With only Bassguitar checked, Left is not reset to 31 and
-        ' keeps its current value.
+        ' sets the bass-clef images over them. With only Bassguitar checked, Left is not reset to
+        ' 31 and keeps its current value.
         If SROptions.Bassguitar.Checked = True Then
             Select Case keybox.Text
                 Case "C"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "C#"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "D"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "D#"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "E"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "F#"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "G"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "G#"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "A"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "B"
-                    topkey.Image = My.Resources.trebsharps
-                    Bottomkey.Image = My.Resources.trebsharps
+                    topkey.Image = My.Resources.basssharps
+                    Bottomkey.Image = My.Resources.basssharps
                 Case "F"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Gb"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Ab"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Bb"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Cb"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Db"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
                 Case "Eb"
-                    topkey.Image = My.Resources.trebleflats
-                    Bottomkey.Image = My.Resources.trebleflats
+                    topkey.Image = My.Resources.bassflats
+                    Bottomkey.Image = My.Resources.bassflats
             End Select
             
         End If

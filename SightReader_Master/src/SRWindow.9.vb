@@ -167,7 +167,7 @@ Partial Public Class SRWindow
     End Sub
     ''' <summary>
     ''' Bass views switch the icon and both clefs to bass. The key-signature lookup uses the same
-    ''' table and images as the guitar views.
+    ''' table as the guitar views, with the bass-clef images.
     ''' </summary>
     Private Sub Bass4String_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bass4String.Click
         GatConcert.Checked = False
@@ -179,40 +179,40 @@ Partial Public Class SRWindow
         cleftop.Image = My.Resources.basscleff
         Clefbottom.Image = My.Resources.basscleff
         Select Case keybox.Text
-            Case Is = "C" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "C#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "D" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "D#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "E" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "F#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "G" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "G#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "A" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "B" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "F" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Gb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Ab" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Bb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Cb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Db" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Eb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+            Case Is = "C" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "C#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "D" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "D#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "E" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "F#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "G" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "G#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "A" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "B" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "F" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Gb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Ab" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Bb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Cb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Db" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Eb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
         End Select
     End Sub
     ''' <summary>
@@ -228,40 +228,40 @@ Partial Public Class SRWindow
         cleftop.Image = My.Resources.basscleff
         Clefbottom.Image = My.Resources.basscleff
         Select Case keybox.Text
-            Case Is = "C" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "C#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "D" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "D#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "E" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "F#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "G" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "G#" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "A" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "B" : topkey.Image = My.Resources.trebsharps
-                Bottomkey.Image = My.Resources.trebsharps
-            Case Is = "F" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Gb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Ab" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Bb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Cb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Db" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
-            Case Is = "Eb" : topkey.Image = My.Resources.trebleflats
-                Bottomkey.Image = My.Resources.trebleflats
+            Case Is = "C" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "C#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "D" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "D#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "E" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "F#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "G" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "G#" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "A" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "B" : topkey.Image = My.Resources.basssharps
+                Bottomkey.Image = My.Resources.basssharps
+            Case Is = "F" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Gb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Ab" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Bb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Cb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Db" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
+            Case Is = "Eb" : topkey.Image = My.Resources.bassflats
+                Bottomkey.Image = My.Resources.bassflats
         End Select
     End Sub
 
